@@ -1,0 +1,4 @@
+Partial Class BudgetExpenseForm
+    Inherits ufrmMore
+
+End Class
