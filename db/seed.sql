@@ -1,0 +1,53 @@
+-- RALBETRA's seed: the budget year and month, the lists the forms read, a small category tree,
+-- departments, employees, products, suppliers and the users of the sign-in.
+SET NAMES utf8mb4;
+
+INSERT INTO tbcwparam (NAMSTR, VALSTR, VALNUM, MEMO) VALUES
+  ('ysnownian', '2026', 2026, '预算年度'),
+  ('ysnowyue', '12', 12, '预算月份');
+
+INSERT INTO tbsystyp (KIND, VAL, MEMO, `SHOW`) VALUES
+  ('预算控制方式', '超预算提醒', '', ''),
+  ('预算控制方式', '超预算拒绝', '', ''),
+  ('预算支出原则', '专款专用', '', ''),
+  ('预算支出原则', '统筹使用', '', ''),
+  ('预算账期', '年度预算', 'N', ''),
+  ('预算账期', '季度预算', 'J', ''),
+  ('预算账期', '月度预算', 'Y', ''),
+  ('财务结算', '现金', '', ''),
+  ('财务结算', '转账', '', ''),
+  ('报销摘要', '差旅费报销', '', ''),
+  ('报销摘要', '办公用品报销', '', ''),
+  ('调整摘要', '追加预算', '', ''),
+  ('调整摘要', '调减预算', '', ''),
+  ('公司名称', '示例科技有限公司', '', ''),
+  ('公司地址', '示例市示例路1号', '', '');
+
+INSERT INTO tbyskind (SYSID, STRBH, STRNAM, PREID, AVAID, TMPHAS) VALUES
+  (1, '01', '管理费用', 0, 'T', 'T'),
+  (2, '0101', '办公费', 1, 'T', 'F'),
+  (3, '0102', '差旅费', 1, 'T', 'F'),
+  (4, '02', '销售费用', 0, 'T', 'T'),
+  (5, '0201', '广告费', 4, 'T', 'F');
+
+INSERT INTO departments (SYSID, 部門編號, 部門名稱, PREID, AVAID) VALUES
+  (1, '01', '财务部', 0, 'T'),
+  (2, '02', '销售部', 0, 'T'),
+  (3, '03', '行政部', 0, 'T');
+
+INSERT INTO employees (SYSBH, 員工編號, 員工姓名, 部門, DEPT, 籍貫, 職務, 手機, NJDAYY, ZZZT) VALUES
+  (1, 'SYS01', '管理员', '01', '财务部', '北京', '财务经理', '13800000001', 0, '在职'),
+  (2, 'E001', '张三', '02', '销售部', '上海', '销售员', '13800000002', 0, '在职'),
+  (3, 'E002', '李四', '03', '行政部', '广州', '文员', '13800000003', 500, '在职');
+
+INSERT INTO products (SYSBH, 料品編號, 料品名稱, 產品類型, ZUNIT1, EASYCODE, 幽靈) VALUES
+  (1, 'P001', '打印纸', 'A4', '箱', 'DYZ', 0),
+  (2, 'P002', '墨盒', '黑色', '个', 'MH', 0);
+
+INSERT INTO suppliers (SYSBH, 供商編號, 供商簡稱) VALUES
+  (1, 'S001', '示例文具店'),
+  (2, 'S002', '示例旅行社');
+
+INSERT INTO tbsysuser (USERNO, USERNAM, PWD, TRANT, DEPNO, DEPNAM) VALUES
+  ('SYS01', '管理员', 'admin', '1', '01', '财务部'),
+  ('E001', '张三', '123', '0', '02', '销售部');

@@ -1,0 +1,101 @@
+Imports System.Configuration
+Imports System.Data.OleDb
+
+Namespace Global.MicoLibrary
+
+    ''' <summary>
+    ''' The shared state and data helpers of the forms: the connection, the two shared commands and
+    ''' readers, the signed-in user and the values that pickers and dialogs hand back.
+    ''' </summary>
+    Public Module sysUtils
+        Public pubConn As OleDbConnection
+        Public pubComm1 As OleDbCommand
+        Public pubComm2 As OleDbCommand
+        Public pubRead1 As OleDbDataReader
+        Public pubRead2 As OleDbDataReader
+        Public pubStrTmp1 As String = ""
+        Public pubStrTmp2 As String = ""
+        Public pubStrTmp3 As String = ""
+        ' Rows and values handed back by the pickers, keyed 1..n.
+        Public pubTempHash2 As New Hashtable
+        ' Values shared with the reports (prtp1..3).
+        Public pubShareHash As New Hashtable
+        Public pubEmpNo As String = ""
+        Public pubEmpNam As String = ""
+        Public pubEmpTrant As String = ""
+        Public pubDepNo As String = ""
+        Public pubDepNam As String = ""
+        ' How shown text is converted; empty shows it as stored.
+        Public ShowTyp As String = ""
+
+        ''' <summary>The connection string: the environment variable RALBETRA_CONN, else the program's setting.</summary>
+        Public Function ConnString() As String
+            Dim env = Environment.GetEnvironmentVariable("RALBETRA_CONN")
+            If Not String.IsNullOrEmpty(env) Then Return env
+            Return ConfigurationManager.ConnectionStrings("RALBETRA").ConnectionString
+        End Function
+
+        ''' <summary>Opens pubConn and the two shared commands on it.</summary>
+        Public Sub OpenConn()
+            pubConn = New OleDbConnection(ConnString())
+            pubConn.Open()
+            pubComm1 = New OleDbCommand("", pubConn)
+            pubComm2 = New OleDbCommand("", pubConn)
+        End Sub
+
+        ''' <summary>The value, or the default where it is Nothing or null.</summary>
+        Public Function readValue(ByVal value As Object, Optional ByVal defValue As Object = "") As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return CStr(defValue)
+            Return value.ToString()
+        End Function
+
+        ''' <summary>The text as an SQL string literal (kind 3: single quotes).</summary>
+        Public Function AddYh(ByVal text As String, Optional ByVal kind As Integer = 3) As String
+            Return "'" & readValue(text).Replace("'", "''") & "'"
+        End Function
+
+        ''' <summary>The text as an SQL literal for like: anywhere in the value.</summary>
+        Public Function FormatLike(ByVal text As String, Optional ByVal kind As Integer = 3) As String
+            Return AddYh("%" & readValue(text) & "%", kind)
+        End Function
+
+        Public Function returnStr(ByVal condition As Boolean, ByVal trueStr As String, ByVal falseStr As String) As String
+            Return If(condition, trueStr, falseStr)
+        End Function
+
+        ''' <summary>Runs the statement on the command (or a new one); a query leaves its reader in reader.</summary>
+        Public Function ExecSQL(ByVal sql As String, ByVal isQuery As Boolean, ByRef reader As OleDbDataReader, ByVal closeReader As Boolean, ByVal command As OleDbCommand) As Boolean
+            If closeReader AndAlso reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If command Is Nothing Then command = New OleDbCommand("", pubConn)
+            command.CommandText = sql
+            command.Parameters.Clear()
+            If isQuery Then
+                reader = command.ExecuteReader()
+            Else
+                command.ExecuteNonQuery()
+            End If
+            Return True
+        End Function
+
+        ''' <summary>The first value of "select field from table where", or "" when there is none.</summary>
+        Public Function getFieldValue(ByVal table As String, ByVal field As String, ByVal where As String) As String
+            Dim cmd As New OleDbCommand("select " & field & " from " & table & " " & where, pubConn)
+            Return readValue(cmd.ExecuteScalar(), "")
+        End Function
+
+        ''' <summary>Lists the values of the field into the combo box and the hash (keyed 1..n).</summary>
+        Public Sub getFieldValues(ByVal table As String, ByVal field As String, ByVal where As String, ByVal clear As Boolean, ByVal hash As Hashtable, ByVal combo As ComboBox)
+            If clear Then
+                hash.Clear()
+                combo.Items.Clear()
+            End If
+            Using reader = New OleDbCommand("select " & field & " from " & table & " " & where, pubConn).ExecuteReader()
+                While reader.Read()
+                    hash(hash.Count + 1) = readValue(reader.GetValue(0), ShowTyp)
+                    combo.Items.Add(readValue(reader.GetValue(0), ShowTyp))
+                End While
+            End Using
+        End Sub
+    End Module
+
+End Namespace

@@ -1,0 +1,81 @@
+Imports System.Collections.Concurrent
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' Runs each test's body on one long-lived STA thread, as the program runs on its one UI thread,
+''' and answers the modal windows that a job opens.
+''' </summary>
+Public Module Ui
+    Private ReadOnly work As New BlockingCollection(Of Action)
+    Private uiThread As Thread
+
+    ''' <summary>Runs the body on the UI thread with the test database open, and waits for it.</summary>
+    Public Sub Run(ByVal body As Action)
+        SyncLock work
+            If uiThread Is Nothing Then
+                uiThread = New Thread(Sub()
+                                          For Each a In work.GetConsumingEnumerable()
+                                              a()
+                                          Next
+                                      End Sub) With {.IsBackground = True}
+                uiThread.SetApartmentState(ApartmentState.STA)
+                uiThread.Start()
+            End If
+        End SyncLock
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim done As New ManualResetEventSlim()
+        work.Add(Sub()
+                     Try
+                         If pubConn Is Nothing Then OpenConn()
+                         body()
+                     Catch ex As Exception
+                         failure = ExceptionDispatchInfo.Capture(ex)
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action; each modal window that it opens is handed to answer (the window, and a
+    ''' message box's text) on the UI thread, which closes it. Returns the texts of the message boxes.
+    ''' </summary>
+    Public Function Answering(ByVal action As Action, ByVal answer As Action(Of Form, String)) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim seen As New HashSet(Of Form)
+        For Each f As Form In Application.OpenForms
+            seen.Add(f)
+        Next
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If seen.Contains(f) OrElse Not f.Visible Then Continue For
+                                       seen.Add(f)
+                                       Dim text = MessageText(f)
+                                       If text IsNot Nothing Then texts.Add(text)
+                                       answer(f, text)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>Runs the action and presses OK on every message box; returns their texts.</summary>
+    Public Function Messages(ByVal action As Action, Optional ByVal reply As DialogResult = DialogResult.OK) As List(Of String)
+        Return Answering(action, Sub(f, text) f.DialogResult = reply)
+    End Function
+
+    ' The text of Mono's message box window, or Nothing for another window.
+    Private Function MessageText(ByVal f As Form) As String
+        Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(field Is Nothing, Nothing, CStr(field.GetValue(f)))
+    End Function
+End Module
