@@ -8,7 +8,7 @@ export MONO_IOMAP=all
 
 setup() {
   local missing=()
-  for p in mono-devel xvfb xauth mariadb-server; do
+  for p in mono-devel xvfb xauth mariadb-server fonts-wqy-microhei; do
     dpkg -s "$p" >/dev/null 2>&1 || missing+=("$p")
   done
   if [ ${#missing[@]} -gt 0 ]; then
