@@ -9,4 +9,18 @@ Public Class ufrmMain
         IsMdiContainer = True
         WindowState = FormWindowState.Maximized
     End Sub
+
+    Private Sub ufrmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        ShowForm(Me, "RALBETRA.ufrmsysFace_YS", "")
+    End Sub
+
+    ''' <summary>Creates the form by its full name, with the event code as its Tag, inside the main window.</summary>
+    Public Function ShowForm(ByVal owner As Form, ByVal frmName As String, ByVal eventCode As String) As Form
+        Dim frm = CType(GetType(ufrmMain).Assembly.CreateInstance(frmName), Form)
+        frm.Tag = eventCode
+        frm.MdiParent = Me
+        frm.WindowState = FormWindowState.Maximized
+        frm.Show()
+        Return frm
+    End Function
 End Class

@@ -4,15 +4,7 @@ Public Class StartTests
     <Fact>
     Public Sub SignInWithRightPasswordFillsTheUser()
         Ui.Run(Sub()
-                   Dim frm As New ufrmLogin
-                   Dim result As DialogResult
-                   AddHandler frm.Shown, Sub()
-                                             frm.txtUser.Text = "SYS01"
-                                             frm.txtPwd.Text = "admin"
-                                             frm.btnOK.PerformClick()
-                                         End Sub
-                   result = frm.ShowDialog()
-                   Assert.Equal(DialogResult.OK, result)
+                   SignIn("SYS01", "admin")
                    Assert.Equal("SYS01", pubEmpNo)
                    Assert.Equal("1", pubEmpTrant)
                    Assert.Equal("01", pubDepNo)

@@ -40,11 +40,12 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs the action; each modal window that it opens is handed to answer (the window, and a
-    ''' message box's text) on the UI thread, which closes it. Returns the texts of the message boxes.
+    ''' Runs the action; each window that it opens is handed to answer (the window, and a message
+    ''' box's text) on the UI thread, which closes it. Returns the texts of the message boxes.
     ''' </summary>
     Public Function Answering(ByVal action As Action, ByVal answer As Action(Of Form, String)) As List(Of String)
         Dim texts As New List(Of String)
+        Dim failure As ExceptionDispatchInfo = Nothing
         Dim seen As New HashSet(Of Form)
         For Each f As Form In Application.OpenForms
             seen.Add(f)
@@ -56,7 +57,15 @@ Public Module Ui
                                        seen.Add(f)
                                        Dim text = MessageText(f)
                                        If text IsNot Nothing Then texts.Add(text)
-                                       answer(f, text)
+                                       Dim dialog = f
+                                       f.BeginInvoke(Sub()
+                                                         Try
+                                                             answer(dialog, text)
+                                                         Catch ex As Exception
+                                                             If failure Is Nothing Then failure = ExceptionDispatchInfo.Capture(ex)
+                                                             dialog.Close()
+                                                         End Try
+                                                     End Sub)
                                    Next
                                End Sub
         timer.Start()
@@ -65,12 +74,32 @@ Public Module Ui
         Finally
             timer.Stop()
         End Try
+        If failure IsNot Nothing Then failure.Throw()
         Return texts
     End Function
 
     ''' <summary>Runs the action and presses OK on every message box; returns their texts.</summary>
     Public Function Messages(ByVal action As Action, Optional ByVal reply As DialogResult = DialogResult.OK) As List(Of String)
         Return Answering(action, Sub(f, text) f.DialogResult = reply)
+    End Function
+
+    ''' <summary>Signs in through the program's sign-in window.</summary>
+    Public Sub SignIn(ByVal user As String, ByVal password As String)
+        Dim frm As New RALBETRA.ufrmLogin
+        AddHandler frm.Shown, Sub()
+                                  frm.txtUser.Text = user
+                                  frm.txtPwd.Text = password
+                                  frm.btnOK.PerformClick()
+                              End Sub
+        Assert.Equal(DialogResult.OK, frm.ShowDialog())
+    End Sub
+
+    ''' <summary>Opens the main window as the start does, with the home page inside it.</summary>
+    Public Function OpenHome() As RALBETRA.ufrmsysFace_YS
+        Dim main As New RALBETRA.ufrmMain
+        main.Show()
+        main.Activate()
+        Return CType(main.MdiChildren(0), RALBETRA.ufrmsysFace_YS)
     End Function
 
     ' The text of Mono's message box window, or Nothing for another window.
