@@ -12,7 +12,7 @@ Partial Public Class BudgetExpenseForm
         ' Only active staff linked to the chosen subject (TYPBH 'RY') are listed. The
         ' department filter is added only when a department id other than "" or "0" is set.
         u1.thisSql("員工編號 工号,部門 部门,員工姓名 姓名,籍貫 籍贯,職務 职务,手機 手机,sysbh",
-                   "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & sysUtils.FormatLike(txt1EMPNO.Text.Trim, 3) & ") or (員工編號 like N" & sysUtils.FormatLike(txt1EMPNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") and (TYPBH='RY') ))" & IIf(txt1BMID.Text = "" Or txt1BMID.Text = "0", "", " and (部門=N" & sysUtils.AddYh(txt1BMBH.Text.Trim, 3) & ")"), "order by 員工姓名", "employees")
+                   "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & sysUtils.FormatLike(txt1EMPNO.Text.Trim, 3) & ") or (員工編號 like N" & sysUtils.FormatLike(txt1EMPNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") and (TYPBH='RY') ))" & IIf(txt1BMID.Text = "" Or txt1BMID.Text = "0", "", " and (部門=N" & sysUtils.AddYh(txt1BMBH.Text.Trim, 3) & ")"), "order by 員工姓名") = "employees"
         u1.Tag = Me.Tag
         ' The dialog returns rows through pubTempHash2, so it is cleared first and only this
         ' dialog's picks are read.
@@ -58,7 +58,7 @@ Partial Public Class BudgetExpenseForm
         ' Only products linked to the chosen subject (TYPBH 'WL') are listed. The typed text
         ' is matched against the code, name, type and easy code.
         u1.thisSql("料品編號 品号,料品名稱 品名,產品類型 规格,ZUNIT1 单位,EASYCODE 助记码,SYSBH",
-                   "(isnull(幽靈,0)=0) and ((料品編號 like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ") or (料品名稱 like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ") or (產品類型 like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ") or (EASYCODE like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") and (TYPBH='WL') ))", "order by 料品編號", "products")
+                   "(isnull(幽靈,0)=0) and ((料品編號 like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ") or (料品名稱 like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ") or (產品類型 like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ") or (EASYCODE like N" & sysUtils.FormatLike(txt1WLNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") and (TYPBH='WL') ))", "order by 料品編號") = "products"
         u1.Tag = Me.Tag
         sysUtils.pubTempHash2.Clear()
         u1.ShowDialog()
@@ -152,12 +152,12 @@ Partial Public Class BudgetExpenseForm
         ' and zero amounts. The period check below then shows no message.
         If txt1KMMC.Text = "" Then
             u1.thisSql("empbh 编号,empmc 预算对象,(case when isnull(xz,'')='部门预算' then 'T' else 'F' end) 部门对象,'' 预算期间,BMMC 所属部门,'' 报销验证,'' 使用原则,0 预算金额,0 已过账金额,0 剩余预算,empid SYSBH",
-                       "", " order by bmid,bmbh,empbh", "vTbysdeptandemp")
+                       "", " order by bmid,bmbh,empbh") = "vTbysdeptandemp"
         Else
             ' Remaining budget = DAT02 + DAT11 - DAT12, so 5000 + 1000 - 2500 gives 3500.
             ' Typed text filters the list only while no object name is filled in.
             u1.thisSql("KMBH 编号,KMMC 预算对象,(case when isnull(ISQMTH,0)=1 then 'T' else 'F' end) 部门对象,cast(isnull(dwrate,0) as varchar) 预算期间,TYPNAM 所属部门,EASYCODE 报销验证,QTHSXM 使用原则,cast((isnull(DAT02,0)+isnull(DAT11,0)) as float) 预算金额,cast(isnull(DAT12,0) as float) 已过账金额,cast((isnull(DAT02,0)+isnull(DAT11,0)-isnull(DAT12,0)) as float) 剩余预算,isnull(DAT07N,0) SYSBH",
-                      IIf(BudgetObjectName.Text = "", "((KMBH like " & sysUtils.FormatLike(BudgetObjectCode.Text.Trim, 3) & ") or (KMMC like " & sysUtils.FormatLike(BudgetObjectCode.Text.Trim, 3) & "))", "(1=1)") & " and (SYSBH IN (select isnull(SYSBH,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") ))", "order by KMBH", "tbyssysxm")
+                      IIf(BudgetObjectName.Text = "", "((KMBH like " & sysUtils.FormatLike(BudgetObjectCode.Text.Trim, 3) & ") or (KMMC like " & sysUtils.FormatLike(BudgetObjectCode.Text.Trim, 3) & "))", "(1=1)") & " and (SYSBH IN (select isnull(SYSBH,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") ))", "order by KMBH") = "tbyssysxm"
 
         End If
         u1.Tag = Me.Tag
@@ -211,7 +211,7 @@ Partial Public Class BudgetExpenseForm
         u1.thisFilter = ""
         ' Only suppliers linked to the chosen subject (TYPBH 'GS') are listed.
         u1.thisSql("供商編號 供商编号,供商簡稱 供商简称,sysbh",
-                   "((供商編號 like " & sysUtils.FormatLike(txt1GSBH.Text.Trim, 3) & ") or (供商簡稱 like " & sysUtils.FormatLike(txt1GSBH.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") and (TYPBH='GS') ))", "order by 供商編號", "suppliers")
+                   "((供商編號 like " & sysUtils.FormatLike(txt1GSBH.Text.Trim, 3) & ") or (供商簡稱 like " & sysUtils.FormatLike(txt1GSBH.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=0" & ToIdLiteral(txt1KMID.Text) & ") and (TYPBH='GS') ))", "order by 供商編號") = "suppliers"
 
         u1.Tag = Me.Tag
         sysUtils.pubTempHash2.Clear()

@@ -7,6 +7,8 @@ Public Class ufrmMain
     Public Sub New()
         Text = "RALBETRA - " & pubEmpNam
         IsMdiContainer = True
+        ' The size for a desktop that does not maximize (Xvfb without a window manager).
+        Size = New Size(1100, 820)
         WindowState = FormWindowState.Maximized
     End Sub
 

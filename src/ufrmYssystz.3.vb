@@ -185,7 +185,7 @@ aaa:
         tips.thisFilter = ""
         ' Lists only active employees outside department 'away', matched on name or employee
         ' number.
-        tips.thisSql("員工編號 工号,部門 部门,員工姓名 姓名,籍貫 籍贯,職務 职务,isnull(NJDAYY,0) 借款,sysbh", "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & FormatLike(txtEMPNO.Text.Trim, 3) & ") or (員工編號 like N" & FormatLike(txtEMPNO.Text.Trim, 3) & "))", "order by 員工姓名", "employees")
+        tips.thisSql("員工編號 工号,部門 部门,員工姓名 姓名,籍貫 籍贯,職務 职务,isnull(NJDAYY,0) 借款,sysbh", "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & FormatLike(txtEMPNO.Text.Trim, 3) & ") or (員工編號 like N" & FormatLike(txtEMPNO.Text.Trim, 3) & "))", "order by 員工姓名") = "employees"
         tips.Tag = Me.Tag
         pubTempHash2.Clear()
         tips.ShowDialog()
@@ -293,7 +293,7 @@ aaa:
         tips.thisFilter = ""
         ' Staff must also be linked to the chosen account through tbyssysxm rows of type RY. The
         ' department filter is added only when a department ID other than "0" is set.
-        tips.thisSql("員工編號 工号,部門 部门,員工姓名 姓名,籍貫 籍贯,職務 职务,手機 手机,sysbh", "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & FormatLike(txt1EMPNO.Text.Trim, 3) & ") or (員工編號 like N" & FormatLike(txt1EMPNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=" & Val(txt1KMID.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ") and (TYPBH='RY') ))" & IIf(StrComp(txt1BMID.Text, "") = 0 Or StrComp(txt1BMID.Text, "0") = 0, "", " and (部門=N" & AddYh(txt1BMBH.Text.Trim, 3) & ")"), "order by 員工姓名", "employees")
+        tips.thisSql("員工編號 工号,部門 部门,員工姓名 姓名,籍貫 籍贯,職務 职务,手機 手机,sysbh", "(部門<>N'away') and (zzzt=N'在职') and ((員工姓名 like N" & FormatLike(txt1EMPNO.Text.Trim, 3) & ") or (員工編號 like N" & FormatLike(txt1EMPNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=" & Val(txt1KMID.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ") and (TYPBH='RY') ))" & IIf(StrComp(txt1BMID.Text, "") = 0 Or StrComp(txt1BMID.Text, "0") = 0, "", " and (部門=N" & AddYh(txt1BMBH.Text.Trim, 3) & ")"), "order by 員工姓名") = "employees"
         tips.Tag = Me.Tag
         pubTempHash2.Clear()
         tips.ShowDialog()
@@ -326,7 +326,7 @@ aaa:
         tips.thisFilter = ""
         ' Items flagged in 幽靈 are excluded, and items must be linked to the account through
         ' tbyssysxm rows of type WL.
-        tips.thisSql("料品編號 品号,料品名稱 品名,產品類型 规格,ZUNIT1 单位,EASYCODE 助记码,SYSBH", "(isnull(幽靈,0)=0) and ((料品編號 like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ") or (料品名稱 like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ") or (產品類型 like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ") or (EASYCODE like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=" & Val(txt1KMID.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ") and (TYPBH='WL') ))", "order by 料品編號", "products")
+        tips.thisSql("料品編號 品号,料品名稱 品名,產品類型 规格,ZUNIT1 单位,EASYCODE 助记码,SYSBH", "(isnull(幽靈,0)=0) and ((料品編號 like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ") or (料品名稱 like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ") or (產品類型 like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ") or (EASYCODE like N" & FormatLike(txt1WLNO.Text.Trim, 3) & ")) and (SYSBH IN (select isnull(DAT07N,0) from tbyssysxm where (isnull(EXP3,0)=" & Val(txt1KMID.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ") and (TYPBH='WL') ))", "order by 料品編號") = "products"
         tips.Tag = Me.Tag
         pubTempHash2.Clear()
         tips.ShowDialog()

@@ -83,6 +83,11 @@ Public Module Ui
         Return Answering(action, Sub(f, text) f.DialogResult = reply)
     End Function
 
+    ''' <summary>Raises a control's event as a user's click, double-click or key does, through its On... method.</summary>
+    Public Sub Raise(ByVal control As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
     ''' <summary>Signs in through the program's sign-in window.</summary>
     Public Sub SignIn(ByVal user As String, ByVal password As String)
         Dim frm As New RALBETRA.ufrmLogin

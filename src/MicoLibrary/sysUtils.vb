@@ -96,6 +96,62 @@ Namespace Global.MicoLibrary
                 End While
             End Using
         End Sub
+
+        ''' <summary>Closes the shared readers and gives the form its cursor back.</summary>
+        Public Sub closeAll(ByVal frm As Form)
+            If pubRead1 IsNot Nothing AndAlso Not pubRead1.IsClosed Then pubRead1.Close()
+            If pubRead2 IsNot Nothing AndAlso Not pubRead2.IsClosed Then pubRead2.Close()
+            frm.Cursor = Cursors.Default
+        End Sub
+
+        ''' <summary>Shows the wait cursor on the form until closeAll.</summary>
+        Public Sub showCursor(ByVal frm As Form)
+            frm.Cursor = Cursors.WaitCursor
+        End Sub
+
+        ''' <summary>Picks a date into the text box as yyyy-MM-dd.</summary>
+        Public Sub showDat(ByVal txt As TextBox)
+            Dim frm As New Form With {.Text = readValue("选择日期", ShowTyp), .FormBorderStyle = FormBorderStyle.FixedToolWindow, .StartPosition = FormStartPosition.CenterParent, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
+            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
+            Dim dat As Date
+            If Date.TryParse(txt.Text, dat) Then cal.SetDate(dat)
+            AddHandler cal.DateSelected, Sub(sender, e)
+                                             txt.Text = e.Start.ToString("yyyy-MM-dd")
+                                             frm.Close()
+                                         End Sub
+            frm.Controls.Add(cal)
+            frm.ShowDialog()
+        End Sub
+
+        ''' <summary>Adds the nodes "[code]name" of the view's rows whose PREID is preId, their SYSID in Tag.</summary>
+        Public Sub ReadNode(ByVal nodes As TreeNodeCollection, ByVal preId As Long, ByVal view As String, ByVal where As String)
+            Dim cmd As New OleDbCommand("select SYSID,STRBH,STRNAM from " & view & " where PREID=?" & IIf(where = "", "", " and " & where) & " order by STRBH", pubConn)
+            cmd.Parameters.Add(New OleDbParameter With {.Value = preId})
+            Using rd = cmd.ExecuteReader()
+                While rd.Read()
+                    nodes.Add(New TreeNode("[" & readValue(rd.GetValue(1)) & "]" & readValue(rd.GetValue(2), ShowTyp)) With {.Tag = readValue(rd.GetValue(0))})
+                End While
+            End Using
+        End Sub
+
+        ''' <summary>Adds the children of every node, down the whole tree.</summary>
+        Public Sub ReadChild(ByVal nodes As TreeNodeCollection, ByVal level As Integer, ByVal view As String)
+            For Each node As TreeNode In nodes
+                ReadNode(node.Nodes, CLng(node.Tag), view, "")
+                ReadChild(node.Nodes, level + 1, view)
+            Next
+        End Sub
+
+        ''' <summary>Numbers the grid's rows in their headers.</summary>
+        Public Sub RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs)
+            Dim grid = CType(sender, DataGridView)
+            TextRenderer.DrawText(e.Graphics, (e.RowIndex + 1).ToString(), grid.RowHeadersDefaultCellStyle.Font, New Rectangle(e.RowBounds.Left, e.RowBounds.Top, grid.RowHeadersWidth, e.RowBounds.Height), grid.RowHeadersDefaultCellStyle.ForeColor, TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
+        End Sub
+
+        ''' <summary>A value the grid cannot show or take stays out, without an error window.</summary>
+        Public Sub grdDataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
+            e.ThrowException = False
+        End Sub
     End Module
 
 End Namespace
