@@ -8,7 +8,7 @@ export MONO_IOMAP=all
 
 setup() {
   local missing=()
-  for p in mono-devel xvfb xauth mariadb-server fonts-wqy-microhei; do
+  for p in mono-devel xvfb xauth mariadb-server fonts-wqy-microhei openbox; do
     dpkg -s "$p" >/dev/null 2>&1 || missing+=("$p")
   done
   if [ ${#missing[@]} -gt 0 ]; then
@@ -42,7 +42,8 @@ case "${1:-}" in
     load_db ralbetra_test
     export RALBETRA_CONN="Server=localhost;Database=ralbetra_test;User ID=ralbetra;Password=ralbetra;Character Set=utf8mb4"
     runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
-    xvfb-run -a mono "$runner" tests/bin/Debug/net48/RALBETRA.Tests.dll -noshadow -parallel none
+    # A window manager, as on a desktop, so that the active window is known (Form.ActiveForm).
+    xvfb-run -a sh -c 'openbox & sleep 1; mono "$0" tests/bin/Debug/net48/RALBETRA.Tests.dll -noshadow -parallel none' "$runner"
     ;;
   start)
     setup
@@ -53,7 +54,7 @@ case "${1:-}" in
     if [ -n "${DISPLAY:-}" ]; then
       mono src/bin/Debug/net48/RALBETRA.exe
     else
-      xvfb-run -a mono src/bin/Debug/net48/RALBETRA.exe
+      xvfb-run -a sh -c 'openbox & sleep 1; mono src/bin/Debug/net48/RALBETRA.exe'
     fi
     ;;
   *)

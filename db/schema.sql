@@ -427,6 +427,21 @@ CREATE TABLE tbsysmenusub (
   PRIMARY KEY (EVENT)
 );
 
+-- The column definitions of the forms' grids (initGridColumns): by the form's BH and the grid's
+-- table, in the order PX; COLTYP CHK is a check box, CMB a combo box, else text.
+CREATE TABLE tbsysgrid (
+  BH VARCHAR(10) NOT NULL,
+  TABNAM VARCHAR(50) NOT NULL,
+  COLNAM VARCHAR(30) NOT NULL,
+  CAPTION VARCHAR(30),
+  COLTYP VARCHAR(10),
+  WIDTH INT DEFAULT 80,
+  ISEDIT TINYINT(1) DEFAULT 0,
+  ISSHOW TINYINT(1) DEFAULT 1,
+  PX INT DEFAULT 0,
+  PRIMARY KEY (BH, TABNAM, COLNAM)
+);
+
 -- The users of the sign-in; TRANT "1" is an administrator.
 CREATE TABLE tbsysuser (
   USERNO VARCHAR(20) NOT NULL,

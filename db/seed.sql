@@ -51,3 +51,25 @@ INSERT INTO suppliers (SYSBH, 供商編號, 供商簡稱) VALUES
 INSERT INTO tbsysuser (USERNO, USERNAM, PWD, TRANT, DEPNO, DEPNAM) VALUES
   ('SYS01', '管理员', 'admin', '1', '01', '财务部'),
   ('E001', '张三', '123', '0', '02', '销售部');
+
+INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, MASTTAB, MASTKEYSTR, MASTDAT, DETTAB1, DGRDDET1, MGRDTAB, ZD1, ZD2, ZD3, ZD4, ZD5, ORDERPX, AUTOBH, HJ1_KSZT, HJ1_JSZT, T19, T20) VALUES
+  (250020, 'BudgetSubjectForm', '250020', 'tbyssyskm', 'KMBH', 'CRTDAT', 'tbyssysxm', 'tbyssysxm', 'tbyssyskm', 'KMBH', 'KMMC', 'MEMO', 'EASYCODE', 'TYPNAM', 'order by KMBH', '1', '未审核', '已审核', '1', ''),
+  (250030, 'BudgetSubjectForm', '250030', 'tbyssyskm', 'KMBH', 'CRTDAT', 'tbyssysxm', 'tbyssysxm', 'tbyssyskm', 'KMBH', 'KMMC', 'MEMO', 'EASYCODE', 'TYPNAM', 'order by KMBH', '0', '未审核', '已审核', '1', '');
+
+INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
+  SELECT b.BH, 'tbyssysxm', c.COLNAM, c.CAPTION, c.COLTYP, c.WIDTH, c.ISEDIT, c.PX
+  FROM (SELECT '250020' BH UNION ALL SELECT '250030') b CROSS JOIN (
+    SELECT 'KMBH' COLNAM, '对象编号' CAPTION, '' COLTYP, 80 WIDTH, 0 ISEDIT, 1 PX UNION ALL
+    SELECT 'KMMC', '预算对象', '', 100, 0, 2 UNION ALL
+    SELECT 'TYPNAM', '所属部门', '', 90, 0, 3 UNION ALL
+    SELECT 'ISQMTH', '部门对象', 'CHK', 60, 0, 4 UNION ALL
+    SELECT 'DWRATE', '预算期间', '', 70, 0, 5 UNION ALL
+    SELECT 'DAT02', '预算金额', '', 90, 1, 6 UNION ALL
+    SELECT 'DAT11', '调整金额', '', 90, 0, 7 UNION ALL
+    SELECT 'DAT12', '已过账金额', '', 90, 0, 8 UNION ALL
+    SELECT 'QTHSXM', '使用原则', 'CMB', 90, 1, 9 UNION ALL
+    SELECT 'EASYCODE', '控制方式', 'CMB', 100, 1, 10 UNION ALL
+    SELECT 'SHJG', '启用', 'CHK', 50, 1, 11 UNION ALL
+    SELECT 'SHZT', '状态', '', 60, 0, 12 UNION ALL
+    SELECT 'SHNAM', '审核人', '', 70, 0, 13 UNION ALL
+    SELECT 'SHDAT', '审核时间', '', 120, 0, 14) c;

@@ -111,15 +111,15 @@ Partial Public Class BudgetSubjectForm
         sysUtils.closeAll(Me)
     End Sub
 
-    Private Sub txtBH_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtKMBH.KeyDown, _
-                txtKMMC.KeyDown, _
+    Private Sub txtBH_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SubjectCodeText.KeyDown, _
+                SubjectNameBox.KeyDown, _
                 txtEASYCODE.KeyDown, EffectCombo.KeyDown, UnitCombo.KeyDown, _
                 CategoryNameCombo.KeyDown, cmbTYPNAM.KeyDown, XjllCheckBox.KeyDown, _
                 chkISCKWL.KeyDown, WlwlCheckBox.KeyDown, GyswlCheckBox.KeyDown, RywlCheckBox.KeyDown, _
                 BmwlCheckBox.KeyDown, KhwlCheckBox.KeyDown, OtherItemCombo.KeyDown, _
                 WlhsCheckBox.KeyDown, DjxjCheckBox.KeyDown, _
                 RjzCheckBox.KeyDown, YhkmCheckBox.KeyDown, XjkmCheckBox.KeyDown, _
-                chkISSJHS.KeyDown, txtMEMO.KeyDown, QualityMethodCheck.KeyDown
+                SjhsCheckBox.KeyDown, txtMEMO.KeyDown, QualityMethodCheck.KeyDown
         If e.KeyValue = Keys.Enter Then
             Me.SelectNextControl(sender, True, True, True, False)
             Return

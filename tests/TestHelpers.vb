@@ -104,7 +104,20 @@ Public Module Ui
         Dim main As New RALBETRA.ufrmMain
         main.Show()
         main.Activate()
+        For i = 1 To 20
+            Application.DoEvents()
+            If Form.ActiveForm Is main Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
         Return CType(main.MdiChildren(0), RALBETRA.ufrmsysFace_YS)
+    End Function
+
+    ''' <summary>Presses the home page's button and returns the form that opens in the main window.</summary>
+    Public Function OpenFromHome(Of T As Form)(ByVal home As RALBETRA.ufrmsysFace_YS, ByVal button As Button) As T
+        button.PerformClick()
+        Dim frm = CType(home.MdiParent.MdiChildren.Last(), T)
+        Application.DoEvents()
+        Return frm
     End Function
 
     ' The text of Mono's message box window, or Nothing for another window.

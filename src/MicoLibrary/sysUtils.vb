@@ -148,6 +148,52 @@ Namespace Global.MicoLibrary
             TextRenderer.DrawText(e.Graphics, (e.RowIndex + 1).ToString(), grid.RowHeadersDefaultCellStyle.Font, New Rectangle(e.RowBounds.Left, e.RowBounds.Top, grid.RowHeadersWidth, e.RowBounds.Height), grid.RowHeadersDefaultCellStyle.ForeColor, TextFormatFlags.Right Or TextFormatFlags.VerticalCenter)
         End Sub
 
+        ''' <summary>
+        ''' The grid's columns from the column definitions (tbsysgrid) of the form's BH and the grid's
+        ''' table, in their order: text, check-box (CHK) or combo-box (CMB) columns bound by name.
+        ''' </summary>
+        Public Sub initGridColumns(ByVal bh As String, ByVal tabNam As String, ByVal grid As DataGridView, ByVal empNo As String, ByVal readOnlyGrid As Boolean, ByVal where As String, ByVal allowAdd As Boolean, ByVal allowDelete As Boolean, ByVal clearColumns As Boolean)
+            If clearColumns Then grid.Columns.Clear()
+            grid.AutoGenerateColumns = False
+            grid.ReadOnly = readOnlyGrid
+            grid.AllowUserToAddRows = allowAdd
+            grid.AllowUserToDeleteRows = allowDelete
+            Dim cmd As New OleDbCommand("select COLNAM,CAPTION,COLTYP,WIDTH,ISEDIT from tbsysgrid where BH=? and TABNAM=?" & IIf(where = "", "", " and " & where) & " order by PX", pubConn)
+            cmd.Parameters.Add(New OleDbParameter With {.Value = bh})
+            cmd.Parameters.Add(New OleDbParameter With {.Value = tabNam})
+            Using rd = cmd.ExecuteReader()
+                While rd.Read()
+                    Dim col As DataGridViewColumn
+                    Select Case readValue(rd.GetValue(2)).ToUpper
+                        Case "CHK" : col = New DataGridViewCheckBoxColumn
+                        Case "CMB" : col = New DataGridViewComboBoxColumn With {.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing}
+                        Case Else : col = New DataGridViewTextBoxColumn
+                    End Select
+                    col.Name = readValue(rd.GetValue(0))
+                    col.DataPropertyName = col.Name
+                    col.HeaderText = readValue(rd.GetValue(1), ShowTyp)
+                    col.Width = CInt(Val(readValue(rd.GetValue(3), "80")))
+                    col.ReadOnly = readValue(rd.GetValue(4)) <> "True"
+                    grid.Columns.Add(col)
+                End While
+            End Using
+        End Sub
+
+        ''' <summary>Amounts show with two decimals.</summary>
+        Public Sub CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            If TypeOf e.Value Is Decimal OrElse TypeOf e.Value Is Double Then
+                e.Value = CDec(e.Value).ToString("0.00")
+                e.FormattingApplied = True
+            End If
+        End Sub
+
+        ''' <summary>A right click makes the cell under the mouse current, for the context menu.</summary>
+        Public Sub GridMouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+            Dim grid = CType(sender, DataGridView)
+            Dim hit = grid.HitTest(e.X, e.Y)
+            If e.Button = MouseButtons.Right AndAlso hit.RowIndex >= 0 AndAlso hit.ColumnIndex >= 0 Then grid.CurrentCell = grid.Rows(hit.RowIndex).Cells(hit.ColumnIndex)
+        End Sub
+
         ''' <summary>A value the grid cannot show or take stays out, without an error window.</summary>
         Public Sub grdDataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
