@@ -219,7 +219,7 @@ Partial Public Class BudgetSubjectForm
             ' The row leaves only the grid; the change takes effect after Save.
             MsgBox(sysUtils.readValue("请点击要删除的表格行(删除以后需要[存储]按钮才生效)", sysUtils.ShowTyp))
         Else
-            dgvMain.Rows.RemoveAt(dgvMain.CurrentRow.Index)
+            CType(dgvMain.CurrentRow.DataBoundItem, DataRowView).Delete()
         End If
 
 
