@@ -73,3 +73,6 @@ INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
     SELECT 'SHZT', '状态', '', 60, 0, 12 UNION ALL
     SELECT 'SHNAM', '审核人', '', 70, 0, 13 UNION ALL
     SELECT 'SHDAT', '审核时间', '', 120, 0, 14) c;
+
+INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, MASTTAB, MASTKEYSTR, MASTDAT, ZD1, ZD2, ZD3, ZD4, ORDERPX, AUTOBH, HJ1_KSZT, HJ2_KSZT, HJ3_KSZT, HJ1_JSZT, HJ2_JSZT, HJ3_JSZT) VALUES
+  (170130, 'BusinessTripForm', '170130', 'tbrsqjd', 'DJNO', 'DAT', 'DJNO', 'NAM', 'BM', 'NR', 'order by DJNO', '1', '未审核', '未确认', '未批准', '已审核', '已确认', '已批准');

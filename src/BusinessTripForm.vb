@@ -238,7 +238,7 @@ Public Class BusinessTripForm
         ' CChar of vbCrLf keeps only its first character, the carriage return that Enter sends.
         If e.KeyChar = CChar(vbCrLf) Then
             txtNAM.Text = getFieldValue("employees", "員工姓名", " where (員工編號=N" & AddYh(txtGH.Text.Trim, 3) & ")")
-            txtZW.Text = getFieldValue("employees", "ZHIWU", " where (員工編號=N" & AddYh(txtGH.Text.Trim, 3) & ")")
+            txtZW.Text = getFieldValue("employees", "職務", " where (員工編號=N" & AddYh(txtGH.Text.Trim, 3) & ")")
             txtBM.Text = getFieldValue("employees", "DEPT", " where (員工編號=N" & AddYh(txtGH.Text.Trim, 3) & ")")
             txtBMH.Text = "0"
             txtBMH.Text = IIf(txtBMH.Text.Trim = "", "0", txtBMH.Text.Trim)

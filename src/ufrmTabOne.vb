@@ -109,6 +109,11 @@ Public Class ufrmTabOne
         finding = True
         Try
             If Not oInitData() Then Return False
+            ' A review stage's button shows where the form has the stage, captioned by its done status.
+            For Each stage In {Tuple.Create(btnHJ1, edtForm.HJ1_Stat, "HJ1_JSZT"), Tuple.Create(btnHJ2, edtForm.HJ2_Stat, "HJ2_JSZT"), Tuple.Create(btnHJ3, edtForm.HJ3_Stat, "HJ3_JSZT")}
+                stage.Item1.Visible = stage.Item2 IsNot Nothing
+                If readValue(myhashTab(stage.Item3)) <> "" Then stage.Item1.Text = readValue(myhashTab(stage.Item3)).TrimStart("已"c)
+            Next
             For Each cmd In {edtForm.MainAdpt.SelectCommand, edtForm.MainAdpt.InsertCommand, edtForm.MainAdpt.UpdateCommand, edtForm.MainAdpt.DeleteCommand}
                 If cmd IsNot Nothing Then cmd.Connection = pubConn
             Next

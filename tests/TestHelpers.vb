@@ -115,7 +115,7 @@ Public Module Ui
     ''' <summary>Presses the home page's button and returns the form that opens in the main window.</summary>
     Public Function OpenFromHome(Of T As Form)(ByVal home As RALBETRA.ufrmsysFace_YS, ByVal button As Button) As T
         button.PerformClick()
-        Dim frm = CType(home.MdiParent.MdiChildren.Last(), T)
+        Dim frm = home.MdiParent.MdiChildren.OfType(Of T).Last()
         Application.DoEvents()
         Return frm
     End Function

@@ -1,0 +1,106 @@
+Imports RALBETRA
+
+''' <summary>
+''' The business trip request form, opened by ShowForm with its event as its home button would; the
+''' button itself stays hidden in this edition (the home page offers the function in another one).
+''' </summary>
+Public Class TripTests
+    Private Function OpenTrips() As BusinessTripForm
+        SignIn("SYS01", "admin")
+        Dim main = CType(OpenHome().MdiParent, ufrmMain)
+        Dim frm = CType(main.ShowForm(main, "RALBETRA.BusinessTripForm", "170130"), BusinessTripForm)
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ' Picks the date on the calendar that showDat opens from the button.
+    Private Sub PickDate(ByVal button As Button, ByVal day As Date)
+        Answering(Sub() button.PerformClick(), Sub(f, text)
+                                                   Dim cal = f.Controls.OfType(Of MonthCalendar).First()
+                                                   Raise(cal, "OnDateSelected", New DateRangeEventArgs(day, day))
+                                               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ARequestIsAddedForTheSignedInUserWithDaysAndAmountInWords()
+        Ui.Run(Sub()
+                   Dim frm = OpenTrips()
+                   frm.btnAdd.PerformClick()
+                   Assert.Matches("^NO" & Format(Today, "yyyyMM") & "\d{4}$", frm.txtBH.Text)
+                   Assert.Equal("SYS01|管理员|财务部|" & Format(Today, "yyyy-MM-dd"), String.Join("|", frm.txtGH.Text, frm.txtNAM.Text, frm.txtBM.Text, frm.txtKSRQ.Text))
+                   PickDate(frm.Button3, #2026-12-01#)
+                   PickDate(frm.Button7, #2026-12-03#)
+                   Assert.Equal("3", frm.txtNJTS.Text)
+                   frm.txtISJ.Text = "1234.56"
+                   Assert.Equal("壹仟贰佰叁拾肆元伍角陆分", frm.txtQT.Text)
+                   frm.txtNR.Text = "客户拜访"
+                   frm.btnSave.PerformClick()
+                   Assert.Equal("SYS01|2026-12-01|2026-12-03|3|1234.56|壹仟贰佰叁拾肆元伍角陆分", getFieldValue("tbrsqjd", "concat_ws('|',GH,JG,GG,convert(int,DG),round(ISJ,2),QT)", "where DJNO='" & frm.txtBH.Text & "'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheApplicantComesFromThePickerOrHisNumberAndTheDepartmentFromTheTree()
+        Ui.Run(Sub()
+                   Dim frm = OpenTrips()
+                   frm.btnAdd.PerformClick()
+                   Answering(Sub() Raise(frm.txtGH, "OnDoubleClick", EventArgs.Empty), Sub(f, text)
+                                                                                          Dim tip = CType(f, ufrmShowtip)
+                                                                                          tip.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("員工編號").Value = "E001").Selected = True
+                                                                                          tip.btnOK.PerformClick()
+                                                                                      End Sub)
+                   Assert.Equal("E001|张三|销售员|销售部|2", String.Join("|", frm.txtGH.Text, frm.txtNAM.Text, frm.txtZW.Text, frm.txtBM.Text, frm.txtBMH.Text))
+                   frm.txtGH.Text = "E002"
+                   Messages(Sub() Raise(frm.txtGH, "OnKeyPress", New KeyPressEventArgs(ChrW(13))))
+                   Assert.Equal("李四|文员|行政部", String.Join("|", frm.txtNAM.Text, frm.txtZW.Text, frm.txtBM.Text))
+                   Answering(Sub() Raise(frm.txtBM, "OnDoubleClick", EventArgs.Empty), Sub(f, text)
+                                                                                          Dim tree = CType(f, ufrmTreedlg)
+                                                                                          tree.tvData.SelectedNode = tree.tvData.Nodes(2)
+                                                                                          tree.btnOK.PerformClick()
+                                                                                      End Sub)
+                   Assert.Equal("行政部|3", frm.txtBM.Text & "|" & frm.txtBMH.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ARequestNeedsAnEndDateAndAnApplicantAndATakenNumberIsRenewed()
+        Ui.Run(Sub()
+                   Dim frm = OpenTrips()
+                   frm.btnAdd.PerformClick()
+                   Assert.Equal({"出差日期截止日期必填！"}, Messages(Sub() frm.btnSave.PerformClick()))
+                   frm.txtJSRQ.Text = "2026-12-05"
+                   frm.txtNAM.Text = ""
+                   Assert.Equal({"申请人名称必填！"}, Messages(Sub() frm.btnSave.PerformClick()))
+                   frm.txtNAM.Text = "管理员"
+                   Dim taken = frm.txtBH.Text
+                   ExecSQL("insert into tbrsqjd (SYSBH,DJNO) values (9999," & AddYh(taken, 3) & ")", False, Nothing, True, pubComm2)
+                   frm.btnSave.PerformClick()
+                   Assert.NotEqual(taken, frm.txtBH.Text)
+                   Assert.Equal("管理员", getFieldValue("tbrsqjd", "NAM", "where DJNO=" & AddYh(frm.txtBH.Text, 3)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ARequestIsFoundReviewedAndDeleted()
+        Ui.Run(Sub()
+                   Dim frm = OpenTrips()
+                   frm.btnAdd.PerformClick()
+                   frm.txtJSRQ.Text = "2026-12-09"
+                   frm.txtNR.Text = "展会"
+                   frm.btnSave.PerformClick()
+                   Dim number = frm.txtBH.Text
+                   frm.tcMain.SelectedTab = frm.tabPage1
+                   frm.TextBox1.Text = "展会"
+                   frm.btnFind.PerformClick()
+                   Assert.Equal({number}, frm.dgvView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("DJNO").Value)).ToArray())
+                   Raise(frm.dgvView, "OnDoubleClick", EventArgs.Empty)
+                   Assert.Equal({"审核", "确认", "批准"}, {frm.btnHJ1.Text, frm.btnHJ2.Text, frm.btnHJ3.Text})
+                   frm.btnHJ1.PerformClick()
+                   frm.btnHJ3.PerformClick()
+                   Assert.True(frm.picSH.Visible)
+                   Assert.Equal("管理员||管理员", getFieldValue("tbrsqjd", "concat_ws('|',SHNAM,QRNAM,LDNAM)", "where DJNO=" & AddYh(number, 3)))
+                   Messages(Sub() frm.btnDel.PerformClick(), DialogResult.Yes)
+                   Assert.Equal("0", getFieldValue("tbrsqjd", "count(*)", "where DJNO=" & AddYh(number, 3)))
+               End Sub)
+    End Sub
+End Class
