@@ -23,7 +23,7 @@ CREATE TABLE tbyssyskm (
   ISDJXJ TINYINT(1),
   DWZ VARCHAR(20),
   DWZDW VARCHAR(20),
-  DWRATE DECIMAL(18,4),
+  DWRATE DECIMAL(18,0),
   ISKHWL TINYINT(1),
   ISGYSWL TINYINT(1),
   ISBMWL TINYINT(1),
@@ -94,6 +94,8 @@ CREATE TABLE tbyssyskm (
   DAT36 DECIMAL(19,4),
   DAT06N DECIMAL(19,4),
   DAT07N DECIMAL(19,4),
+  -- Approved for the vouchers' subject lookups; a new subject is.
+  SHJG TINYINT(1) DEFAULT 1,
   PRIMARY KEY (SYSBH)
 );
 
@@ -118,7 +120,7 @@ CREATE TABLE tbyssysxm (
   ISDJXJ TINYINT(1),
   DWZ VARCHAR(20),
   DWZDW VARCHAR(20),
-  DWRATE DECIMAL(18,4),
+  DWRATE DECIMAL(18,0),
   ISKHWL TINYINT(1),
   ISGYSWL TINYINT(1),
   ISBMWL TINYINT(1),
@@ -333,7 +335,7 @@ CREATE TABLE tbrsqjd (
 CREATE TABLE tbcwparam (
   NAMSTR VARCHAR(30) NOT NULL,
   VALSTR VARCHAR(50),
-  VALNUM DECIMAL(19,4),
+  VALNUM INT,
   MEMO VARCHAR(50),
   PRIMARY KEY (NAMSTR)
 );
@@ -478,6 +480,32 @@ CREATE VIEW vtbyssysxmye AS
          IFNULL(d.DFE, 0) - IFNULL(d.JFE, 0) DGZ
     FROM tbyssyspzd d JOIN tbyssyspz p ON p.SYSBH = d.BH
    WHERE IFNULL(p.GZNAM, '') = '';
+
+-- The voucher lines with their voucher: the detail list of the voucher forms (SEARCHTABNAM).
+CREATE VIEW vtbyssyspzmx AS
+  SELECT d.*, p.PZBH, p.PZRQ, p.PZZ, p.YER, p.YUE, p.YERS, p.YUES
+    FROM tbyssyspzd d JOIN tbyssyspz p ON p.SYSBH = d.BH;
+
+DELIMITER //
+-- Posting (过账: GZNAM filled) makes a voucher's lines count against their budget objects, matched
+-- by subject (KMID = EXP3), object (KHID = DAT07N) and the department flag (E4 = ISQMTH): a
+-- reimbursement's DFE into the posted DAT12, an adjustment's JFE less DFE into the adjustment
+-- DAT11. Undoing the posting takes them back.
+CREATE TRIGGER tbyssyspz_post AFTER UPDATE ON tbyssyspz FOR EACH ROW
+BEGIN
+  DECLARE sign INT DEFAULT 0;
+  IF IFNULL(OLD.GZNAM, '') = '' AND IFNULL(NEW.GZNAM, '') <> '' THEN SET sign = 1; END IF;
+  IF IFNULL(OLD.GZNAM, '') <> '' AND IFNULL(NEW.GZNAM, '') = '' THEN SET sign = -1; END IF;
+  IF sign <> 0 THEN
+    UPDATE tbyssysxm x JOIN (
+      SELECT KMID, KHID, E4, SUM(IFNULL(DFE, 0)) DFE, SUM(IFNULL(JFE, 0) - IFNULL(DFE, 0)) TZ
+        FROM tbyssyspzd WHERE BH = NEW.SYSBH GROUP BY KMID, KHID, E4) d
+      ON x.EXP3 = d.KMID AND x.DAT07N = d.KHID AND IFNULL(x.ISQMTH, 0) = IF(d.E4 = 'T', 1, 0)
+    SET x.DAT12 = IFNULL(x.DAT12, 0) + IF(NEW.PZZ = 'S', 0, sign * d.DFE),
+        x.DAT11 = IFNULL(x.DAT11, 0) + IF(NEW.PZZ = 'S', sign * d.TZ, 0);
+  END IF;
+END //
+DELIMITER ;
 
 CREATE DATABASE IF NOT EXISTS dbo CHARACTER SET utf8mb4;
 

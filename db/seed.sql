@@ -76,3 +76,36 @@ INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
 
 INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, MASTTAB, MASTKEYSTR, MASTDAT, ZD1, ZD2, ZD3, ZD4, ORDERPX, AUTOBH, HJ1_KSZT, HJ2_KSZT, HJ3_KSZT, HJ1_JSZT, HJ2_JSZT, HJ3_JSZT) VALUES
   (170130, 'BusinessTripForm', '170130', 'tbrsqjd', 'DJNO', 'DAT', 'DJNO', 'NAM', 'BM', 'NR', 'order by DJNO', '1', '未审核', '未确认', '未批准', '已审核', '已确认', '已批准');
+
+INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, MASTTAB, MASTKEYSTR, MASTDAT, DETTAB1, DGRDDET1, SEARCHTABNAM, ZD1, ZD2, ZD3, ZD4, ORDERPX, AUTOBH, HJ1_KSZT, HJ2_KSZT, HJ3_KSZT, HJ1_JSZT, HJ2_JSZT, HJ3_JSZT)
+  SELECT e.EVENT, e.FRMNAM, e.EVENT, 'tbyssyspz', 'PZBH', 'PZRQ', 'tbyssyspzd', 'tbyssyspzd', 'vtbyssyspzmx', 'PZBH', 'EMPNAM', 'MEMO', 'CKXX', 'order by PZRQ,PZBH', '1', '未审核', '未复核', '未过账', '已审核', '已复核', '已过账'
+  FROM (SELECT 250021 EVENT, 'BudgetExpenseForm' FRMNAM UNION ALL SELECT 250022, 'ufrmYssystz') e;
+
+INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
+  SELECT b.BH, t.TABNAM, c.COLNAM, c.CAPTION, c.COLTYP, c.WIDTH, c.ISEDIT, c.PX + t.PX0
+  FROM (SELECT '250021' BH UNION ALL SELECT '250022') b
+  CROSS JOIN (SELECT 'tbyssyspzd' TABNAM, 10 PX0 UNION ALL SELECT 'vtbyssyspzmx', 10) t
+  CROSS JOIN (
+    SELECT 'XC' COLNAM, '行' CAPTION, '' COLTYP, 40 WIDTH, 0 ISEDIT, 1 PX UNION ALL
+    SELECT 'ZY', '摘要', '', 120, 0, 2 UNION ALL
+    SELECT 'KMBH', '科目代号', '', 70, 0, 3 UNION ALL
+    SELECT 'KMQC', '科目', '', 120, 0, 4 UNION ALL
+    SELECT 'KHBH', '对象编号', '', 70, 0, 5 UNION ALL
+    SELECT 'KHJC', '预算对象', '', 90, 0, 6 UNION ALL
+    SELECT 'JFE', '借方金额', '', 80, 0, 7 UNION ALL
+    SELECT 'DFE', '贷方金额', '', 80, 0, 8 UNION ALL
+    SELECT 'SL', '数量', '', 60, 1, 9 UNION ALL
+    SELECT 'DJ', '单价', '', 60, 1, 10 UNION ALL
+    SELECT 'BBJE', '金额', '', 80, 0, 11 UNION ALL
+    SELECT 'JSFS', '结算方式', 'CMB', 80, 1, 12 UNION ALL
+    SELECT 'WLYW', '预算期间', '', 100, 0, 13 UNION ALL
+    SELECT 'E3', '剩余预算', '', 80, 0, 14 UNION ALL
+    SELECT 'BMMC', '部门', '', 80, 0, 15 UNION ALL
+    SELECT 'EMPNAM', '人员', '', 70, 0, 16 UNION ALL
+    SELECT 'SM', '说明', '', 100, 1, 17) c;
+
+INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
+  SELECT b.BH, 'vtbyssyspzmx', c.COLNAM, c.CAPTION, '', c.WIDTH, 0, c.PX
+  FROM (SELECT '250021' BH UNION ALL SELECT '250022') b CROSS JOIN (
+    SELECT 'PZRQ' COLNAM, '日期' CAPTION, 80 WIDTH, 1 PX UNION ALL
+    SELECT 'PZBH', '单据号', 80, 2) c;

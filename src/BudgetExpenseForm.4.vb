@@ -53,7 +53,7 @@ Partial Public Class BudgetExpenseForm
         ' isnull(exp3,0) keeps NULLs out of the NOT IN list. A single NULL there would make NOT IN
         ' match no rows at all.
         strSql = getFieldValue("tbyssyskm", "count(kmbh)", "where " &
-                               IIf(txt1KMMC.Text = "" And txt1KMBH.Text <> "", "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") &
+                               IIf(txt1KMMC.Text = "" And strBH <> "", "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") &
                                " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and isnull(shjg,0)=1")
         ' More than one match opens the picker, exactly one loads directly, and none falls through
         ' to return False.
@@ -67,7 +67,7 @@ Partial Public Class BudgetExpenseForm
             ' isqmth is 1 for tag "T" and 0 otherwise.
             frmYssyskm.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期," _
                                  & "easycode 助记码,convert(int,isnull(TMP5,0)) 级别,SYSBH", _
-                                 IIf(txt1KMMC.Text = "" And txt1KMBH.Text <> "", "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") _
+                                 IIf(txt1KMMC.Text = "" And strBH <> "", "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") _
                                  & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) " _
                                  & IIf(BudgetObjectName.Text <> "", " and (sysbh in (select exp3 from tbyssysxm where dat07n=0" & sqlID(txt1KHID.Text) & " and isqmth=" & IIf(readValue(BudgetObjectCode.Tag, "") = "T", 1, 0) & ")) ", ""), _
                                  " order by KMBH") = "tbyssyskm"
@@ -112,7 +112,7 @@ Partial Public Class BudgetExpenseForm
                        ",(case when isnull(ISCKWL,0)=1 then 'Y' else 'N' end) 仓库核算" &
                        ",(case when isnull(ISWLWL,0)=1 then 'Y' else 'N' end) 物料核算" &
                        ",SYSBH from tbyssyskm where " &
-                       IIf(txt1KMMC.Text = "" And txt1KMBH.Text <> "", "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") &
+                       IIf(txt1KMMC.Text = "" And strBH <> "", "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") &
                        " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and (isnull(shjg,0)=1)", True, pubRead1, True, Nothing)
             While pubRead1.Read
                 ' As in the picker branch, the code goes first because TextChanged would wipe the

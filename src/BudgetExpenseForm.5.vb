@@ -268,7 +268,7 @@ Partial Public Class BudgetExpenseForm
         If tabEdit.SelectedTab Is tabMain Then
             '凭证头
             If grdEdit1.CurrentRow IsNot Nothing Then
-                grdEdit1.Rows.Remove(grdEdit1.CurrentRow)
+                CType(grdEdit1.CurrentRow.DataBoundItem, DataRowView).Delete()
             Else
                 MsgBox(sysUtils.readValue("请点击要删除的行以后再删除", sysUtils.ShowTyp))
             End If

@@ -18,7 +18,7 @@ Public Class ufrmCwParam
         Controls.Add(btnSave)
         adtMain.SelectCommand = New OleDbCommand("select NAMSTR,VALSTR,VALNUM,MEMO from tbcwparam order by NAMSTR", pubConn)
         adtMain.UpdateCommand = New OleDbCommand("update tbcwparam set VALSTR=?,VALNUM=? where NAMSTR=?", pubConn)
-        adtMain.UpdateCommand.Parameters.AddRange(New OleDbParameter() {New OleDbParameter("VALSTR", OleDbType.VarChar, 50, "VALSTR"), New OleDbParameter("VALNUM", OleDbType.Currency, 8, "VALNUM"), New OleDbParameter("NAMSTR", OleDbType.VarChar, 30, "NAMSTR")})
+        adtMain.UpdateCommand.Parameters.AddRange(New OleDbParameter() {New OleDbParameter("VALSTR", OleDbType.VarChar, 50, "VALSTR"), New OleDbParameter("VALNUM", OleDbType.Integer, 4, "VALNUM"), New OleDbParameter("NAMSTR", OleDbType.VarChar, 30, "NAMSTR")})
         adtMain.Fill(dtMain)
         dgvMain.DataSource = dtMain
         dgvMain.Columns("NAMSTR").ReadOnly = True

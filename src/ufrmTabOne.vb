@@ -1,5 +1,6 @@
 Imports System.Data.OleDb
 Imports MicoLibrary.sysUtils
+Imports Microsoft.Reporting.WinForms
 
 ''' <summary>
 ''' The one-table list and edit form: a toolbar, the list page (tabPage1) and the edit page
@@ -90,11 +91,17 @@ Public Class ufrmTabOne
         Return True
     End Function
 
+    ''' <summary>Where the form offers two formats (repNam1, repNam2), the user chooses one into PrintRepName.</summary>
     Friend Overridable Function oPrtData(Optional ByVal intStart As Int32 = 10) As Boolean
-        Return True
-    End Function
-
-    Friend Overridable Function oChkData() As Boolean
+        If readValue(edtForm.repNam1) = "" OrElse readValue(edtForm.repNam2) = "" Then Return True
+        Dim frm As New Form With {.Text = readValue("选择打印格式", ShowTyp), .FormBorderStyle = FormBorderStyle.FixedDialog, .StartPosition = FormStartPosition.CenterParent, .ClientSize = New Size(260, 110)}
+        Dim opt1 As New RadioButton With {.Text = edtForm.repfileNam1, .Location = New Point(20, 10), .AutoSize = True, .Checked = True}
+        Dim opt2 As New RadioButton With {.Text = edtForm.repfileNam2, .Location = New Point(20, 40), .AutoSize = True}
+        Dim btnOK As New Button With {.Text = "确定", .Location = New Point(90, 75), .DialogResult = DialogResult.OK}
+        frm.Controls.AddRange(New Control() {opt1, opt2, btnOK})
+        frm.AcceptButton = btnOK
+        If frm.ShowDialog() <> DialogResult.OK Then Return False
+        edtForm.PrintRepName = If(opt2.Checked, edtForm.repNam2, edtForm.repNam1)
         Return True
     End Function
 
@@ -172,6 +179,10 @@ Public Class ufrmTabOne
             ShowValue(c, dr(CStr(c.Tag)))
         Next
         lbSysbh.Text = readValue(dr("SYSBH"))
+        ' A stage whose status is not stored shows done where its reviewer is.
+        For Each stage In {Tuple.Create(edtForm.HJ1_Stat, edtForm.HJ1_User, 1), Tuple.Create(edtForm.HJ2_Stat, edtForm.HJ2_User, 2), Tuple.Create(edtForm.HJ3_Stat, edtForm.HJ3_User, 3)}
+            If stage.Item1 IsNot Nothing AndAlso stage.Item2 IsNot Nothing AndAlso stage.Item1.Text = "" Then stage.Item1.Text = readValue(myhashTab("HJ" & stage.Item3 & If(stage.Item2.Text = "", "_KSZT", "_JSZT")))
+        Next
         ShowSigns()
         tcMain.SelectedTab = TabPage2
     End Sub
@@ -236,8 +247,21 @@ Public Class ufrmTabOne
         FindData()
     End Sub
 
+    ''' <summary>Prints the record: the report PrintRepName with the record, its lines (prtdetTab1) and the parameters prtp1..3.</summary>
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
-        oPrtData()
+        If lbSysbh.Text = "" OrElse Not oPrtData() OrElse edtForm.PrintRepName.Trim = "" Then Exit Sub
+        Dim viewer As New ReportViewer With {.Dock = DockStyle.Fill}
+        viewer.LocalReport.ReportEmbeddedResource = "RALBETRA." & edtForm.PrintRepName.Trim & ".rdlc"
+        Dim master = edtForm.Mainds.Tables(MastTab()).Clone()
+        Dim dr = edtForm.Mainds.Tables(MastTab()).Rows.Find(lbSysbh.Text)
+        If dr IsNot Nothing Then master.ImportRow(dr)
+        viewer.LocalReport.DataSources.Add(New ReportDataSource(MastTab(), master))
+        If readValue(edtForm.prtdetTab1) <> "" Then viewer.LocalReport.DataSources.Add(New ReportDataSource(edtForm.prtdetTab1, edtForm.Mainds.Tables(edtForm.prtdetTab1)))
+        viewer.LocalReport.SetParameters(From key In {"prtp1", "prtp2", "prtp3"} Where pubShareHash.ContainsKey(key) Select New ReportParameter(key, readValue(pubShareHash(key))))
+        viewer.RefreshReport()
+        Dim frm As New Form With {.Text = edtForm.PrintRepName, .Size = New Size(900, 600)}
+        frm.Controls.Add(viewer)
+        frm.ShowDialog()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExit.Click

@@ -27,7 +27,7 @@ Public Class DataTests
         Ui.Run(Sub()
                    Assert.Equal("超预算提醒", getFieldValue("tbsystyp", "top 1 val", "where kind=N'预算控制方式' order by BH"))
                    Assert.Equal("2026", getFieldValue("tbcwparam", "convert(int,isnull(valnum,0))", "where namstr='ysnownian'"))
-                   Assert.Equal("12.0000", getFieldValue("tbcwparam", "cast(isnull(valnum,0) as varchar)", "where namstr='ysnowyue'"))
+                   Assert.Equal("12", getFieldValue("tbcwparam", "cast(isnull(valnum,0) as varchar)", "where namstr='ysnowyue'"))
                    Assert.Equal("3", getFieldValue("tb", "round(cast(datediff(day,convert(datetime," & AddYh("2026-12-01", 3) & "),convert(datetime," & AddYh("2026-12-03", 3) & "))+1 as float),3)", ""))
                    Assert.Equal("壹仟贰佰叁拾肆元伍角陆分", getFieldValue("TB", "dbo.castMoney(1234.56)", ""))
                    Assert.Equal("壹拾万零伍佰元整", getFieldValue("TB", "dbo.castMoney(100500)", ""))

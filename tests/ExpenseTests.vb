@@ -1,0 +1,125 @@
+Imports RALBETRA
+
+''' <summary>The expense voucher as the home button 报销单 opens it.</summary>
+Public Class ExpenseTests
+    ' A leaf subject with two budget objects: department 财务部 (budget 1000, refused over budget)
+    ' and department 销售部 (budget 500, asked about).
+    Friend Shared Sub MakeBudget(ByVal sysbh As Integer, ByVal code As String)
+        ExecSQL("insert into tbyssyskm (SYSBH,KMBH,KMMC,MEMO,HSWB,HSWBMC,SHJG,EXP3,TMP5,DWRATE) values (" & sysbh & "," & AddYh(code, 3) & ",N'测试" & code & "',N'测试" & code & "','N',N'年度预算',1,0,0,2026)", False, Nothing, True, pubComm2)
+        ExecSQL("insert into tbyssysxm (EXP3,DAT07N,ISQMTH,KMBH,KMMC,DWRATE,DAT02,DAT11,DAT12,EASYCODE,QTHSXM,SHJG) values " &
+                "(" & sysbh & ",1,1,'01',N'财务部',2026,1000,0,0,N'超预算拒绝',N'专款专用',1)," &
+                "(" & sysbh & ",2,1,'02',N'销售部',2026,500,0,0,N'超预算提醒',N'专款专用',1)", False, Nothing, True, pubComm2)
+    End Sub
+
+    Friend Shared Function OpenVouchers(ByVal button As Func(Of ufrmsysFace_YS, Button)) As ufrmMore
+        SignIn("SYS01", "admin")
+        Dim home = OpenHome()
+        Return OpenFromHome(Of ufrmMore)(home, button(home))
+    End Function
+
+    Private Shared Function PickRow(ByVal column As String, ByVal value As String) As Action(Of Form, String)
+        Return Sub(f, text)
+                   If text IsNot Nothing Then Throw New InvalidOperationException(text)
+                   Dim tip = CType(f, ufrmShowtip)
+                   tip.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(column).Value) = value).Selected = True
+                   tip.btnOK.PerformClick()
+               End Sub
+    End Function
+
+    ' Enters a line: subject by its code (picker or direct hit), object through its picker, summary and
+    ' amount, then 插入; message boxes get reply. Returns their texts.
+    Friend Shared Function AddLine(ByVal frm As BudgetExpenseForm, ByVal subject As String, ByVal obj As String, ByVal amount As String, Optional ByVal reply As DialogResult = DialogResult.OK) As List(Of String)
+        If Not frm.InsertPanel.Visible Then frm.btnClsone.PerformClick()
+        frm.txt1KMBH.Text = subject
+        Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), PickRow("科目代号", subject))
+        Answering(Sub() Raise(frm.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), PickRow("编号", obj))
+        frm.SummaryCombo.SelectedIndex = 0
+        frm.txt1DF.Text = amount
+        Return Messages(Sub() frm.btnIns.PerformClick(), reply)
+    End Function
+
+    Private Function NewVoucher() As BudgetExpenseForm
+        Dim frm = CType(OpenVouchers(Function(h) h.btn41_BXD), BudgetExpenseForm)
+        frm.btnAdd.PerformClick()
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub AVoucherWithTwoLinesIsSavedWithTotalsAndWordsAndARepeatIsRefused()
+        Ui.Run(Sub()
+                   MakeBudget(601, "E601")
+                   Dim frm = NewVoucher()
+                   Assert.Equal("Z|2026|12|202612", String.Join("|", frm.cmbPZZ.Text, frm.txtYER.Text, frm.txtYUE.Text, frm.PeriodTextBox.Text))
+                   Assert.Empty(AddLine(frm, "E601", "01", "300"))
+                   Assert.Empty(AddLine(frm, "E601", "02", "120.5"))
+                   Assert.Equal({"同一个预算对象的预算科目在同一张单据中不允许重复！"}, AddLine(frm, "E601", "01", "10"))
+                   Assert.Equal("420.5|肆佰贰拾元伍角", frm.txtXX.Text & "|" & frm.txtDX.Text)
+                   frm.btnSave.PerformClick()
+                   Assert.Equal("2|420.5000|Z", getFieldValue("tbyssyspzd d join tbyssyspz p on p.SYSBH=d.BH", "concat_ws('|',count(*),sum(d.DFE),min(p.PZZ))", "where p.PZBH=" & AddYh(frm.txtBH.Text, 3)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ALineOverTheRemainingBudgetIsRefusedOrAskedByTheObjectsRule()
+        Ui.Run(Sub()
+                   MakeBudget(602, "E602")
+                   Dim frm = NewVoucher()
+                   Dim refused = AddLine(frm, "E602", "01", "1200")
+                   Assert.Single(refused)
+                   Assert.StartsWith("剩余预算不足，操作被拒绝！剩余预算:1000", refused(0))
+                   Dim asked = AddLine(frm, "E602", "02", "600", DialogResult.No)
+                   Assert.StartsWith("剩余预算不足，是否继续？剩余预算:500", asked.Single())
+                   Assert.Equal(0, frm.dgvMain.Rows.Count)
+                   AddLine(frm, "E602", "02", "600", DialogResult.Yes)
+                   Assert.Equal(1, frm.dgvMain.Rows.Count)
+                   AddLine(frm, "E602", "01", "800")
+                   frm.btnSave.PerformClick()
+                   ' The next voucher counts what is booked but not posted: 1000 < 300 + 800.
+                   frm.btnAdd.PerformClick()
+                   Assert.StartsWith("剩余预算不足，操作被拒绝！剩余预算:1000 未过账报销:800", AddLine(frm, "E602", "01", "300").Single())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ALineNeedsItsFields()
+        Ui.Run(Sub()
+                   Dim frm = NewVoucher()
+                   frm.btnClsone.PerformClick()
+                   Assert.Equal({"报销对象、费用科目、摘要用途、报销金额等项目必填！"}, Messages(Sub() frm.btnIns.PerformClick()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PostingCountsTheLinesAsPostedAndLowersTheRemainingBudget()
+        Ui.Run(Sub()
+                   MakeBudget(603, "E603")
+                   Dim frm = NewVoucher()
+                   AddLine(frm, "E603", "01", "200")
+                   frm.btnSave.PerformClick()
+                   frm.btnHJ1.PerformClick()
+                   frm.btnHJ2.PerformClick()
+                   frm.btnHJ3.PerformClick()
+                   Assert.Equal("已审核|已复核|已过账|True", String.Join("|", frm.txtSHZT.Text, frm.txtFHZT.Text, frm.txtGZZT.Text, frm.picSHT.Visible))
+                   Assert.Equal("200.0000", getFieldValue("tbyssysxm", "DAT12", "where EXP3=603 and DAT07N=1"))
+                   frm.btnAdd.PerformClick()
+                   frm.txt1KMBH.Text = "E603"
+                   Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), PickRow("科目代号", "E603"))
+                   Answering(Sub() Raise(frm.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), PickRow("编号", "01"))
+                   Assert.Equal("800", frm.txt1SYYS.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UndoingThePostingTakesTheAmountsBack()
+        Ui.Run(Sub()
+                   MakeBudget(604, "E604")
+                   Dim frm = NewVoucher()
+                   AddLine(frm, "E604", "02", "50")
+                   frm.btnSave.PerformClick()
+                   frm.btnHJ3.PerformClick()
+                   Assert.Equal("50.0000", getFieldValue("tbyssysxm", "DAT12", "where EXP3=604 and DAT07N=2"))
+                   frm.btnHJ3.PerformClick()
+                   Assert.Equal("0.0000", getFieldValue("tbyssysxm", "DAT12", "where EXP3=604 and DAT07N=2"))
+               End Sub)
+    End Sub
+End Class
