@@ -122,4 +122,103 @@ Public Class ExpenseTests
                    Assert.Equal("0.0000", getFieldValue("tbyssysxm", "DAT12", "where EXP3=604 and DAT07N=2"))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub VouchersAreFoundByNumberAndTheirLinesByMonthWithATotalLine()
+        Ui.Run(Sub()
+                   MakeBudget(605, "E605")
+                   Dim frm = NewVoucher()
+                   AddLine(frm, "E605", "01", "30")
+                   AddLine(frm, "E605", "02", "20")
+                   frm.btnSave.PerformClick()
+                   Dim number = frm.txtBH.Text
+                   frm.tcMain.SelectedTab = frm.tabPage1
+                   frm.TextBox1.Text = number
+                   frm.btnFind.PerformClick()
+                   Assert.Equal({number}, frm.dgvView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("PZBH").Value)).ToArray())
+                   frm.lvMonth.Items(11).Selected = True
+                   Raise(frm.lvMonth, "OnClick", EventArgs.Empty)
+                   Dim lines = frm.DsMain.Tables("vtbyssyspzmx").Rows.Cast(Of DataRow).Where(Function(r) CStr(r("PZBH")) = number OrElse CStr(r("ZY")) = "合计").ToList()
+                   Assert.Equal("30.0000|20.0000", String.Join("|", lines.Where(Function(r) CStr(r("PZBH")) = number).Select(Function(r) r("DFE").ToString())))
+                   Assert.Equal("∑", CStr(lines.Last()("PZRQ")))
+                   frm.lvMonth.Items(0).Selected = True
+                   Raise(frm.lvMonth, "OnClick", EventArgs.Empty)
+                   Assert.Equal(0, frm.DsMain.Tables("vtbyssyspzmx").Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintingShowsTheChosenFormatWithCompanyWordsAndLines()
+        Ui.Run(Sub()
+                   MakeBudget(606, "E606")
+                   Dim frm = NewVoucher()
+                   AddLine(frm, "E606", "01", "66")
+                   frm.btnSave.PerformClick()
+                   Dim page As String = ""
+                   Answering(Sub() frm.btnPrint.PerformClick(), Sub(f, text)
+                                                                    Dim second = f.Controls.OfType(Of RadioButton).LastOrDefault()
+                                                                    If second IsNot Nothing Then
+                                                                        second.Checked = True
+                                                                        f.AcceptButton.PerformClick()
+                                                                    Else
+                                                                        page = f.Controls.OfType(Of Microsoft.Reporting.WinForms.ReportViewer).Single().PageText
+                                                                        f.Close()
+                                                                    End If
+                                                                End Sub)
+                   Assert.StartsWith("RALBETRA.repYsbxd1.rdlc", page)
+                   Assert.Contains("prtp1: 示例科技有限公司", page)
+                   Assert.Contains("prtp2: 陆拾陆元整", page)
+                   Assert.Contains("prtp3: 示例市示例路1号", page)
+                   Assert.Contains(frm.txtBH.Text, page)
+                   Assert.Contains("[D1]", page)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AVoucherIsDeletedWithItsLinesAndATakenNumberIsRenewed()
+        Ui.Run(Sub()
+                   MakeBudget(607, "E607")
+                   Dim frm = NewVoucher()
+                   Dim taken = frm.txtBH.Text
+                   ExecSQL("insert into tbyssyspz (SYSBH,PZBH) values (9607," & AddYh(taken, 3) & ")", False, Nothing, True, pubComm2)
+                   AddLine(frm, "E607", "01", "5")
+                   frm.btnSave.PerformClick()
+                   Assert.NotEqual(taken, frm.txtBH.Text)
+                   Dim id = frm.lbSysbh.Text
+                   Assert.Equal("1", getFieldValue("tbyssyspzd", "count(*)", "where BH=" & id))
+                   Messages(Sub() frm.btnDel.PerformClick(), DialogResult.Yes)
+                   Assert.Equal("0|0", getFieldValue("tbyssyspz", "count(*)", "where SYSBH=" & id) & "|" & getFieldValue("tbyssyspzd", "count(*)", "where BH=" & id))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QuantityTimesPriceFillsTheAmountAndARemovedLineGoesOnSave()
+        Ui.Run(Sub()
+                   MakeBudget(608, "E608")
+                   Dim frm = NewVoucher()
+                   AddLine(frm, "E608", "01", "10")
+                   AddLine(frm, "E608", "02", "20")
+                   frm.dgvMain.Rows(0).Cells("SL").Value = 3
+                   frm.dgvMain.Rows(0).Cells("DJ").Value = 12.5
+                   Assert.Equal(37.5D, CDec(frm.dgvMain.Rows(0).Cells("BBJE").Value))
+                   frm.dgvMain.CurrentCell = frm.dgvMain.Rows(1).Cells("ZY")
+                   frm.btnDelrow.PerformClick()
+                   frm.btnSave.PerformClick()
+                   Assert.Equal("1|37.5000", getFieldValue("tbyssyspzd", "concat_ws('|',count(*),max(BBJE))", "where BH=" & frm.lbSysbh.Text))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheSettlementListIsEditedAndReloaded()
+        Ui.Run(Sub()
+                   Dim frm = NewVoucher()
+                   Answering(Sub() frm.btnJS.PerformClick(), Sub(f, text)
+                                                                 Dim types = CType(f, ufrmType)
+                                                                 CType(types.dgvView.DataSource, DataTable).Rows.Add(Nothing, Nothing, "汇票")
+                                                                 types.btnSave.PerformClick()
+                                                                 types.Close()
+                                                             End Sub)
+                   Assert.Contains("汇票", frm.SettlementMethodCombo.Items.Cast(Of String))
+               End Sub)
+    End Sub
 End Class

@@ -103,12 +103,15 @@ Public Class PickerTests
                             CType(frm.dgvView.DataSource, DataTable).Rows.Add(Nothing, Nothing, "支票", "新增")
                             frm.dgvView.Rows(0).Cells("VAL").Value = "现金支付"
                         End Sub)
-                   Assert.Equal("现金支付,转账,支票", getFieldValue("tbsystyp", "group_concat(VAL order by BH)", "where KIND=N'财务结算'"))
+                   Dim kinds = Function() getFieldValue("tbsystyp", "group_concat(VAL order by BH)", "where KIND=N'财务结算'").Split(","c)
+                   Assert.Equal({"现金支付", "转账"}, kinds().Take(2))
+                   Assert.Contains("支票", kinds())
                    edit(Sub(frm)
                             frm.dgvView.CurrentCell = frm.dgvView.Rows(1).Cells("VAL")
                             frm.btnDelete.PerformClick()
                         End Sub)
-                   Assert.Equal("现金支付,支票", getFieldValue("tbsystyp", "group_concat(VAL order by BH)", "where KIND=N'财务结算'"))
+                   Assert.DoesNotContain("转账", kinds())
+                   Assert.Contains("支票", kinds())
                End Sub)
     End Sub
 End Class
