@@ -51,10 +51,10 @@ Partial Public Class ufrmYssystz
         Return True
     End Function
 
-    Private Sub btnYJRQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnYJRQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPZRQ.DoubleClick, btnPZRQ.Click
         showDat(txtPZRQ)
     End Sub
-    Private Sub btnYWRQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnYWRQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtYWRQ.DoubleClick, btnYWRQ.Click
         showDat(txtYWRQ)
     End Sub
 

@@ -177,7 +177,7 @@ Partial Public Class ufrmYssystz
 aaa:
     End Function
 
-    Private Sub txtEMPNO_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtEMPNO_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEMPNO.DoubleClick
         Dim tips As New ufrmShowtip
         tips.thisCheck = False
         tips.thisImport = True
@@ -202,7 +202,7 @@ aaa:
             SettlementNoBox.Text = IIf(StrComp(readValue(mydr.Cells("借款").Value, ""), "") = 0, "0", readValue(mydr.Cells("借款").Value, "").ToString)
         Next
     End Sub
-    Private Sub txtEmpno_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtEmpno_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtEMPNO.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter opens the same lookup as a double-click.
             txtEMPNO_DoubleClick(sender, e)
@@ -213,7 +213,7 @@ aaa:
         InsertPanel.Visible = False
         Return True
     End Function
-    Private Sub dgvMain_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvMain_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvMain.CellValueChanged
         Try
             ' Editing quantity or unit price recomputes BBJE as SL * DJ. For example, 3 * 2.5
             ' gives 7.5, and a blank in either cell gives "0".
@@ -234,13 +234,13 @@ aaa:
             dgvMain.CancelEdit()
         End Try
     End Sub
-    Private Sub dgvMain_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dgvMain_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvMain.CellFormatting
     End Sub
     Private Sub grdDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvView.DoubleClick
         txtXX.Text = readValue(DsMain.Tables("D1").Compute("sum(DFE)", ""), "")
         txtJFE.Text = readValue(DsMain.Tables("D1").Compute("sum(JFE)", ""), "")
     End Sub
-    Private Sub txtXX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtXX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtXX.TextChanged
         If dgvMain.RowCount > 0 Then
             ' The amount in words comes from the database function dbo.castMoney. A blank or zero
             ' total shows the translated word for zero.
@@ -253,11 +253,11 @@ aaa:
             txtDX.Text = "零"
         End If
     End Sub
-    Private Sub txtSH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSHZT.TextChanged
         ' The stamp is shown only while the status equals the configured HJ1_JSZT value.
         picSHT.Visible = (txtSHZT.Text = myhashTab("HJ1_JSZT"))
     End Sub
-    Private Sub txtFH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtFH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFHZT.TextChanged
         picFHT.Visible = (txtFHZT.Text = myhashTab("HJ2_JSZT"))
     End Sub
  

@@ -217,7 +217,7 @@ Partial Public Class ufrmYssystz
 
         ' Subjects referenced by another subject's exp3 and subjects without shjg 1 are never
         ' offered.
-        tmpCx = getFieldValue("tbyssyskm", "count(kmbh)", "where " & IIf((txt1KMMC.Text = "" And txt1KMBH.Text <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and isnull(shjg,0)=1")
+        tmpCx = getFieldValue("tbyssyskm", "count(kmbh)", "where " & IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and isnull(shjg,0)=1")
 
         ' More than one match opens a picker, exactly one is read directly, and none returns
         ' False.
@@ -231,7 +231,7 @@ Partial Public Class ufrmYssystz
             frmN.thisFilter = ""
             ' When a holder is chosen, the picker also narrows to the subjects budgeted for that
             ' holder and holder type.
-            frmN.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期,easycode 助记码,convert(int,isnull(TMP5,0)) 级别,SYSBH", IIf((txt1KMMC.Text = "" And txt1KMBH.Text <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) " & IIf(CustomerNameTextBox.Text <> "", " and (sysbh in (select exp3 from tbyssysxm where dat07n=0" & Val(txt1KHID.Text) & " and isqmth=" & IIf(readValue(CustomerCodeTextBox.Tag, "") = "T", 1, 0) & ")) ", ""), " order by KMBH") = "tbyssyskm"
+            frmN.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期,easycode 助记码,convert(int,isnull(TMP5,0)) 级别,SYSBH", IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) " & IIf(CustomerNameTextBox.Text <> "", " and (sysbh in (select exp3 from tbyssysxm where dat07n=0" & Val(txt1KHID.Text) & " and isqmth=" & IIf(readValue(CustomerCodeTextBox.Tag, "") = "T", 1, 0) & ")) ", ""), " order by KMBH") = "tbyssyskm"
 
 
             frmN.Tag = Me.Tag
@@ -262,7 +262,7 @@ Partial Public Class ufrmYssystz
 
         ElseIf CInt(tmpCx) = 1 Then
 
-            ExecSQL("select kmbh,kmmc,memo,hswb,hswbmc,dwzdw,(case when isnull(ISKHWL,0)=1 then 'Y' else 'N' end) 客户往来,(case when isnull(ISGYSWL,0)=1 then 'Y' else 'N' end) 供商往来,(case when isnull(ISBMWL,0)=1 then 'Y' else 'N' end) 部门往来,(case when isnull(ISRYWL,0)=1 then 'Y' else 'N' end) 人员往来,(case when isnull(ISSJHS,0)=1 then 'Y' else 'N' end) 数量金额,convert(int,isnull(TMP5,0)) 级别,(case when isnull(ISCKWL,0)=1 then 'Y' else 'N' end) 仓库核算,(case when isnull(ISWLWL,0)=1 then 'Y' else 'N' end) 物料核算,SYSBH from tbyssyskm where " & IIf((txt1KMMC.Text = "" And txt1KMBH.Text <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and (isnull(shjg,0)=1)", True, pubRead1, True, Nothing)
+            ExecSQL("select kmbh,kmmc,memo,hswb,hswbmc,dwzdw,(case when isnull(ISKHWL,0)=1 then 'Y' else 'N' end) 客户往来,(case when isnull(ISGYSWL,0)=1 then 'Y' else 'N' end) 供商往来,(case when isnull(ISBMWL,0)=1 then 'Y' else 'N' end) 部门往来,(case when isnull(ISRYWL,0)=1 then 'Y' else 'N' end) 人员往来,(case when isnull(ISSJHS,0)=1 then 'Y' else 'N' end) 数量金额,convert(int,isnull(TMP5,0)) 级别,(case when isnull(ISCKWL,0)=1 then 'Y' else 'N' end) 仓库核算,(case when isnull(ISWLWL,0)=1 then 'Y' else 'N' end) 物料核算,SYSBH from tbyssyskm where " & IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and (isnull(shjg,0)=1)", True, pubRead1, True, Nothing)
             While pubRead1.Read
                 txt1KMBH.Text = readValue(pubRead1.GetValue(0), "").Trim
                 ' The column indexes follow the select list above (14 is SYSBH, 11 is the level, 3

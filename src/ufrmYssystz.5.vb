@@ -182,7 +182,7 @@ Partial Public Class ufrmYssystz
 
     End Function
 
-    Private Sub dgvMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvMain_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvMain.DoubleClick
         InsertPanel.Visible = Not InsertPanel.Visible
     End Sub
 
@@ -364,7 +364,7 @@ Partial Public Class ufrmYssystz
         Call addCount()
     End Sub
 
-    Private Sub txtEMPNO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtEMPNO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEMPNO.KeyPress
         MsgBox(readValue("请双击选择报销人！", ShowTyp))
     End Sub
 
@@ -386,14 +386,51 @@ Partial Public Class ufrmYssystz
         End If
     End Sub
 
-    Private Sub btnXkm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXkm.Click
+    Private Sub btnXkm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectSubjectButton.Click
         ' Clearing the code first also resets the subject ID and name through TextChanged, before
         ' the picker opens.
         Me.txt1KMBH1.Text = "" : txt1KMBH1_DoubleClick(Me.txt1KMBH1, e)
     End Sub
 
-    Private Sub btnXbxr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXbxr.Click
+    Private Sub btnXbxr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectPayerButton.Click
         Me.txtEMPNO_DoubleClick(txtEMPNO, e)
+    End Sub
+
+    Private Sub btnDelrow_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelrow.Click
+        If tabEdit.SelectedTab Is tabMain Then
+            If grdEdit1.CurrentRow IsNot Nothing Then
+                CType(grdEdit1.CurrentRow.DataBoundItem, DataRowView).Delete()
+            Else
+                MsgBox(readValue("请点击要删除的行以后再删除", ShowTyp))
+            End If
+        End If
+    End Sub
+
+    Private Sub pnlINS_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles InsertPanel.VisibleChanged
+        btnClsone.Visible = Not InsertPanel.Visible
+    End Sub
+
+    Private Sub btnCancellr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancellr.Click
+        InsertPanel.Visible = False
+        btnClsone.Visible = True
+    End Sub
+
+    Private Sub btnClsone_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClsone.Click
+        InsertPanel.Visible = Not InsertPanel.Visible
+        tabEdit.SelectedTab = tabMain
+    End Sub
+
+    Private Sub btnXdx_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectItemButton.Click
+        txt1KHBH_DoubleClick(CustomerCodeTextBox, e)
+    End Sub
+
+    Private Sub btnXyskm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectBudgetSubjectButton.Click
+        txt1KMBH_DoubleClick(txt1KMBH, e)
+    End Sub
+
+    Private Sub btn1Xdx_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectSecondItemButton.Click
+        CustomerCodeBox.Text = ""
+        txt1KHBH1_DoubleClick(CustomerCodeBox, e)
     End Sub
 
 End Class

@@ -17,7 +17,7 @@ Public Class ExpenseTests
         Return OpenFromHome(Of ufrmMore)(home, button(home))
     End Function
 
-    Private Shared Function PickRow(ByVal column As String, ByVal value As String) As Action(Of Form, String)
+    Friend Shared Function PickRow(ByVal column As String, ByVal value As String) As Action(Of Form, String)
         Return Sub(f, text)
                    If text IsNot Nothing Then Throw New InvalidOperationException(text)
                    Dim tip = CType(f, ufrmShowtip)

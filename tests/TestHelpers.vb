@@ -99,21 +99,27 @@ Public Module Ui
         Assert.Equal(DialogResult.OK, frm.ShowDialog())
     End Sub
 
-    ''' <summary>Opens the main window as the start does, with the home page inside it.</summary>
-    Public Function OpenHome() As RALBETRA.ufrmsysFace_YS
-        Dim main As New RALBETRA.ufrmMain
-        main.Show()
+    ''' <summary>Makes the window the active one, as a user's click does.</summary>
+    Private Sub Activate(ByVal main As Form)
         main.Activate()
-        For i = 1 To 20
+        For i = 1 To 40
             Application.DoEvents()
             If Form.ActiveForm Is main Then Exit For
             Threading.Thread.Sleep(50)
         Next
+    End Sub
+
+    ''' <summary>Opens the main window as the start does, with the home page inside it.</summary>
+    Public Function OpenHome() As RALBETRA.ufrmsysFace_YS
+        Dim main As New RALBETRA.ufrmMain
+        main.Show()
+        Activate(main)
         Return CType(main.MdiChildren(0), RALBETRA.ufrmsysFace_YS)
     End Function
 
     ''' <summary>Presses the home page's button and returns the form that opens in the main window.</summary>
     Public Function OpenFromHome(Of T As Form)(ByVal home As RALBETRA.ufrmsysFace_YS, ByVal button As Button) As T
+        Activate(home.MdiParent)
         button.PerformClick()
         Dim frm = home.MdiParent.MdiChildren.OfType(Of T).Last()
         Application.DoEvents()

@@ -1,0 +1,81 @@
+Imports RALBETRA
+
+''' <summary>The budget adjustment (the voucher in adjustment mode) as the home button 预算调整 opens it.</summary>
+Public Class AdjustmentTests
+    Private Function NewAdjustment() As ufrmYssystz
+        Dim frm = CType(ExpenseTests.OpenVouchers(Function(h) h.btn43_YSTZ), ufrmYssystz)
+        frm.btnAdd.PerformClick()
+        Return frm
+    End Function
+
+    Private Function AddLine(ByVal frm As ufrmYssystz, ByVal subject As String, ByVal obj As String, ByVal amount As String) As List(Of String)
+        frm.txt1KMBH.Text = subject
+        Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("科目代号", subject))
+        Answering(Sub() Raise(frm.CustomerCodeTextBox, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("编号", obj))
+        frm.ZyComboBox.SelectedIndex = 0
+        frm.txt1DF.Text = amount
+        Return Messages(Sub() frm.btnIns.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub AnAdjustmentIsEnteredWithItsRefusalsAndTotals()
+        Ui.Run(Sub()
+                   ExpenseTests.MakeBudget(701, "A701")
+                   Dim frm = NewAdjustment()
+                   Assert.Equal("S|调整摘要", frm.cmbPZZ.Text & "|" & getFieldValue("tbsystyp", "KIND", "where VAL=" & AddYh(frm.ZyComboBox.Items(0).ToString(), 3)))
+                   frm.btnClsone.PerformClick()
+                   Assert.True(frm.InsertPanel.Visible)
+                   Assert.False(frm.btnClsone.Visible)
+                   Assert.Equal({"报销对象、费用科目、摘要用途、报销金额等项目必填！"}, Messages(Sub() frm.btnIns.PerformClick()))
+                   Assert.Empty(AddLine(frm, "A701", "01", "300"))
+                   Assert.Empty(AddLine(frm, "A701", "02", "200"))
+                   Assert.Equal({"同一个预算对象的预算科目在同一张单据中不允许重复！"}, AddLine(frm, "A701", "02", "5"))
+                   Assert.Equal("500|0|零", String.Join("|", frm.txtJFE.Text, frm.txtXX.Text, frm.txtDX.Text))
+                   frm.dgvMain.CurrentCell = frm.dgvMain.Rows(1).Cells("ZY")
+                   frm.btnDelrow.PerformClick()
+                   frm.btnCancellr.PerformClick()
+                   Assert.False(frm.InsertPanel.Visible)
+                   Assert.True(frm.btnClsone.Visible)
+                   frm.btnSave.PerformClick()
+                   Assert.Equal("1|300.0000|S", getFieldValue("tbyssyspzd d join tbyssyspz p on p.SYSBH=d.BH", "concat_ws('|',count(*),sum(d.JFE),min(p.PZZ))", "where p.SYSBH=" & frm.lbSysbh.Text))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APostedAdjustmentRaisesTheBudgetInTheSubjectFormAndANewReimbursement()
+        Ui.Run(Sub()
+                   ExpenseTests.MakeBudget(702, "A702")
+                   Dim frm = NewAdjustment()
+                   frm.btnClsone.PerformClick()
+                   AddLine(frm, "A702", "01", "250")
+                   frm.btnSave.PerformClick()
+                   frm.btnHJ1.PerformClick()
+                   frm.btnHJ2.PerformClick()
+                   frm.btnHJ3.PerformClick()
+                   Assert.Equal("250.0000", getFieldValue("tbyssysxm", "DAT11", "where EXP3=702 and DAT07N=1"))
+                   Dim page As String = ""
+                   Answering(Sub() frm.btnPrint.PerformClick(), Sub(f, text)
+                                                                    If f.Controls.OfType(Of RadioButton).Any() Then
+                                                                        f.AcceptButton.PerformClick()
+                                                                    Else
+                                                                        page = f.Controls.OfType(Of Microsoft.Reporting.WinForms.ReportViewer).Single().PageText
+                                                                        f.Close()
+                                                                    End If
+                                                                End Sub)
+                   Assert.StartsWith("RALBETRA.repYstzd.rdlc", page)
+                   Dim home = frm.MdiParent.MdiChildren.OfType(Of ufrmsysFace_YS).First()
+                   Dim expense = OpenFromHome(Of BudgetExpenseForm)(home, home.btn41_BXD)
+                   expense.btnAdd.PerformClick()
+                   expense.txt1KMBH.Text = "A702"
+                   Answering(Sub() Raise(expense.txt1KMBH, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("科目代号", "A702"))
+                   Answering(Sub() Raise(expense.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("编号", "01"))
+                   Assert.Equal("1250", expense.txt1YSJE.Text)
+                   Dim subjects = OpenFromHome(Of BudgetSubjectForm)(home, home.btn32_YSBZ)
+                   subjects.TextBox1.Text = "A702"
+                   subjects.tcMain.SelectedTab = subjects.tabPage1
+                   subjects.btnFind.PerformClick()
+                   Raise(subjects.dgvView, "OnDoubleClick", EventArgs.Empty)
+                   Assert.Equal(250D, CDec(subjects.dgvMain.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("KMBH").Value) = "01").Cells("DAT11").Value))
+               End Sub)
+    End Sub
+End Class
