@@ -427,6 +427,8 @@ CREATE TABLE tbsysmenusub (
   HJ3_JSZT VARCHAR(20),
   T19 VARCHAR(50),
   T20 VARCHAR(50),
+  -- A report's query, handed to its form in pubStrTmp2.
+  REPSQL VARCHAR(500),
   PRIMARY KEY (EVENT)
 );
 
@@ -488,7 +490,8 @@ CREATE VIEW vtbyssyspzmx AS
 
 DELIMITER //
 -- Posting (过账: GZNAM filled) makes a voucher's lines count against their budget objects, matched
--- by subject (KMID = EXP3), object (KHID = DAT07N) and the department flag (E4 = ISQMTH): a
+-- by subject (KMID = EXP3), object (KHID = DAT07N), the department flag (E4 = ISQMTH) and the
+-- budget period (DW = DWRATE): a
 -- reimbursement's DFE into the posted DAT12, an adjustment's JFE less DFE into the adjustment
 -- DAT11. Undoing the posting takes them back.
 CREATE TRIGGER tbyssyspz_post AFTER UPDATE ON tbyssyspz FOR EACH ROW
@@ -498,14 +501,76 @@ BEGIN
   IF IFNULL(OLD.GZNAM, '') <> '' AND IFNULL(NEW.GZNAM, '') = '' THEN SET sign = -1; END IF;
   IF sign <> 0 THEN
     UPDATE tbyssysxm x JOIN (
-      SELECT KMID, KHID, E4, SUM(IFNULL(DFE, 0)) DFE, SUM(IFNULL(JFE, 0) - IFNULL(DFE, 0)) TZ
-        FROM tbyssyspzd WHERE BH = NEW.SYSBH GROUP BY KMID, KHID, E4) d
+      SELECT KMID, KHID, E4, DW, SUM(IFNULL(DFE, 0)) DFE, SUM(IFNULL(JFE, 0) - IFNULL(DFE, 0)) TZ
+        FROM tbyssyspzd WHERE BH = NEW.SYSBH GROUP BY KMID, KHID, E4, DW) d
       ON x.EXP3 = d.KMID AND x.DAT07N = d.KHID AND IFNULL(x.ISQMTH, 0) = IF(d.E4 = 'T', 1, 0)
+         AND (IFNULL(d.DW, '') = '' OR x.DWRATE = d.DW)
     SET x.DAT12 = IFNULL(x.DAT12, 0) + IF(NEW.PZZ = 'S', 0, sign * d.DFE),
         x.DAT11 = IFNULL(x.DAT11, 0) + IF(NEW.PZZ = 'S', sign * d.TZ, 0);
   END IF;
 END //
 DELIMITER ;
+
+-- The reports of the home page, for the budget year Y and month M of tbcwparam.
+CREATE VIEW vysparam AS
+  SELECT CAST(MAX(CASE WHEN NAMSTR = 'ysnownian' THEN VALNUM END) AS SIGNED) Y,
+         CAST(MAX(CASE WHEN NAMSTR = 'ysnowyue' THEN VALNUM END) AS SIGNED) M
+    FROM tbcwparam;
+
+-- Each budget object's figures in this period, the previous one and the same one last year: budget,
+-- adjustment, posted and unposted reimbursement, balance. The period code DWRATE is a year (2026),
+-- a quarter (20264) or a month (202612).
+CREATE VIEW vysobject AS
+  SELECT c.KMLB, c.KMBH, c.KMNAM, c.OBJBH, c.OBJNAM,
+         IF(c.CUR, c.YS, 0) DAT02, IF(c.CUR, c.TZ, 0) DAT11, IF(c.CUR, c.BX, 0) DAT12, IF(c.CUR, c.WGZ, 0) WGZJE, IF(c.CUR, c.YS + c.TZ - c.BX, 0) DAT92,
+         IF(c.PRE, c.YS, 0) DAT01, IF(c.PRE, c.TZ, 0) DAT13, IF(c.PRE, c.BX, 0) DAT14, IF(c.PRE, c.YS + c.TZ - c.BX, 0) DAT91,
+         IF(c.SAM, c.YS, 0) DAT05, IF(c.SAM, c.TZ, 0) DAT15, IF(c.SAM, c.BX, 0) DAT16, IF(c.SAM, c.YS + c.TZ - c.BX, 0) DAT93
+  FROM (
+    SELECT k.TYPNAM KMLB, k.KMBH, k.KMMC KMNAM, x.KMBH OBJBH, x.KMMC OBJNAM,
+           IFNULL(x.DAT02, 0) YS, IFNULL(x.DAT11, 0) TZ, IFNULL(x.DAT12, 0) BX,
+           IFNULL((SELECT SUM(e.DGZ) FROM vtbyssysxmye e WHERE e.EXP3 = x.EXP3 AND e.DAT07N = x.DAT07N AND e.ISQMTH = IFNULL(x.ISQMTH, 0)), 0) WGZ,
+           x.DWRATE = CASE CHAR_LENGTH(x.DWRATE) WHEN 4 THEN p.Y WHEN 5 THEN p.Y * 10 + CEIL(p.M / 3) ELSE p.Y * 100 + p.M END CUR,
+           x.DWRATE = CASE CHAR_LENGTH(x.DWRATE) WHEN 4 THEN p.Y - 1 WHEN 5 THEN IF(p.M > 3, p.Y * 10 + CEIL(p.M / 3) - 1, (p.Y - 1) * 10 + 4)
+                      ELSE IF(p.M > 1, p.Y * 100 + p.M - 1, (p.Y - 1) * 100 + 12) END PRE,
+           x.DWRATE = CASE CHAR_LENGTH(x.DWRATE) WHEN 4 THEN p.Y - 1 WHEN 5 THEN (p.Y - 1) * 10 + CEIL(p.M / 3) ELSE (p.Y - 1) * 100 + p.M END SAM
+      FROM tbyssysxm x JOIN tbyssyskm k ON k.SYSBH = x.EXP3 CROSS JOIN vysparam p) c;
+
+-- 预算状况 (by subject and budget object) and 预算总表 (by category and subject).
+CREATE VIEW vysstatus AS
+  SELECT KMNAM KM, OBJNAM KMMC, SUM(DAT02) DAT02, SUM(DAT11) DAT11, SUM(DAT12) DAT12, SUM(WGZJE) WGZJE, SUM(DAT92) DAT92,
+         SUM(DAT01) DAT01, SUM(DAT13) DAT13, SUM(DAT14) DAT14, SUM(DAT91) DAT91,
+         SUM(DAT05) DAT05, SUM(DAT15) DAT15, SUM(DAT16) DAT16, SUM(DAT93) DAT93, KMBH, OBJBH
+    FROM vysobject GROUP BY KMBH, KMNAM, OBJBH, OBJNAM;
+
+CREATE VIEW vystotal AS
+  SELECT KMLB KM, KMNAM KMMC, SUM(DAT02) DAT02, SUM(DAT11) DAT11, SUM(DAT12) DAT12, SUM(WGZJE) WGZJE, SUM(DAT92) DAT92,
+         SUM(DAT01) DAT01, SUM(DAT13) DAT13, SUM(DAT14) DAT14, SUM(DAT91) DAT91,
+         SUM(DAT05) DAT05, SUM(DAT15) DAT15, SUM(DAT16) DAT16, SUM(DAT93) DAT93, KMBH
+    FROM vysobject GROUP BY KMLB, KMBH, KMNAM;
+
+-- Each reimbursement line's amount in this month, the last one and the same one last year, by the
+-- voucher's budget year and month.
+CREATE VIEW vybxline AS
+  SELECT k.TYPNAM KMLB, d.KMBH, d.KMMC KMNAM, d.KHBH OBJBH, d.KHJC OBJNAM,
+         IF(p.YERS = y.Y AND p.YUES = y.M, IFNULL(d.DFE, 0), 0) DAT31,
+         IF(p.YERS * 12 + p.YUES = y.Y * 12 + y.M - 1, IFNULL(d.DFE, 0), 0) DAT32,
+         IF(p.YERS = y.Y - 1 AND p.YUES = y.M, IFNULL(d.DFE, 0), 0) DAT33
+    FROM tbyssyspzd d JOIN tbyssyspz p ON p.SYSBH = d.BH LEFT JOIN tbyssyskm k ON k.SYSBH = d.KMID CROSS JOIN vysparam y
+   WHERE p.PZZ = 'Z';
+
+-- 报销状况 (by subject and budget object) and 报销总表 (by category and subject): the months and
+-- the change on the last month (环比) and on last year's month (同比) in percent.
+CREATE VIEW vybxstatus AS
+  SELECT KMNAM KM, OBJNAM KMMC, SUM(DAT31) DAT31, SUM(DAT32) DAT32, SUM(DAT33) DAT33,
+         ROUND((SUM(DAT31) - SUM(DAT32)) * 100 / NULLIF(SUM(DAT32), 0), 2) DATH,
+         ROUND((SUM(DAT31) - SUM(DAT33)) * 100 / NULLIF(SUM(DAT33), 0), 2) DATT, KMBH, OBJBH
+    FROM vybxline GROUP BY KMBH, KMNAM, OBJBH, OBJNAM;
+
+CREATE VIEW vybxtotal AS
+  SELECT KMLB KM, KMNAM KMMC, SUM(DAT31) DAT31, SUM(DAT32) DAT32, SUM(DAT33) DAT33,
+         ROUND((SUM(DAT31) - SUM(DAT32)) * 100 / NULLIF(SUM(DAT32), 0), 2) DATH,
+         ROUND((SUM(DAT31) - SUM(DAT33)) * 100 / NULLIF(SUM(DAT33), 0), 2) DATT, KMBH
+    FROM vybxline GROUP BY KMLB, KMBH, KMNAM;
 
 CREATE DATABASE IF NOT EXISTS dbo CHARACTER SET utf8mb4;
 

@@ -109,3 +109,10 @@ INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
   FROM (SELECT '250021' BH UNION ALL SELECT '250022') b CROSS JOIN (
     SELECT 'PZRQ' COLNAM, '日期' CAPTION, 80 WIDTH, 1 PX UNION ALL
     SELECT 'PZBH', '单据号', 80, 2) c;
+
+INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, REPSQL) VALUES
+  (250040, 'ufrmYsgroup', '250040', 'select * from vysstatus order by KMBH, OBJBH'),
+  (250050, 'ufrmYsgroup', '250050', 'select * from vystotal order by KM, KMBH'),
+  (250080, 'ufrmYsgroup_Y', '250080', 'select * from vybxstatus order by KMBH, OBJBH'),
+  (250070, 'ufrmYsgroup_Y', '250070', 'select * from vybxtotal order by KM, KMBH'),
+  (250060, 'ufrmRepOne', '250060', 'select PZRQ 日期, PZBH 单据号, ZY 摘要, KMMC 科目, KHJC 预算对象, DFE 报销金额, EMPNAM 人员 from vtbyssyspzmx where PZZ = ''Z'' order by PZRQ, PZBH, XC');

@@ -16,8 +16,18 @@ Public Class ufrmMain
         ShowForm(Me, "RALBETRA.ufrmsysFace_YS", "")
     End Sub
 
-    ''' <summary>Creates the form by its full name, with the event code as its Tag, inside the main window.</summary>
+    ''' <summary>
+    ''' Creates the form by its full name, with the event code as its Tag, inside the main window. A
+    ''' report's query (REPSQL of the event) goes to pubStrTmp2, its old value to pubStrTmp1.
+    ''' </summary>
     Public Function ShowForm(ByVal owner As Form, ByVal frmName As String, ByVal eventCode As String) As Form
+        Dim cmd As New System.Data.OleDb.OleDbCommand("select REPSQL from tbsysmenusub where EVENT=?", pubConn)
+        cmd.Parameters.Add(New System.Data.OleDb.OleDbParameter With {.Value = Val(eventCode)})
+        Dim repSql = readValue(cmd.ExecuteScalar())
+        If repSql <> "" Then
+            pubStrTmp1 = pubStrTmp2
+            pubStrTmp2 = repSql
+        End If
         Dim frm = CType(GetType(ufrmMain).Assembly.CreateInstance(frmName), Form)
         frm.Tag = eventCode
         frm.MdiParent = Me

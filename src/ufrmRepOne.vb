@@ -1,8 +1,26 @@
+Imports System.Data.OleDb
 Imports MicoLibrary.sysUtils
 
-''' <summary>The report forms' base of grids; RowMergeView shows a grouped column's repeated cells as one.</summary>
+''' <summary>A report of rows as they come (报销明细表): the query in pubStrTmp2, which gets back the value kept in pubStrTmp1.</summary>
 Public Class ufrmRepOne
     Inherits Form
+
+    Protected Friend WithEvents dgvView As New RowMergeView With {.Name = "dgvView", .Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False}
+
+    Public Sub New()
+        Text = readValue("报销明细表", ShowTyp)
+        Size = New Size(900, 600)
+        Controls.Add(dgvView)
+        AddHandler dgvView.RowPostPaint, AddressOf RowPostPaint
+        AddHandler dgvView.DataError, AddressOf grdDataError
+    End Sub
+
+    Private Sub ufrmRepOne_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        Dim dt As New DataTable("TBREPLIST")
+        Call New OleDbDataAdapter With {.SelectCommand = New OleDbCommand(pubStrTmp2, pubConn)}.Fill(dt)
+        dgvView.DataSource = dt
+        pubStrTmp2 = pubStrTmp1
+    End Sub
 
     ''' <summary>A grid that, with isMergeModel on, paints the cells of the columns in MergeColumnNames that repeat the row above as one cell.</summary>
     Public Class RowMergeView

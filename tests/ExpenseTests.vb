@@ -5,7 +5,7 @@ Public Class ExpenseTests
     ' A leaf subject with two budget objects: department 财务部 (budget 1000, refused over budget)
     ' and department 销售部 (budget 500, asked about).
     Friend Shared Sub MakeBudget(ByVal sysbh As Integer, ByVal code As String)
-        ExecSQL("insert into tbyssyskm (SYSBH,KMBH,KMMC,MEMO,HSWB,HSWBMC,SHJG,EXP3,TMP5,DWRATE) values (" & sysbh & "," & AddYh(code, 3) & ",N'测试" & code & "',N'测试" & code & "','N',N'年度预算',1,0,0,2026)", False, Nothing, True, pubComm2)
+        ExecSQL("insert into tbyssyskm (SYSBH,KMBH,KMMC,MEMO,TYPNAM,HSWB,HSWBMC,SHJG,EXP3,TMP5,DWRATE) values (" & sysbh & "," & AddYh(code, 3) & ",N'测试" & code & "',N'测试" & code & "',N'办公费','N',N'年度预算',1,0,0,2026)", False, Nothing, True, pubComm2)
         ExecSQL("insert into tbyssysxm (EXP3,DAT07N,ISQMTH,KMBH,KMMC,DWRATE,DAT02,DAT11,DAT12,EASYCODE,QTHSXM,SHJG) values " &
                 "(" & sysbh & ",1,1,'01',N'财务部',2026,1000,0,0,N'超预算拒绝',N'专款专用',1)," &
                 "(" & sysbh & ",2,1,'02',N'销售部',2026,500,0,0,N'超预算提醒',N'专款专用',1)", False, Nothing, True, pubComm2)

@@ -32,6 +32,10 @@ Public Module Ui
                      Catch ex As Exception
                          failure = ExceptionDispatchInfo.Capture(ex)
                      Finally
+                         ' The windows are disposed here, on their own thread, not by the finalizer.
+                         For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                             f.Dispose()
+                         Next
                          done.Set()
                      End Try
                  End Sub)
@@ -100,7 +104,7 @@ Public Module Ui
     End Sub
 
     ''' <summary>Makes the window the active one, as a user's click does.</summary>
-    Private Sub Activate(ByVal main As Form)
+    Public Sub Activate(ByVal main As Form)
         main.Activate()
         For i = 1 To 40
             Application.DoEvents()
