@@ -99,6 +99,13 @@ Public Class TripTests
                    frm.btnHJ3.PerformClick()
                    Assert.True(frm.picSH.Visible)
                    Assert.Equal("管理员||管理员", getFieldValue("tbrsqjd", "concat_ws('|',SHNAM,QRNAM,LDNAM)", "where DJNO=" & AddYh(number, 3)))
+                   Dim page As String = ""
+                   Answering(Sub() frm.btnPrint.PerformClick(), Sub(f, text)
+                                                                    page = f.Controls.OfType(Of Microsoft.Reporting.WinForms.ReportViewer).Single().PageText
+                                                                    f.Close()
+                                                                End Sub)
+                   Assert.StartsWith("RALBETRA.repHrcfd.rdlc", page)
+                   Assert.Contains("展会", page)
                    Messages(Sub() frm.btnDel.PerformClick(), DialogResult.Yes)
                    Assert.Equal("0", getFieldValue("tbrsqjd", "count(*)", "where DJNO=" & AddYh(number, 3)))
                End Sub)
