@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports MicoLibrary.sysUtils
 
 ''' <summary>锁定屏幕: covers the program until the signed-in user's password is typed.</summary>
@@ -25,10 +24,7 @@ Public Class ufrmXLck
     End Sub
 
     Private Sub btnUnlock_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUnlock.Click
-        Dim cmd As New OleDbCommand("select count(*) from tbsysuser where USERNO=? and PWD=?", pubConn)
-        cmd.Parameters.Add(New OleDbParameter With {.Value = pubEmpNo})
-        cmd.Parameters.Add(New OleDbParameter With {.Value = txtPwd.Text})
-        If CInt(cmd.ExecuteScalar()) = 0 Then
+        If Not ufrmXPwd.PasswordIs(txtPwd.Text) Then
             MsgBox(readValue("密码错误！", ShowTyp))
             txtPwd.Clear()
             Exit Sub

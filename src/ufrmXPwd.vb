@@ -24,11 +24,16 @@ Public Class ufrmXPwd
         CancelButton = btnCancel
     End Sub
 
-    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+    ''' <summary>The password is the signed-in user's.</summary>
+    Friend Shared Function PasswordIs(ByVal password As String) As Boolean
         Dim cmd As New OleDbCommand("select count(*) from tbsysuser where USERNO=? and PWD=?", pubConn)
         cmd.Parameters.Add(New OleDbParameter With {.Value = pubEmpNo})
-        cmd.Parameters.Add(New OleDbParameter With {.Value = txtOld.Text})
-        If CInt(cmd.ExecuteScalar()) = 0 Then
+        cmd.Parameters.Add(New OleDbParameter With {.Value = password})
+        Return CInt(cmd.ExecuteScalar()) > 0
+    End Function
+
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+        If Not PasswordIs(txtOld.Text) Then
             MsgBox(readValue("原密码错误！", ShowTyp))
             Exit Sub
         End If
@@ -36,9 +41,9 @@ Public Class ufrmXPwd
             MsgBox(readValue("两次输入的新密码不一致！", ShowTyp))
             Exit Sub
         End If
-        cmd.CommandText = "update tbsysuser set PWD=? where USERNO=?"
-        cmd.Parameters(0).Value = txtNew1.Text
-        cmd.Parameters(1).Value = pubEmpNo
+        Dim cmd As New OleDbCommand("update tbsysuser set PWD=? where USERNO=?", pubConn)
+        cmd.Parameters.Add(New OleDbParameter With {.Value = txtNew1.Text})
+        cmd.Parameters.Add(New OleDbParameter With {.Value = pubEmpNo})
         cmd.ExecuteNonQuery()
         MsgBox(readValue("密码修改成功！", ShowTyp))
         DialogResult = DialogResult.OK
