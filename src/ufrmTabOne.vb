@@ -277,6 +277,11 @@ Public Class ufrmTabOne
         If user IsNot Nothing Then user.Text = If(undo, "", pubEmpNam)
         If gh IsNot Nothing Then gh.Text = If(undo, "", pubEmpNo)
         If dat IsNot Nothing Then dat.Text = If(undo, "", Format(Now, "yyyy-MM-dd HH:mm"))
+        ' The stage's boxes go into the record's columns they name, for a form that saves no others.
+        Dim dr = edtForm.Mainds.Tables(MastTab()).Rows.Find(lbSysbh.Text)
+        For Each c In {stat, user, dat, gh}
+            If dr IsNot Nothing AndAlso c IsNot Nothing AndAlso dr.Table.Columns.Contains(readValue(c.Tag)) Then dr(CStr(c.Tag)) = c.Text
+        Next
         ShowSigns()
         oSavData()
     End Sub

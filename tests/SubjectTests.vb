@@ -134,7 +134,7 @@ Public Class SubjectTests
     End Sub
 
     <Fact>
-    Public Sub ASubjectIsEditedAndDeletedWithItsObjects()
+    Public Sub ASubjectIsEditedReviewedAndDeletedWithItsObjects()
         Ui.Run(Sub()
                    Dim frm = OpenSubjects()
                    Dim code = AddSubject(frm, "通讯", "办公费")
@@ -146,6 +146,8 @@ Public Class SubjectTests
                    frm.SubjectNameBox.Text = "通讯费"
                    frm.btnSave.PerformClick()
                    Assert.Equal("通讯费", getFieldValue("tbyssyskm", "KMMC", "where SYSBH=" & id))
+                   frm.btnHJ1.PerformClick()
+                   Assert.Equal("已审核|管理员", frm.ReviewStatusText.Text & "|" & getFieldValue("tbyssyskm", "SHGH", "where SYSBH=" & id))
                    Messages(Sub() frm.btnDel.PerformClick(), DialogResult.Yes)
                    Assert.Equal("0|0", getFieldValue("tbyssyskm", "count(*)", "where SYSBH=" & id) & "|" & getFieldValue("tbyssysxm", "count(*)", "where EXP3=" & id))
                End Sub)
