@@ -66,9 +66,7 @@ Public Class AdjustmentTests
                    Dim home = frm.MdiParent.MdiChildren.OfType(Of ufrmsysFace_YS).First()
                    Dim expense = OpenFromHome(Of BudgetExpenseForm)(home, home.btn41_BXD)
                    expense.btnAdd.PerformClick()
-                   expense.txt1KMBH.Text = "A702"
-                   Answering(Sub() Raise(expense.txt1KMBH, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("科目代号", "A702"))
-                   Answering(Sub() Raise(expense.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("编号", "01"))
+                   ExpenseTests.PickSubjectAndObject(expense, "A702", "01")
                    Assert.Equal("1250", expense.txt1YSJE.Text)
                    Dim subjects = OpenFromHome(Of BudgetSubjectForm)(home, home.btn32_YSBZ)
                    subjects.TextBox1.Text = "A702"

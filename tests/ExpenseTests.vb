@@ -26,13 +26,18 @@ Public Class ExpenseTests
                End Sub
     End Function
 
+    ' Picks the line's subject by its code (picker or direct hit) and its budget object through the picker.
+    Friend Shared Sub PickSubjectAndObject(ByVal frm As BudgetExpenseForm, ByVal subject As String, ByVal obj As String)
+        frm.txt1KMBH.Text = subject
+        Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), PickRow("科目代号", subject))
+        Answering(Sub() Raise(frm.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), PickRow("编号", obj))
+    End Sub
+
     ' Enters a line: subject by its code (picker or direct hit), object through its picker, summary and
     ' amount, then 插入; message boxes get reply. Returns their texts.
     Friend Shared Function AddLine(ByVal frm As BudgetExpenseForm, ByVal subject As String, ByVal obj As String, ByVal amount As String, Optional ByVal reply As DialogResult = DialogResult.OK) As List(Of String)
         If Not frm.InsertPanel.Visible Then frm.btnClsone.PerformClick()
-        frm.txt1KMBH.Text = subject
-        Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), PickRow("科目代号", subject))
-        Answering(Sub() Raise(frm.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), PickRow("编号", obj))
+        PickSubjectAndObject(frm, subject, obj)
         frm.SummaryCombo.SelectedIndex = 0
         frm.txt1DF.Text = amount
         Return Messages(Sub() frm.btnIns.PerformClick(), reply)
@@ -102,9 +107,7 @@ Public Class ExpenseTests
                    Assert.Equal("已审核|已复核|已过账|True", String.Join("|", frm.txtSHZT.Text, frm.txtFHZT.Text, frm.txtGZZT.Text, frm.picSHT.Visible))
                    Assert.Equal("200.0000", getFieldValue("tbyssysxm", "DAT12", "where EXP3=603 and DAT07N=1"))
                    frm.btnAdd.PerformClick()
-                   frm.txt1KMBH.Text = "E603"
-                   Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), PickRow("科目代号", "E603"))
-                   Answering(Sub() Raise(frm.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), PickRow("编号", "01"))
+                   PickSubjectAndObject(frm, "E603", "01")
                    Assert.Equal("800", frm.txt1SYYS.Text)
                End Sub)
     End Sub
