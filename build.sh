@@ -27,6 +27,8 @@ setup() {
     GRANT ALL ON ralbetra.* TO 'ralbetra'@'localhost';
     GRANT ALL ON ralbetra_test.* TO 'ralbetra'@'localhost';
     GRANT ALL ON dbo.* TO 'ralbetra'@'localhost';"
+  # The stand-in opener of stubs/ takes the addresses the link buttons hand to the system.
+  export PATH="$PWD/stubs/opener:$PATH"
 }
 
 load_db() { # database name
@@ -49,8 +51,6 @@ case "${1:-}" in
     setup
     dotnet build src/RALBETRA.vbproj -nologo -v q
     mysql -e "USE ralbetra" 2>/dev/null || load_db ralbetra
-    # The stand-in opener of stubs/ takes the addresses the link buttons hand to the system.
-    export PATH="$PWD/stubs/opener:$PATH"
     if [ -n "${DISPLAY:-}" ]; then
       mono src/bin/Debug/net48/RALBETRA.exe
     else

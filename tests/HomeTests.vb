@@ -123,4 +123,22 @@ Public Class HomeTests
                    home.MdiParent.Close()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ALinkButtonHandsItsAddressToTheOpenerAndTheProgramGoesOn()
+        Ui.Run(Sub()
+                   Dim file = IO.Path.GetTempFileName()
+                   Environment.SetEnvironmentVariable("RALBETRA_OPENED", file)
+                   SignIn("SYS01", "admin")
+                   Dim home = OpenHome()
+                   home.btn_1QQ.PerformClick()
+                   For i = 1 To 50
+                       If IO.File.ReadAllText(file) <> "" Then Exit For
+                       Threading.Thread.Sleep(100)
+                   Next
+                   Assert.Equal("tencent://Message/?menu=yes&exe=&uin=10000" & vbLf, IO.File.ReadAllText(file))
+                   Assert.True(home.Visible)
+                   home.MdiParent.Close()
+               End Sub)
+    End Sub
 End Class
