@@ -71,6 +71,7 @@ INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
     SELECT 'EASYCODE', '控制方式', 'CMB', 100, 1, 10 UNION ALL
     SELECT 'SHJG', '启用', 'CHK', 50, 1, 11 UNION ALL
     SELECT 'SHZT', '状态', '', 60, 0, 12 UNION ALL
+    SELECT 'SHGH', '审核人工号', '', 70, 0, 13 UNION ALL
     SELECT 'SHNAM', '审核人', '', 70, 0, 13 UNION ALL
     SELECT 'SHDAT', '审核时间', '', 120, 0, 14) c;
 

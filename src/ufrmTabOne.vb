@@ -179,9 +179,9 @@ Public Class ufrmTabOne
             ShowValue(c, dr(CStr(c.Tag)))
         Next
         lbSysbh.Text = readValue(dr("SYSBH"))
-        ' A stage whose status is not stored shows done where its reviewer is.
+        ' A stage whose status is not stored shows done where this record's reviewer is.
         For Each stage In {Tuple.Create(edtForm.HJ1_Stat, edtForm.HJ1_User, 1), Tuple.Create(edtForm.HJ2_Stat, edtForm.HJ2_User, 2), Tuple.Create(edtForm.HJ3_Stat, edtForm.HJ3_User, 3)}
-            If stage.Item1 IsNot Nothing AndAlso stage.Item2 IsNot Nothing AndAlso stage.Item1.Text = "" Then stage.Item1.Text = readValue(myhashTab("HJ" & stage.Item3 & If(stage.Item2.Text = "", "_KSZT", "_JSZT")))
+            If stage.Item1 IsNot Nothing AndAlso stage.Item2 IsNot Nothing AndAlso (stage.Item1.Text = "" OrElse Not dr.Table.Columns.Contains(readValue(stage.Item1.Tag))) Then stage.Item1.Text = readValue(myhashTab("HJ" & stage.Item3 & If(stage.Item2.Text = "", "_KSZT", "_JSZT")))
         Next
         ShowSigns()
         tcMain.SelectedTab = TabPage2
@@ -210,16 +210,37 @@ Public Class ufrmTabOne
         tcMain.SelectedTab = TabPage2
     End Sub
 
+    ''' <summary>Opens the list's current record as a double-click on it does, with the forms' own handlers.</summary>
     Private Sub btnEdit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEdit.Click
-        dgvView_DoubleClick(dgvView, e)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgvView, {e})
     End Sub
+
+    ' The grids inside the control, at any depth.
+    Private Iterator Function Grids(ByVal parent As Control) As IEnumerable(Of DataGridView)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is DataGridView Then Yield CType(c, DataGridView)
+            For Each inner In Grids(c)
+                Yield inner
+            Next
+        Next
+    End Function
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
         Validate()
+        ' The edit page's grids hand their current edit to their tables, which Validate does not under Mono.
+        For Each grid In Grids(TabPage2)
+            grid.EndEdit()
+            If grid.DataSource IsNot Nothing Then grid.BindingContext(grid.DataSource, grid.DataMember).EndCurrentEdit()
+        Next
         oSavData()
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDel.Click
+        ' On the list page the selected row's record is the one deleted: it is opened as 修改 opens it.
+        If tcMain.SelectedTab Is tabPage1 AndAlso dgvView.CurrentRow IsNot Nothing Then
+            btnEdit_Click(sender, e)
+            tcMain.SelectedTab = tabPage1
+        End If
         If lbSysbh.Text = "" Then Exit Sub
         If MsgBox(readValue("确认删除当前记录吗？", ShowTyp), MsgBoxStyle.YesNo, readValue("提醒", ShowTyp)) <> MsgBoxResult.Yes Then Exit Sub
         If oDelData() Then

@@ -2,8 +2,8 @@ Imports RALBETRA
 
 ''' <summary>The budget subject form as the home button 科目 opens it.</summary>
 Public Class SubjectTests
-    Private Function OpenSubjects() As BudgetSubjectForm
-        SignIn("SYS01", "admin")
+    Private Function OpenSubjects(Optional ByVal user As String = "SYS01", Optional ByVal password As String = "admin") As BudgetSubjectForm
+        SignIn(user, password)
         Dim home = OpenHome()
         Return OpenFromHome(Of BudgetSubjectForm)(home, home.btn31_KM)
     End Function
@@ -112,6 +112,25 @@ Public Class SubjectTests
                    frm.btnDelrow.PerformClick()
                    frm.btnSave.PerformClick()
                    Assert.Equal("2|0", getFieldValue("tbyssysxm", "concat_ws('|',count(*),min(convert(int,SHJG)))", "where EXP3=" & id))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnotherUserTogglingApprovalIsStampedAsItsReviewer()
+        Ui.Run(Sub()
+                   Dim frm = OpenSubjects()
+                   Dim code = AddSubject(frm, "邮寄", "办公费")
+                   Batch(frm.btnDept, "100")
+                   frm.btnSave.PerformClick()
+                   Dim id = frm.lbSysbh.Text
+                   frm.MdiParent.Close()
+                   frm = OpenSubjects("E001", "123")
+                   frm.dgvView.CurrentCell = frm.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("KMBH").Value = code).Cells(0)
+                   Raise(frm.dgvView, "OnDoubleClick", EventArgs.Empty)
+                   ClickCell(frm.dgvMain.Rows(0).Cells("SHJG"))
+                   ClickCell(frm.dgvMain.Rows(0).Cells("KMMC"))
+                   frm.btnSave.PerformClick()
+                   Assert.Equal("0|E001|张三|" & Format(Today, "yyyy-MM-dd"), getFieldValue("tbyssysxm", "concat_ws('|',convert(int,SHJG),SHGH,SHNAM,left(SHDAT,10))", "where EXP3=" & id & " and KMBH=" & AddYh(frm.dgvMain.Rows(0).Cells("KMBH").Value)))
                End Sub)
     End Sub
 

@@ -92,6 +92,23 @@ Public Module Ui
         control.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
     End Sub
 
+    ''' <summary>Clicks the cell with the mouse, as a user does.</summary>
+    Public Sub ClickCell(ByVal cell As DataGridViewCell)
+        Dim grid = cell.DataGridView
+        Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, cell.RowIndex, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        For Each onEvent In {"OnMouseDown", "OnClick", "OnMouseClick", "OnMouseUp"}
+            Raise(grid, onEvent, e)
+        Next
+    End Sub
+
+    ''' <summary>Clicks the cell and types the text into its editor; the value is handed on when the user leaves the cell.</summary>
+    Public Sub TypeIntoCell(ByVal cell As DataGridViewCell, ByVal text As String)
+        ClickCell(cell)
+        cell.DataGridView.BeginEdit(True)
+        cell.DataGridView.EditingControl.Text = text
+    End Sub
+
     ''' <summary>Signs in through the program's sign-in window.</summary>
     Public Sub SignIn(ByVal user As String, ByVal password As String)
         Dim frm As New RALBETRA.ufrmLogin

@@ -110,4 +110,23 @@ Public Class TripTests
                    Assert.Equal("0", getFieldValue("tbrsqjd", "count(*)", "where DJNO=" & AddYh(number, 3)))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheExpenseClerkByNumberIsSavedAndFoundAgain()
+        Ui.Run(Sub()
+                   Dim frm = OpenTrips()
+                   frm.btnAdd.PerformClick()
+                   frm.txtJSRQ.Text = Format(Today, "yyyy-MM-dd")
+                   frm.txtCFGH.Text = "E001"
+                   Raise(frm.txtCFGH, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                   Assert.Equal("张三", frm.txtCFNAM.Text)
+                   frm.btnSave.PerformClick()
+                   Dim number = frm.txtBH.Text
+                   frm.btnAdd.PerformClick()
+                   frm.dgvView.CurrentCell = frm.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("DJNO").Value = number).Cells(0)
+                   Raise(frm.dgvView, "OnDoubleClick", EventArgs.Empty)
+                   Assert.Equal("E001|张三", frm.txtCFGH.Text & "|" & frm.txtCFNAM.Text)
+                   Assert.Equal("E001", getFieldValue("tbrsqjd", "CFGH", "where DJNO=" & AddYh(number, 3)))
+               End Sub)
+    End Sub
 End Class
