@@ -224,4 +224,32 @@ Public Class ExpenseTests
                    Assert.Contains("汇票", frm.SettlementMethodCombo.Items.Cast(Of String))
                End Sub)
     End Sub
+
+    ' Selects the voucher's row in the list.
+    Private Sub SelectInList(ByVal frm As BudgetExpenseForm, ByVal sysbh As String)
+        frm.tcMain.SelectedTab = frm.tabPage1
+        frm.dgvView.CurrentCell = frm.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("SYSBH").Value) = sysbh).Cells(0)
+    End Sub
+
+    <Fact>
+    Public Sub EditOpensTheSelectedVoucherWithItsLinesAndReviewStatuses()
+        Ui.Run(Sub()
+                   MakeBudget(609, "E609")
+                   Dim frm = NewVoucher()
+                   AddLine(frm, "E609", "01", "10")
+                   frm.btnSave.PerformClick()
+                   Dim first = frm.lbSysbh.Text
+                   frm.btnAdd.PerformClick()
+                   AddLine(frm, "E609", "02", "20")
+                   frm.btnSave.PerformClick()
+                   frm.btnHJ1.PerformClick()
+                   frm.btnHJ3.PerformClick()
+                   SelectInList(frm, first)
+                   frm.btnEdit.PerformClick()
+                   Assert.Equal("10.0000|未审核|未复核|未过账", String.Join("|", frm.txtXX.Text, frm.txtSHZT.Text, frm.txtFHZT.Text, frm.txtGZZT.Text))
+                   frm.btnSave.PerformClick()
+                   frm.btnHJ1.PerformClick()
+                   Assert.Equal("1|管理员", getFieldValue("tbyssyspzd", "count(*)", "where BH=" & first) & "|" & getFieldValue("tbyssyspz", "SHNAM", "where SYSBH=" & first))
+               End Sub)
+    End Sub
 End Class

@@ -124,6 +124,8 @@ Public Class SubjectTests
                    frm.btnSave.PerformClick()
                    Dim id = frm.lbSysbh.Text
                    frm.MdiParent.Close()
+                   ' The password test may have changed E001's password.
+                   ExecSQL("update tbsysuser set PWD='123' where USERNO='E001'", False, Nothing, True, pubComm2)
                    frm = OpenSubjects("E001", "123")
                    frm.dgvView.CurrentCell = frm.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("KMBH").Value = code).Cells(0)
                    Raise(frm.dgvView, "OnDoubleClick", EventArgs.Empty)
@@ -131,6 +133,53 @@ Public Class SubjectTests
                    ClickCell(frm.dgvMain.Rows(0).Cells("KMMC"))
                    frm.btnSave.PerformClick()
                    Assert.Equal("0|E001|张三|" & Format(Today, "yyyy-MM-dd"), getFieldValue("tbyssysxm", "concat_ws('|',convert(int,SHJG),SHGH,SHNAM,left(SHDAT,10))", "where EXP3=" & id & " and KMBH=" & AddYh(frm.dgvMain.Rows(0).Cells("KMBH").Value)))
+               End Sub)
+    End Sub
+
+    ' Selects the subject's row in the list.
+    Private Sub SelectInList(ByVal frm As BudgetSubjectForm, ByVal code As String)
+        frm.tcMain.SelectedTab = frm.tabPage1
+        frm.dgvView.CurrentCell = frm.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("KMBH").Value = code).Cells(0)
+    End Sub
+
+    <Fact>
+    Public Sub EditOpensTheSelectedSubjectWithItsObjectsAndTotal()
+        Ui.Run(Sub()
+                   Dim frm = OpenSubjects()
+                   Dim code = AddSubject(frm, "快递", "办公费")
+                   Batch(frm.btnDept, "1000")
+                   frm.btnSave.PerformClick()
+                   frm.btnAdd.PerformClick()
+                   SelectInList(frm, code)
+                   frm.btnEdit.PerformClick()
+                   frm.btnSave.PerformClick()
+                   Assert.Equal("3000.0000|3", getFieldValue("tbyssyskm", "DAT02", "where KMBH=" & AddYh(code)) & "|" & getFieldValue("tbyssysxm x join tbyssyskm k on k.SYSBH=x.EXP3", "count(*)", "where k.KMBH=" & AddYh(code)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOnTheListDeletesTheSelectedSubject()
+        Ui.Run(Sub()
+                   Dim frm = OpenSubjects()
+                   Dim first = AddSubject(frm, "水费", "办公费")
+                   Dim second = AddSubject(frm, "电费", "办公费")
+                   SelectInList(frm, first)
+                   Messages(Sub() frm.btnDel.PerformClick(), DialogResult.Yes)
+                   Assert.Equal("0|1", getFieldValue("tbyssyskm", "count(*)", "where KMBH=" & AddYh(first)) & "|" & getFieldValue("tbyssyskm", "count(*)", "where KMBH=" & AddYh(second)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveTakesTheAmountStillBeingTypedInAnObjectRow()
+        Ui.Run(Sub()
+                   Dim frm = OpenSubjects()
+                   AddSubject(frm, "租金", "办公费")
+                   Batch(frm.btnDept, "1000")
+                   frm.btnSave.PerformClick()
+                   TypeIntoCell(frm.dgvMain.Rows(0).Cells("DAT02"), "2500")
+                   frm.btnSave.PerformClick()
+                   Dim id = frm.lbSysbh.Text
+                   Assert.Equal("4500.0000|2500.0000", getFieldValue("tbyssyskm", "DAT02", "where SYSBH=" & id) & "|" & getFieldValue("tbyssysxm", "max(DAT02)", "where EXP3=" & id))
                End Sub)
     End Sub
 
