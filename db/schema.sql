@@ -429,6 +429,8 @@ CREATE TABLE tbsysmenusub (
   T20 VARCHAR(50),
   -- A report's query, handed to its form in pubStrTmp2.
   REPSQL VARCHAR(500),
+  -- The condition that limits the form's list and detail list to its own records (Limitwhe).
+  LIMITWHE VARCHAR(200),
   PRIMARY KEY (EVENT)
 );
 
@@ -476,12 +478,12 @@ CREATE VIEW vTbysdeptandemp AS
   SELECT e.SYSBH, e.員工編號, e.員工姓名, '个人预算', IFNULL(d.SYSID, 0), e.部門, e.DEPT
     FROM employees e LEFT JOIN departments d ON d.部門編號 = e.部門;
 
--- What the voucher lines not yet posted book against each budget object (DGZ).
+-- What the reimbursement lines (letter Z) not yet posted book against each budget object (DGZ).
 CREATE VIEW vtbyssysxmye AS
   SELECT d.KMID EXP3, d.KHID DAT07N, (CASE WHEN d.E4 = 'T' THEN 1 ELSE 0 END) ISQMTH,
          IFNULL(d.DFE, 0) - IFNULL(d.JFE, 0) DGZ
     FROM tbyssyspzd d JOIN tbyssyspz p ON p.SYSBH = d.BH
-   WHERE IFNULL(p.GZNAM, '') = '';
+   WHERE IFNULL(p.GZNAM, '') = '' AND p.PZZ = 'Z';
 
 -- The voucher lines with their voucher: the detail list of the voucher forms (SEARCHTABNAM).
 CREATE VIEW vtbyssyspzmx AS

@@ -78,9 +78,9 @@ INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
 INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, MASTTAB, MASTKEYSTR, MASTDAT, ZD1, ZD2, ZD3, ZD4, ORDERPX, AUTOBH, HJ1_KSZT, HJ2_KSZT, HJ3_KSZT, HJ1_JSZT, HJ2_JSZT, HJ3_JSZT) VALUES
   (170130, 'BusinessTripForm', '170130', 'tbrsqjd', 'DJNO', 'DAT', 'DJNO', 'NAM', 'BM', 'NR', 'order by DJNO', '1', '未审核', '未确认', '未批准', '已审核', '已确认', '已批准');
 
-INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, MASTTAB, MASTKEYSTR, MASTDAT, DETTAB1, DGRDDET1, SEARCHTABNAM, ZD1, ZD2, ZD3, ZD4, ORDERPX, AUTOBH, HJ1_KSZT, HJ2_KSZT, HJ3_KSZT, HJ1_JSZT, HJ2_JSZT, HJ3_JSZT)
-  SELECT e.EVENT, e.FRMNAM, e.EVENT, 'tbyssyspz', 'PZBH', 'PZRQ', 'tbyssyspzd', 'tbyssyspzd', 'vtbyssyspzmx', 'PZBH', 'EMPNAM', 'MEMO', 'CKXX', 'order by PZRQ,PZBH', '1', '未审核', '未复核', '未过账', '已审核', '已复核', '已过账'
-  FROM (SELECT 250021 EVENT, 'BudgetExpenseForm' FRMNAM UNION ALL SELECT 250022, 'ufrmYssystz') e;
+INSERT INTO tbsysmenusub (EVENT, FRMNAM, BH, MASTTAB, MASTKEYSTR, MASTDAT, DETTAB1, DGRDDET1, SEARCHTABNAM, ZD1, ZD2, ZD3, ZD4, ORDERPX, AUTOBH, HJ1_KSZT, HJ2_KSZT, HJ3_KSZT, HJ1_JSZT, HJ2_JSZT, HJ3_JSZT, LIMITWHE)
+  SELECT e.EVENT, e.FRMNAM, e.EVENT, 'tbyssyspz', 'PZBH', 'PZRQ', 'tbyssyspzd', 'tbyssyspzd', 'vtbyssyspzmx', 'PZBH', 'EMPNAM', 'MEMO', 'CKXX', 'order by PZRQ,PZBH', '1', '未审核', '未复核', '未过账', '已审核', '已复核', '已过账', e.LIMITWHE
+  FROM (SELECT 250021 EVENT, 'BudgetExpenseForm' FRMNAM, 'PZZ=''Z''' LIMITWHE UNION ALL SELECT 250022, 'ufrmYssystz', 'PZZ=''S''') e;
 
 INSERT INTO tbsysgrid (BH, TABNAM, COLNAM, CAPTION, COLTYP, WIDTH, ISEDIT, PX)
   SELECT b.BH, t.TABNAM, c.COLNAM, c.CAPTION, c.COLTYP, c.WIDTH, c.ISEDIT, c.PX + t.PX0

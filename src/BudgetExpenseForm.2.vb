@@ -272,7 +272,6 @@ Partial Public Class BudgetExpenseForm
                 Else
                     dgvMain.Rows(e.RowIndex).Cells("BBJE").Value = dgvMain.Rows(e.RowIndex).Cells("SL").Value * dgvMain.Rows(e.RowIndex).Cells("DJ").Value
                 End If
-                dgvMain.CurrentCell = dgvMain.Rows(e.RowIndex).Cells("BBJE")
             End If
 
             ' Both totals are recomputed from table D1 after any cell change. Any exception

@@ -269,6 +269,7 @@ Partial Public Class BudgetExpenseForm
             '凭证头
             If grdEdit1.CurrentRow IsNot Nothing Then
                 CType(grdEdit1.CurrentRow.DataBoundItem, DataRowView).Delete()
+                grdDoubleClick(sender, e)
             Else
                 MsgBox(sysUtils.readValue("请点击要删除的行以后再删除", sysUtils.ShowTyp))
             End If

@@ -21,12 +21,12 @@ Public Class ufrmMore
     Protected Friend WithEvents pnlDetlook As New Panel With {.Dock = DockStyle.Left, .Width = 545}
     Protected Friend WithEvents pnlDetlook1 As New Panel With {.Location = New Point(3, 3), .Size = New Size(537, 63)}
     Protected Friend WithEvents pnlDetlook3 As New Panel With {.Location = New Point(3, 70), .Size = New Size(537, 64)}
-    Protected Friend WithEvents DatDetCx1 As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy-MM-dd", .Location = New Point(300, 36), .Width = 110, .Value = New Date(Today.Year, 1, 1)}
-    Protected Friend WithEvents DatDetCx2 As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy-MM-dd", .Location = New Point(420, 36), .Width = 110, .Value = New Date(Today.Year, 12, 31)}
+    Protected Friend WithEvents DatDetCx1 As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy-MM-dd", .Location = New Point(8, 33), .Width = 110, .Value = New Date(Today.Year, 1, 1)}
+    Protected Friend WithEvents DatDetCx2 As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy-MM-dd", .Location = New Point(124, 33), .Width = 110, .Value = New Date(Today.Year, 12, 31)}
     Protected Friend WithEvents btnDetFind As New Button With {.Text = "查询明细", .Location = New Point(3, 3), .Size = New Size(80, 26)}
     Protected Friend WithEvents btnDetAdv As New Button With {.Text = "全部明细", .Location = New Point(90, 3), .Size = New Size(80, 26)}
-    Protected Friend WithEvents chkYue As New CheckBox With {.Text = "按月", .Location = New Point(3, 190), .AutoSize = True}
-    Protected Friend WithEvents lvMonth As New ListView With {.View = View.List, .Location = New Point(60, 186), .Size = New Size(480, 100), .MultiSelect = False, .HideSelection = False}
+    Protected Friend WithEvents chkYue As New CheckBox With {.Text = "按月", .Location = New Point(3, 74), .AutoSize = True}
+    Protected Friend WithEvents lvMonth As New ListView With {.View = View.List, .Location = New Point(60, 70), .Size = New Size(480, 43), .MultiSelect = False, .HideSelection = False}
     Protected Friend WithEvents rmvDetail As New ufrmRepOne.RowMergeView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False}
 
     ''' <summary>The lines grid, its adapter and the columns it reads, as the form's oInitData sets them.</summary>
@@ -122,10 +122,10 @@ Public Class ufrmMore
         Return True
     End Function
 
-    ''' <summary>The detail list: the lines of SEARCHTABNAM that BuildwheDet and the extra condition select.</summary>
+    ''' <summary>The detail list: the lines of SEARCHTABNAM that BuildwheDet, Limitwhe and the extra condition select.</summary>
     Private Sub ShowDetail(ByVal extra As String, ByVal ParamArray values() As Object)
         oInitData()
-        Dim adt As New OleDbDataAdapter With {.SelectCommand = New OleDbCommand("select * from " & myhashTab("SEARCHTABNAM").ToString.Trim & " where " & edtForm.BuildwheDet & extra & " order by PZRQ,PZBH,XC", pubConn)}
+        Dim adt As New OleDbDataAdapter With {.SelectCommand = New OleDbCommand("select * from " & myhashTab("SEARCHTABNAM").ToString.Trim & " where " & edtForm.BuildwheDet & IIf(edtForm.Limitwhe = "", "", " and " & edtForm.Limitwhe) & extra & " order by PZRQ,PZBH,XC", pubConn)}
         For Each v In values
             adt.SelectCommand.Parameters.Add(New OleDbParameter With {.Value = v})
         Next

@@ -68,6 +68,7 @@ Public Class ufrmTabOne
             myhashTab(col.ColumnName) = If(dt.Rows.Count = 0, "", readValue(dt.Rows(0)(col)))
         Next
         edtForm.Settings = myhashTab
+        edtForm.Limitwhe = readValue(myhashTab("LIMITWHE"))
         MyBase.OnLoad(e)
     End Sub
 

@@ -223,7 +223,6 @@ aaa:
                 Else
                     dgvMain.Rows(e.RowIndex).Cells("BBJE").Value = dgvMain.Rows(e.RowIndex).Cells("SL").Value * dgvMain.Rows(e.RowIndex).Cells("DJ").Value
                 End If
-                dgvMain.CurrentCell = dgvMain.Rows(e.RowIndex).Cells("BBJE")
             End If
             ' Totals are recomputed after every cell change. On an empty table the sum is null and
             ' readValue yields "".
@@ -240,12 +239,14 @@ aaa:
         txtXX.Text = readValue(DsMain.Tables("D1").Compute("sum(DFE)", ""), "")
         txtJFE.Text = readValue(DsMain.Tables("D1").Compute("sum(JFE)", ""), "")
     End Sub
-    Private Sub txtXX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtXX.TextChanged
+    Private Sub txtXX_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtXX.TextChanged, txtJFE.TextChanged
         If dgvMain.RowCount > 0 Then
-            ' The amount in words comes from the database function dbo.castMoney. A blank or zero
-            ' total shows the translated word for zero.
-            txtDX.Text = IIf(StrComp(txtXX.Text.Trim, "") = 0 Or StrComp(txtXX.Text.Trim, "0") = 0, _
-                             readValue("零", ShowTyp), getFieldValue("TB", "dbo.castMoney(" & Val(txtXX.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")", ""))
+            ' The amount in words comes from the database function dbo.castMoney, of the total the
+            ' lines carry: DFE in 报销 mode, JFE in 调整 mode. A blank or zero total shows the
+            ' translated word for zero.
+            Dim txtTotal As TextBox = IIf(myhashTab("BH") = "250021", txtXX, txtJFE)
+            txtDX.Text = IIf(StrComp(txtTotal.Text.Trim, "") = 0 Or StrComp(txtTotal.Text.Trim, "0") = 0, _
+                             readValue("零", ShowTyp), getFieldValue("TB", "dbo.castMoney(" & Val(txtTotal.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")", ""))
         Else
             ' With no detail rows, both totals and the words are reset.
             Me.txtJFE.Text = "0"

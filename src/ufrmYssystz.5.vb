@@ -400,6 +400,7 @@ Partial Public Class ufrmYssystz
         If tabEdit.SelectedTab Is tabMain Then
             If grdEdit1.CurrentRow IsNot Nothing Then
                 CType(grdEdit1.CurrentRow.DataBoundItem, DataRowView).Delete()
+                grdDoubleClick(sender, e)
             Else
                 MsgBox(readValue("请点击要删除的行以后再删除", ShowTyp))
             End If

@@ -195,17 +195,18 @@ Public Class ExpenseTests
     End Sub
 
     <Fact>
-    Public Sub QuantityTimesPriceFillsTheAmountAndARemovedLineGoesOnSave()
+    Public Sub QuantityTimesPriceFillsTheAmountAndARemovedLineGoesWithItsTotal()
         Ui.Run(Sub()
                    MakeBudget(608, "E608")
                    Dim frm = NewVoucher()
                    AddLine(frm, "E608", "01", "10")
                    AddLine(frm, "E608", "02", "20")
-                   frm.dgvMain.Rows(0).Cells("SL").Value = 3
-                   frm.dgvMain.Rows(0).Cells("DJ").Value = 12.5
+                   TypeIntoCell(frm.dgvMain.Rows(0).Cells("SL"), "3")
+                   TypeIntoCell(frm.dgvMain.Rows(0).Cells("DJ"), "12.5")
+                   ClickCell(frm.dgvMain.Rows(1).Cells("ZY"))
                    Assert.Equal(37.5D, CDec(frm.dgvMain.Rows(0).Cells("BBJE").Value))
-                   frm.dgvMain.CurrentCell = frm.dgvMain.Rows(1).Cells("ZY")
                    frm.btnDelrow.PerformClick()
+                   Assert.Equal("10|壹拾元整", frm.txtXX.Text & "|" & frm.txtDX.Text)
                    frm.btnSave.PerformClick()
                    Assert.Equal("1|37.5000", getFieldValue("tbyssyspzd", "concat_ws('|',count(*),max(BBJE))", "where BH=" & frm.lbSysbh.Text))
                End Sub)
