@@ -218,11 +218,12 @@ Public Class ExpenseTests
                    Dim frm = NewVoucher()
                    Answering(Sub() frm.btnJS.PerformClick(), Sub(f, text)
                                                                  Dim types = CType(f, ufrmType)
-                                                                 CType(types.dgvView.DataSource, DataTable).Rows.Add(Nothing, Nothing, "汇票")
+                                                                 types.btnAdd.PerformClick()
+                                                                 types.dgvView.EditingControl.Text = "会议费"
                                                                  types.btnSave.PerformClick()
                                                                  types.Close()
                                                              End Sub)
-                   Assert.Contains("汇票", frm.SettlementMethodCombo.Items.Cast(Of String))
+                   Assert.Contains("会议费", frm.SettlementMethodCombo.Items.Cast(Of String))
                End Sub)
     End Sub
 

@@ -100,16 +100,19 @@ Public Class PickerTests
                               End Sub
                    edit(Sub(frm)
                             Assert.Equal("备注", frm.dgvView.Columns("VAL").HeaderText)
-                            CType(frm.dgvView.DataSource, DataTable).Rows.Add(Nothing, Nothing, "支票", "新增")
-                            frm.dgvView.Rows(0).Cells("VAL").Value = "现金支付"
+                            TypeIntoCell(frm.dgvView.Rows(0).Cells("VAL"), "现金支付")
+                            frm.btnAdd.PerformClick()
+                            frm.dgvView.EditingControl.Text = "支票"
                         End Sub)
                    Dim kinds = Function() getFieldValue("tbsystyp", "group_concat(VAL order by BH)", "where KIND=N'财务结算'").Split(","c)
                    Assert.Equal({"现金支付", "转账"}, kinds().Take(2))
                    Assert.Contains("支票", kinds())
                    edit(Sub(frm)
-                            frm.dgvView.CurrentCell = frm.dgvView.Rows(1).Cells("VAL")
+                            frm.btnAdd.PerformClick()
+                            ClickCell(frm.dgvView.Rows(1).Cells("VAL"))
                             frm.btnDelete.PerformClick()
                         End Sub)
+                   Assert.Equal("0", getFieldValue("tbsystyp", "count(*)", "where KIND=N'财务结算' and isnull(VAL,'')=''"))
                    Assert.DoesNotContain("转账", kinds())
                    Assert.Contains("支票", kinds())
                End Sub)

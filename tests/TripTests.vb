@@ -13,12 +13,26 @@ Public Class TripTests
         Return frm
     End Function
 
-    ' Picks the date on the calendar that showDat opens from the button.
+    ' Clicks the day on the calendar that showDat shows from the button, once its day numbers show.
     Private Sub PickDate(ByVal button As Button, ByVal day As Date)
-        Answering(Sub() button.PerformClick(), Sub(f, text)
-                                                   Dim cal = f.Controls.OfType(Of MonthCalendar).First()
-                                                   Raise(cal, "OnDateSelected", New DateRangeEventArgs(day, day))
-                                               End Sub)
+        button.PerformClick()
+        Dim cal = Application.OpenForms.Cast(Of Form).Last().Controls.OfType(Of MonthCalendar).Single()
+        Dim shown As New Bitmap(cal.Width, cal.Height)
+        cal.DrawToBitmap(shown, New Rectangle(Point.Empty, cal.Size))
+        Dim dark = Aggregate x In Enumerable.Range(0, cal.Width), y In Enumerable.Range(cal.Height \ 3, cal.Height \ 2) Where shown.GetPixel(x, y).GetBrightness() < 0.3 Into Count()
+        Assert.True(dark > 100, "day numbers drawn: " & dark)
+        For y = 0 To cal.Height - 1 Step 3
+            For x = 0 To cal.Width - 1 Step 3
+                Dim hit = cal.HitTest(x, y)
+                If (hit.HitArea = MonthCalendar.HitArea.Date OrElse hit.HitArea = MonthCalendar.HitArea.NextMonthDate) AndAlso hit.Time.Date = day Then
+                    Dim e As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+                    Raise(cal, "OnMouseDown", e)
+                    Raise(cal, "OnMouseUp", e)
+                    Exit Sub
+                End If
+            Next
+        Next
+        Assert.True(False, "no day " & day)
     End Sub
 
     <Fact>
@@ -28,14 +42,13 @@ Public Class TripTests
                    frm.btnAdd.PerformClick()
                    Assert.Matches("^NO" & Format(Today, "yyyyMM") & "\d{4}$", frm.txtBH.Text)
                    Assert.Equal("SYS01|管理员|财务部|" & Format(Today, "yyyy-MM-dd"), String.Join("|", frm.txtGH.Text, frm.txtNAM.Text, frm.txtBM.Text, frm.txtKSRQ.Text))
-                   PickDate(frm.Button3, #2026-12-01#)
-                   PickDate(frm.Button7, #2026-12-03#)
+                   PickDate(frm.Button7, Today.AddDays(2))
                    Assert.Equal("3", frm.txtNJTS.Text)
                    frm.txtISJ.Text = "1234.56"
                    Assert.Equal("壹仟贰佰叁拾肆元伍角陆分", frm.txtQT.Text)
                    frm.txtNR.Text = "客户拜访"
                    frm.btnSave.PerformClick()
-                   Assert.Equal("SYS01|2026-12-01|2026-12-03|3|1234.56|壹仟贰佰叁拾肆元伍角陆分", getFieldValue("tbrsqjd", "concat_ws('|',GH,JG,GG,convert(int,DG),round(ISJ,2),QT)", "where DJNO='" & frm.txtBH.Text & "'"))
+                   Assert.Equal("SYS01|" & Format(Today, "yyyy-MM-dd") & "|" & Format(Today.AddDays(2), "yyyy-MM-dd") & "|3|1234.56|壹仟贰佰叁拾肆元伍角陆分", getFieldValue("tbrsqjd", "concat_ws('|',GH,JG,GG,convert(int,DG),round(ISJ,2),QT)", "where DJNO='" & frm.txtBH.Text & "'"))
                End Sub)
     End Sub
 

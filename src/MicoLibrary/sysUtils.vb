@@ -109,10 +109,11 @@ Namespace Global.MicoLibrary
             frm.Cursor = Cursors.WaitCursor
         End Sub
 
-        ''' <summary>Picks a date into the text box as yyyy-MM-dd.</summary>
+        ''' <summary>Shows a calendar under the text box and returns at once; the day picked goes into the text box as yyyy-MM-dd.</summary>
         Public Sub showDat(ByVal txt As TextBox)
-            Dim frm As New Form With {.Text = readValue("选择日期", ShowTyp), .FormBorderStyle = FormBorderStyle.FixedToolWindow, .StartPosition = FormStartPosition.CenterParent, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
-            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
+            Dim frm As New Form With {.Text = readValue("选择日期", ShowTyp), .FormBorderStyle = FormBorderStyle.FixedToolWindow, .StartPosition = FormStartPosition.Manual, .Location = txt.PointToScreen(New Point(0, txt.Height)), .ShowInTaskbar = False, .AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink}
+            ' Mono's MonthCalendar draws its day numbers only at some font sizes: not at the default 8.25 pt, at 8 pt.
+            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = New Font(Control.DefaultFont.FontFamily, 8)}
             Dim dat As Date
             If Date.TryParse(txt.Text, dat) Then cal.SetDate(dat)
             AddHandler cal.DateSelected, Sub(sender, e)
@@ -120,7 +121,7 @@ Namespace Global.MicoLibrary
                                              frm.Close()
                                          End Sub
             frm.Controls.Add(cal)
-            frm.ShowDialog()
+            frm.Show(txt.TopLevelControl)
         End Sub
 
         ''' <summary>Adds the nodes "[code]name" of the view's rows whose PREID is preId, their SYSID in Tag.</summary>

@@ -2,7 +2,11 @@ Imports System.Data.OleDb
 
 Namespace Global.MicoLibrary
 
-    ''' <summary>Edits the tbsystyp rows of the kind SQLF: add, change and delete; COL1..COL3 caption its columns.</summary>
+    ''' <summary>
+    ''' Edits the tbsystyp rows of the kind SQLF: add (新增 gives a row to type into, as Mono's
+    ''' DataGridView cannot take typing into its user-added row), change and delete; COL1..COL3
+    ''' caption its columns.
+    ''' </summary>
     Public Class ufrmType
         Inherits ufrmCommon
 
@@ -11,7 +15,8 @@ Namespace Global.MicoLibrary
         Public COL2 As String = ""
         Public COL3 As String = ""
 
-        Friend WithEvents dgvView As New DataGridView With {.Dock = DockStyle.Fill}
+        Friend WithEvents dgvView As New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False}
+        Friend WithEvents btnAdd As New Button With {.Text = "新增", .Dock = DockStyle.Bottom}
         Friend WithEvents btnSave As New Button With {.Text = "保存", .Dock = DockStyle.Bottom}
         Friend WithEvents btnDelete As New Button With {.Text = "删除", .Dock = DockStyle.Bottom}
         Private ReadOnly adtMain As New OleDbDataAdapter
@@ -20,6 +25,7 @@ Namespace Global.MicoLibrary
         Public Sub New()
             ClientSize = New Size(500, 350)
             Controls.Add(dgvView)
+            Controls.Add(btnAdd)
             Controls.Add(btnDelete)
             Controls.Add(btnSave)
             AddHandler dgvView.DataError, AddressOf grdDataError
@@ -48,13 +54,23 @@ Namespace Global.MicoLibrary
             dgvView.Columns("SHOW").HeaderText = COL3
         End Sub
 
+        Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAdd.Click
+            dtMain.Rows.Add(dtMain.NewRow())
+            dgvView.CurrentCell = dgvView.Rows(dgvView.Rows.Count - 1).Cells("VAL")
+            dgvView.BeginEdit(True)
+        End Sub
+
         Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDelete.Click
-            If dgvView.CurrentRow IsNot Nothing AndAlso Not dgvView.CurrentRow.IsNewRow Then CType(dgvView.CurrentRow.DataBoundItem, DataRowView).Delete()
+            If dgvView.CurrentRow IsNot Nothing Then CType(dgvView.CurrentRow.DataBoundItem, DataRowView).Delete()
         End Sub
 
         Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
             dgvView.EndEdit()
             BindingContext(dtMain).EndCurrentEdit()
+            ' A new row left without a value is no entry.
+            For Each dr In dtMain.Select("VAL is null or VAL=''", "", DataViewRowState.Added)
+                dr.Delete()
+            Next
             adtMain.Update(dtMain)
             dtMain.Clear()
             adtMain.Fill(dtMain)
