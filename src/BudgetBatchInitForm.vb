@@ -7,7 +7,7 @@ Public Class BudgetBatchInitForm
 
     Private Sub frmYsbybm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '----部门挑选范围----
-        Me.DepartmentEmployeeBox.Visible = True
+        Me.DepartmentEmployeeBox.Visible = False
 
         '----预算科目----
         Me.txtYSKM.Text = pubStrTmp1
@@ -75,9 +75,12 @@ Public Class BudgetBatchInitForm
         pubStrTmp3 = "vdepartments"
         Dim dlg As New ufrmTreedlg
         dlg.ShowDialog()
+        dlg.Dispose()
         If pubStrTmp1 <> "" Then
             Me.DepartmentEmployeeBox.Tag = pubStrTmp1
             Me.DepartmentEmployeeBox.Text = pubStrTmp3
         End If
+        ' Emptied again, so that a close without saving still returns empty values.
+        pubStrTmp1 = "" : pubStrTmp2 = "" : pubStrTmp3 = ""
     End Sub
 End Class

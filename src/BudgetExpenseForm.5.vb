@@ -56,7 +56,7 @@ Partial Public Class BudgetExpenseForm
         ' Accounts whose SYSBH appears as any row's exp3 are left out of the list; a null exp3
         ' counts as 0.
         ufrmimp.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期,easycode 助记码,SYSBH", "((kmbh like N" & _
-        sysUtils.FormatLike(txt1KMBH.Text.Trim, 3) & " or kmmc like N" & _
+        sysUtils.FormatLike(txt1KMBH1.Text.Trim, 3) & " or kmmc like N" & _
         sysUtils.FormatLike(txt1KMBH1.Text.Trim, 3) & " or memo like N" & _
         sysUtils.FormatLike(txt1KMBH1.Text.Trim, 3) & " or easycode like N" & _
         sysUtils.FormatLike(txt1KMBH1.Text.Trim, 3) & ") and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) )", _

@@ -93,7 +93,7 @@ Partial Public Class BudgetExpenseForm
             edtForm.repNam2 = "repYstzd1"
             edtForm.repfileNam2 = readValue("预算调整单(格式二)", ShowTyp)
             MyBase.oPrtData(10)
-            edtForm.PrintRepName = IIf(edtForm.PrintRepName.Trim = "", "repYsbxd", edtForm.PrintRepName.Trim)
+            edtForm.PrintRepName = IIf(edtForm.PrintRepName.Trim = "", "repYstzd", edtForm.PrintRepName.Trim)
         End If
         '并且将所有的报表所需要的数据都填入pubStrTmp3和pubShareHash集合中
         pubStrTmp3 = ""

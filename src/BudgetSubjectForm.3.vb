@@ -47,7 +47,7 @@ Partial Public Class BudgetSubjectForm
             ' subject's level. If the parent record is not found, tv stays 0 and the subject is
             ' treated as top level.
             tmpstr = sysUtils.readValue(sysUtils.getFieldValue("tbyssyskm", "isnull(tmp5,0)", " where sysbh=0" + CStr(Val(txtEXP3.Text.Trim))))
-            tv = IIf(tmpstr = "", 0, CInt(tmpstr) + 1)
+            tv = If(tmpstr = "", 0, CInt(tmpstr) + 1)
 
             tmpstr = sysUtils.readValue(sysUtils.getFieldValue("tbyssyskm", "memo", " where sysbh=0" + CStr(Val(txtEXP3.Text.Trim))))
             tmpstr4 = IIf(tmpstr = "", "", tmpstr)

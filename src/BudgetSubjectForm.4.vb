@@ -58,7 +58,9 @@ Partial Public Class BudgetSubjectForm
             XmbhVal = pubStrTmp1
             XmnamVal = pubStrTmp2
             EasyCodeVal = pubStrTmp3
+            edtByDept.Dispose()
         Else
+            edtByDept.Dispose()
             Exit Sub
         End If
         '-----------设置独立核算项目数据---------------------------------------
@@ -87,7 +89,7 @@ Partial Public Class BudgetSubjectForm
             rd.Item("SHZT") = readValue("启用", ShowTyp)
             rd.Item("SHGH") = pubEmpNo
             rd.Item("SHNAM") = pubEmpNam
-            rd.Item("SHDAT") = Format(Today.Date, "yyyy-MM-dd") + " " + Format(TimeOfDay, "hh:mm")
+            rd.Item("SHDAT") = Format(Today.Date, "yyyy-MM-dd") + " " + Format(TimeOfDay, "HH:mm")
             rd.Item("ISQMTH") = True
             ' Falls back to the current year only when no period code was built.
             rd.Item("DWRATE") = IIf(setdwrate = "", Year(Today), setdwrate)
@@ -162,7 +164,7 @@ Partial Public Class BudgetSubjectForm
                 End If
                 dgvMain.Rows(e.RowIndex).Cells("SHGH").Value = pubEmpNo
                 dgvMain.Rows(e.RowIndex).Cells("SHNAM").Value = pubEmpNam
-                dgvMain.Rows(e.RowIndex).Cells("SHDAT").Value = Format(Today.Date, "yyyy-MM-dd") + " " + Format(TimeOfDay, "hh:mm")
+                dgvMain.Rows(e.RowIndex).Cells("SHDAT").Value = Format(Today.Date, "yyyy-MM-dd") + " " + Format(TimeOfDay, "HH:mm")
             End If
         Catch ex As Exception
             dgvMain.CancelEdit()

@@ -91,7 +91,7 @@ Partial Public Class BudgetSubjectForm
             dr("SHZT") = readValue("启用", ShowTyp)
             dr("SHGH") = pubEmpNo
             dr("SHNAM") = pubEmpNam
-            dr("SHDAT") = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "hh:mm")
+            dr("SHDAT") = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "HH:mm")
             dr("ISQMTH") = False
             ' This falls back to the current year when the period is empty.
             dr("DWRATE") = IIf(dat02 = "", Year(Today), dat02)

@@ -126,7 +126,7 @@ Partial Public Class BudgetSubjectForm
             drr2ed("SHZT") = sysUtils.readValue("启用", sysUtils.ShowTyp)                    '审核状态 
             drr2ed("SHGH") = sysUtils.pubEmpNo                     '审核工号   
             drr2ed("SHNAM") = sysUtils.pubEmpNam                    '审核姓名   
-            drr2ed("SHDAT") = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "hh:mm")      '审核时间 
+            drr2ed("SHDAT") = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "HH:mm")      '审核时间 
 
             ' True only for the department-budget type.
             drr2ed("ISQMTH") = drr.Cells("对象属性").Value.ToString = "部门预算"

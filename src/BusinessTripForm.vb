@@ -240,7 +240,7 @@ Public Class BusinessTripForm
             txtNAM.Text = getFieldValue("employees", "員工姓名", " where (員工編號=N" & AddYh(txtGH.Text.Trim, 3) & ")")
             txtZW.Text = getFieldValue("employees", "職務", " where (員工編號=N" & AddYh(txtGH.Text.Trim, 3) & ")")
             txtBM.Text = getFieldValue("employees", "DEPT", " where (員工編號=N" & AddYh(txtGH.Text.Trim, 3) & ")")
-            txtBMH.Text = "0"
+            txtBMH.Text = readValue(getFieldValue("departments", "SYSID", "where 部門名稱=" & AddYh(txtBM.Text, 3)), "")
             txtBMH.Text = IIf(txtBMH.Text.Trim = "", "0", txtBMH.Text.Trim)
         End If
     End Sub

@@ -80,7 +80,7 @@ Partial Public Class ufrmYssystz
             edtForm.repNam2 = "repYstzd1"
             edtForm.repfileNam2 = MicoLibrary.sysUtils.readValue("预算调整单(格式二)", MicoLibrary.sysUtils.ShowTyp)
             MyBase.oPrtData(10)
-            edtForm.PrintRepName = IIf(edtForm.PrintRepName.Trim = "", "repYsbxd", edtForm.PrintRepName.Trim)
+            edtForm.PrintRepName = IIf(edtForm.PrintRepName.Trim = "", "repYstzd", edtForm.PrintRepName.Trim)
         End If
 
         ' Report parameters are the company name, the amount in words and the company address.

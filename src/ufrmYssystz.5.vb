@@ -237,7 +237,7 @@ Partial Public Class ufrmYssystz
         dlgTemp.thisCondition = True
         dlgTemp.thisFilter = ""
         ' The picker leaves out subjects whose SYSBH already appears as EXP3 in tbyssyskm.
-        dlgTemp.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期,easycode 助记码,SYSBH", "((kmbh like N" & FormatLike(txt1KMBH.Text.Trim()) & " or kmmc like N" & FormatLike(txt1KMBH1.Text.Trim()) & " or memo like N" & FormatLike(txt1KMBH1.Text.Trim()) & " or easycode like N" & FormatLike(txt1KMBH1.Text.Trim()) & ") and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) )", " order by KMBH") = "tbyssyskm"
+        dlgTemp.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期,easycode 助记码,SYSBH", "((kmbh like N" & FormatLike(txt1KMBH1.Text.Trim()) & " or kmmc like N" & FormatLike(txt1KMBH1.Text.Trim()) & " or memo like N" & FormatLike(txt1KMBH1.Text.Trim()) & " or easycode like N" & FormatLike(txt1KMBH1.Text.Trim()) & ") and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) )", " order by KMBH") = "tbyssyskm"
         dlgTemp.Tag = Me.Tag
         ' The shared selection is cleared before the dialog opens, so afterwards it holds only
         ' rows picked this time.

@@ -27,6 +27,9 @@ Public Class AdjustmentTests
                    Assert.True(frm.InsertPanel.Visible)
                    Assert.False(frm.btnClsone.Visible)
                    Assert.Equal({"报销对象、费用科目、摘要用途、报销金额等项目必填！"}, Messages(Sub() frm.btnIns.PerformClick()))
+                   frm.txt1KMBH.Text = "A701"
+                   Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), Sub(f, text) Throw New InvalidOperationException("the picker opened for one subject"))
+                   Assert.Equal("测试A701", frm.txt1KMMC.Text)
                    Assert.Empty(AddLine(frm, "A701", "01", "300"))
                    Assert.Empty(AddLine(frm, "A701", "02", "200"))
                    Assert.Equal({"同一个预算对象的预算科目在同一张单据中不允许重复！"}, AddLine(frm, "A701", "02", "5"))

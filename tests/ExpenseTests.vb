@@ -55,6 +55,9 @@ Public Class ExpenseTests
                    MakeBudget(601, "E601")
                    Dim frm = NewVoucher()
                    Assert.Equal("Z|2026|12|202612", String.Join("|", frm.cmbPZZ.Text, frm.txtYER.Text, frm.txtYUE.Text, frm.PeriodTextBox.Text))
+                   frm.txt1KMBH.Text = "E601"
+                   Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), Sub(f, text) Throw New InvalidOperationException("the picker opened for one subject"))
+                   Assert.Equal("测试E601", frm.txt1KMMC.Text)
                    Assert.Empty(AddLine(frm, "E601", "01", "300"))
                    Assert.Empty(AddLine(frm, "E601", "02", "120.5"))
                    Assert.Equal({"同一个预算对象的预算科目在同一张单据中不允许重复！"}, AddLine(frm, "E601", "01", "10"))

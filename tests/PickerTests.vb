@@ -43,6 +43,17 @@ Public Class PickerTests
                    Assert.Equal("销售部", frm.DepartmentEmployeeBox.Text)
                    Assert.Equal("2", frm.Tag)
                    Assert.Equal("500", pubStrTmp1)
+                   ' Cancelled after a pick, it hands back nothing.
+                   BatchInit("", Sub(f)
+                                     Raise(f.DepartmentEmployeeBox, "OnClick", EventArgs.Empty)
+                                     f.btnCancel.PerformClick()
+                                 End Sub,
+                             Sub(f, text)
+                                 Dim tree = CType(f, ufrmTreedlg)
+                                 tree.tvData.SelectedNode = tree.tvData.Nodes(0)
+                                 tree.btnOK.PerformClick()
+                             End Sub)
+                   Assert.Equal({"", "", ""}, {pubStrTmp1, pubStrTmp2, pubStrTmp3})
                End Sub)
     End Sub
 

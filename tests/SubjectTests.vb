@@ -65,6 +65,7 @@ Public Class SubjectTests
     Public Sub BatchSetUpsAddOneObjectEachWithoutDuplicatesAndKeepTheTotal()
         Ui.Run(Sub()
                    Dim frm = OpenSubjects()
+                   Dim before = Format(Now, "yyyy-MM-dd HH:mm")
                    AddSubject(frm, "差旅", "差旅费")
                    Assert.Empty(Batch(frm.btnDept, "1000"))
                    Assert.Empty(Batch(frm.btnDept, "1000"))
@@ -80,6 +81,9 @@ Public Class SubjectTests
                    Dim id = frm.lbSysbh.Text
                    Assert.Equal("7|3650.0000|超预算拒绝", getFieldValue("tbyssysxm", "concat_ws('|',count(*),sum(DAT02),min(EASYCODE))", "where EXP3=" & id))
                    Assert.Equal("3650.0000", getFieldValue("tbyssyskm", "DAT02", "where SYSBH=" & id))
+                   For Each stamp In getFieldValue("tbyssysxm", "concat_ws('|',min(SHDAT),max(SHDAT))", "where EXP3=" & id).Split("|"c)
+                       Assert.InRange(stamp, before, Format(Now, "yyyy-MM-dd HH:mm"))
+                   Next
                End Sub)
     End Sub
 
@@ -129,10 +133,13 @@ Public Class SubjectTests
                    frm = OpenSubjects("E001", "123")
                    frm.dgvView.CurrentCell = frm.dgvView.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("KMBH").Value = code).Cells(0)
                    Raise(frm.dgvView, "OnDoubleClick", EventArgs.Empty)
+                   Dim before = Format(Now, "yyyy-MM-dd HH:mm")
                    ClickCell(frm.dgvMain.Rows(0).Cells("SHJG"))
                    ClickCell(frm.dgvMain.Rows(0).Cells("KMMC"))
                    frm.btnSave.PerformClick()
-                   Assert.Equal("0|E001|张三|" & Format(Today, "yyyy-MM-dd"), getFieldValue("tbyssysxm", "concat_ws('|',convert(int,SHJG),SHGH,SHNAM,left(SHDAT,10))", "where EXP3=" & id & " and KMBH=" & AddYh(frm.dgvMain.Rows(0).Cells("KMBH").Value)))
+                   Dim stamp = getFieldValue("tbyssysxm", "concat_ws('|',convert(int,SHJG),SHGH,SHNAM,SHDAT)", "where EXP3=" & id & " and KMBH=" & AddYh(frm.dgvMain.Rows(0).Cells("KMBH").Value)).Split("|"c)
+                   Assert.Equal("0|E001|张三", String.Join("|", stamp.Take(3)))
+                   Assert.InRange(stamp(3), before, Format(Now, "yyyy-MM-dd HH:mm"))
                End Sub)
     End Sub
 
@@ -158,14 +165,19 @@ Public Class SubjectTests
     End Sub
 
     <Fact>
-    Public Sub DeleteOnTheListDeletesTheSelectedSubject()
+    Public Sub DeleteOnTheListDeletesTheSelectedSubjectAndItsChildIsSavedAtTheTop()
         Ui.Run(Sub()
                    Dim frm = OpenSubjects()
                    Dim first = AddSubject(frm, "水费", "办公费")
-                   Dim second = AddSubject(frm, "电费", "办公费")
+                   Dim second = AddSubject(frm, "电费", "办公费", first)
                    SelectInList(frm, first)
                    Messages(Sub() frm.btnDel.PerformClick(), DialogResult.Yes)
                    Assert.Equal("0|1", getFieldValue("tbyssyskm", "count(*)", "where KMBH=" & AddYh(first)) & "|" & getFieldValue("tbyssyskm", "count(*)", "where KMBH=" & AddYh(second)))
+                   ' Its child, whose parent is gone, is saved again as a top subject.
+                   SelectInList(frm, second)
+                   frm.btnEdit.PerformClick()
+                   frm.btnSave.PerformClick()
+                   Assert.Equal("0", getFieldValue("tbyssyskm", "convert(int,TMP5)", "where KMBH=" & AddYh(second)))
                End Sub)
     End Sub
 

@@ -65,7 +65,7 @@ Public Class TripTests
                    Assert.Equal("E001|张三|销售员|销售部|2", String.Join("|", frm.txtGH.Text, frm.txtNAM.Text, frm.txtZW.Text, frm.txtBM.Text, frm.txtBMH.Text))
                    frm.txtGH.Text = "E002"
                    Messages(Sub() Raise(frm.txtGH, "OnKeyPress", New KeyPressEventArgs(ChrW(13))))
-                   Assert.Equal("李四|文员|行政部", String.Join("|", frm.txtNAM.Text, frm.txtZW.Text, frm.txtBM.Text))
+                   Assert.Equal("李四|文员|行政部|3", String.Join("|", frm.txtNAM.Text, frm.txtZW.Text, frm.txtBM.Text, frm.txtBMH.Text))
                    Answering(Sub() Raise(frm.txtBM, "OnDoubleClick", EventArgs.Empty), Sub(f, text)
                                                                                           Dim tree = CType(f, ufrmTreedlg)
                                                                                           tree.tvData.SelectedNode = tree.tvData.Nodes(2)
