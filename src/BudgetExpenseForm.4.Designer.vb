@@ -1,4 +1,0 @@
-Partial Class BudgetExpenseForm
-    Inherits ufrmMore
-
-End Class
