@@ -5,7 +5,7 @@ Imports MicoLibrary
 ''' </summary>
 Public Class BudgetBatchInitForm
 
-    Private Sub frmYsbybm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BudgetBatchInitForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '----部门挑选范围----
         Me.DepartmentEmployeeBox.Visible = False
 

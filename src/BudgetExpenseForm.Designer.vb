@@ -95,12 +95,12 @@ Partial Class BudgetExpenseForm
     Friend WithEvents PeriodTextBox As System.Windows.Forms.TextBox
     Friend WithEvents btnZY As System.Windows.Forms.Button
     Friend WithEvents InsertPanel As System.Windows.Forms.Panel
-    Friend WithEvents SubjectTypeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SubjectLevelTextBox As System.Windows.Forms.TextBox
     Friend WithEvents btnIns As System.Windows.Forms.Button
     Friend WithEvents VoucherAmountLabel As System.Windows.Forms.Label
     Friend WithEvents txt1DF As System.Windows.Forms.TextBox
     Friend WithEvents txt1KMID As System.Windows.Forms.TextBox
-    Friend WithEvents OpeningBalanceTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SubjectFullNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents txt1KMMC As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents SummaryCombo As System.Windows.Forms.ComboBox
@@ -116,11 +116,11 @@ Partial Class BudgetExpenseForm
     Friend WithEvents BudgetObjectName As System.Windows.Forms.TextBox
     Friend WithEvents txt1KHID As System.Windows.Forms.TextBox
     Friend WithEvents BudgetObjectCode As System.Windows.Forms.TextBox
-    Friend WithEvents CustomerCodeLabel As System.Windows.Forms.Label
+    Friend WithEvents BudgetObjectLabel As System.Windows.Forms.Label
     Friend WithEvents BudgetPeriod As System.Windows.Forms.TextBox
     Friend WithEvents lbMEMO As System.Windows.Forms.Label
     Friend WithEvents txt1JBR As System.Windows.Forms.TextBox
-    Friend WithEvents HandlerLabel As System.Windows.Forms.Label
+    Friend WithEvents ExpenseCheckLabel As System.Windows.Forms.Label
     Friend WithEvents txt1EMPID As System.Windows.Forms.TextBox
     Friend WithEvents txt1JSH As System.Windows.Forms.TextBox
     Friend WithEvents SettlementMethodCombo As System.Windows.Forms.ComboBox
@@ -137,7 +137,7 @@ Partial Class BudgetExpenseForm
     Friend WithEvents QuantityLabel As System.Windows.Forms.Label
     Friend WithEvents txt1SL As System.Windows.Forms.TextBox
     Friend WithEvents txt1DW As System.Windows.Forms.TextBox
-    Friend WithEvents BookNameComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CurrencyNameComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ExchangeRateComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents btnJS As System.Windows.Forms.Button
     Friend WithEvents Label43 As System.Windows.Forms.Label
@@ -153,7 +153,7 @@ Partial Class BudgetExpenseForm
     Friend WithEvents txt1GSMC As System.Windows.Forms.TextBox
     Friend WithEvents txt1GSID As System.Windows.Forms.TextBox
     Friend WithEvents txt1GSBH As System.Windows.Forms.TextBox
-    Friend WithEvents CompanyCodeLabel As System.Windows.Forms.Label
+    Friend WithEvents SupplierLabel As System.Windows.Forms.Label
     Friend WithEvents txt1YSJE As System.Windows.Forms.TextBox
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents txt1SYYS As System.Windows.Forms.TextBox

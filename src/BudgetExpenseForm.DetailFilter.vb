@@ -16,7 +16,6 @@ Partial Public Class BudgetExpenseForm
     Friend Overrides Function getImpcond(ByVal intflag As Integer, Optional ByVal strSour As String = "", Optional ByVal strDest As String = "") As String
 
         Dim strch As String = ""
-        Dim resStr As String = ""
 
         ' Flags 991 and 992 build the same filter: the period box must equal the ysnownian value
         ' followed by the ysnowyue value, spaces removed. A missing parameter reads as "", so the
@@ -25,14 +24,12 @@ Partial Public Class BudgetExpenseForm
             strch = sysUtils.readValue(sysUtils.getFieldValue("tbcwparam", "valstr", " where namstr='ysnownian'"), "")
             strch = strch & sysUtils.readValue(sysUtils.getFieldValue("tbcwparam", "valstr", " where namstr='ysnowyue'"), "")
             strch = strch.Replace(" ", "")
-            resStr = " and (" & sysUtils.AddYh(PeriodTextBox.Text.Trim, 3) & "=" & sysUtils.AddYh(strch.Trim, 3) & ") and 1=1"
-            Return resStr
+            Return " and (" & sysUtils.AddYh(PeriodTextBox.Text.Trim, 3) & "=" & sysUtils.AddYh(strch.Trim, 3) & ") and 1=1"
         ElseIf intflag = 992 Then   '虚拟下拉
             strch = sysUtils.readValue(sysUtils.getFieldValue("tbcwparam", "valstr", " where namstr='ysnownian'"), "")
             strch = strch & sysUtils.readValue(sysUtils.getFieldValue("tbcwparam", "valstr", " where namstr='ysnowyue'"), "")
             strch = strch.Replace(" ", "")
-            resStr = " and (" & sysUtils.AddYh(PeriodTextBox.Text.Trim, 3) & "=" & sysUtils.AddYh(strch.Trim, 3) & ") and 1=1"
-            Return resStr
+            Return " and (" & sysUtils.AddYh(PeriodTextBox.Text.Trim, 3) & "=" & sysUtils.AddYh(strch.Trim, 3) & ") and 1=1"
         Else
             Return ""
         End If

@@ -25,15 +25,15 @@ Partial Public Class BudgetExpenseForm
     ''' actually loaded.
     ''' </summary>
     Private Function getValue(ByVal strBH As String) As Boolean
-        Dim strSql As String = "0"
+        Dim subjectCount As String = "0"
         Dim recordID As Integer = 1
         ' Clears the entry first, so a failed or cancelled lookup leaves no values from the
         ' previous subject.
         txt1KMID.Text = "0"
         txt1KMBH.Text = ""
         txt1KMMC.Text = ""
-        OpeningBalanceTextBox.Text = ""
-        SubjectTypeTextBox.Text = 0
+        SubjectFullNameTextBox.Text = ""
+        SubjectLevelTextBox.Text = 0
         txt1JF.Text = 0
         txt1DF.Text = 0
         CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(CurrencyLabel.Tag.ToString.Trim)
@@ -52,12 +52,12 @@ Partial Public Class BudgetExpenseForm
         txt1DJ.Text = 0
         ' isnull(exp3,0) keeps NULLs out of the NOT IN list. A single NULL there would make NOT IN
         ' match no rows at all.
-        strSql = getFieldValue("tbyssyskm", "count(kmbh)", "where " &
+        subjectCount = getFieldValue("tbyssyskm", "count(kmbh)", "where " &
                                IIf(txt1KMMC.Text = "" And strBH <> "", "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") &
                                " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and isnull(shjg,0)=1")
         ' More than one match opens the picker, exactly one loads directly, and none falls through
         ' to return False.
-        If CInt(strSql) > 1 Then
+        If CInt(subjectCount) > 1 Then
             Dim frmYssyskm As New ufrmShowtip
             frmYssyskm.thisCheck = False
             frmYssyskm.thisImport = True
@@ -85,8 +85,8 @@ Partial Public Class BudgetExpenseForm
                 txt1KMBH.Text = dgvrMain.Cells("科目代号").Value.ToString.Trim
                 txt1KMID.Text = dgvrMain.Cells("SYSBH").Value.ToString.Trim
                 txt1KMMC.Text = dgvrMain.Cells("科目").Value.ToString.Trim
-                OpeningBalanceTextBox.Text = dgvrMain.Cells("全称").Value.ToString.Trim
-                SubjectTypeTextBox.Text = dgvrMain.Cells("级别").Value.ToString.Trim
+                SubjectFullNameTextBox.Text = dgvrMain.Cells("全称").Value.ToString.Trim
+                SubjectLevelTextBox.Text = dgvrMain.Cells("级别").Value.ToString.Trim
                 txt1DW.Text = ""
                 ' A subject without a currency symbol falls back to the default in
                 ' CurrencyLabel.Tag. A value not in the list gives IndexOf = -1, which leaves no
@@ -99,7 +99,7 @@ Partial Public Class BudgetExpenseForm
             Next
 
             Return pubTempHash2.Count >= 1
-        ElseIf CInt(strSql) = 1 Then
+        ElseIf CInt(subjectCount) = 1 Then
             ' The reads below use column ordinals: 0 kmbh, 1 kmmc, 2 memo, 3 hswb, 5 dwzdw, 11 级别,
             ' 14 SYSBH. Adding or reordering select columns shifts them.
             ExecSQL("select kmbh,kmmc,memo,hswb,hswbmc,dwzdw" &
@@ -120,8 +120,8 @@ Partial Public Class BudgetExpenseForm
                 txt1KMBH.Text = readValue(pubRead1.GetValue(0), "").Trim
                 txt1KMID.Text = readValue(pubRead1.GetValue(14), "").Trim
                 txt1KMMC.Text = readValue(pubRead1.GetValue(1), "").Trim
-                OpeningBalanceTextBox.Text = readValue(pubRead1.GetValue(2), "").Trim
-                SubjectTypeTextBox.Text = readValue(pubRead1.GetValue(11), "").Trim
+                SubjectFullNameTextBox.Text = readValue(pubRead1.GetValue(2), "").Trim
+                SubjectLevelTextBox.Text = readValue(pubRead1.GetValue(11), "").Trim
                 txt1DW.Text = readValue(pubRead1.GetValue(5), "").Trim
                 If readValue(pubRead1.GetValue(3), "").ToString = "" Then
                     CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(CurrencyLabel.Tag.ToString.Trim)
@@ -140,12 +140,12 @@ Partial Public Class BudgetExpenseForm
     ''' same number of items in the same order.
     ''' </summary>
     Private Sub cmbBB_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CurrencyComboBox.SelectedIndexChanged
-        BookNameComboBox.SelectedIndex = CurrencyComboBox.SelectedIndex
+        CurrencyNameComboBox.SelectedIndex = CurrencyComboBox.SelectedIndex
         ExchangeRateComboBox.SelectedIndex = CurrencyComboBox.SelectedIndex
     End Sub
 
-    Private Sub cmb1BBMC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles BookNameComboBox.SelectedIndexChanged
-        txt1BBMC.Text = BookNameComboBox.Text
+    Private Sub cmb1BBMC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CurrencyNameComboBox.SelectedIndexChanged
+        txt1BBMC.Text = CurrencyNameComboBox.Text
     End Sub
 
     Private Sub cmb1HL_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ExchangeRateComboBox.SelectedIndexChanged
@@ -204,8 +204,8 @@ Partial Public Class BudgetExpenseForm
     Private Sub txt1KMBH_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt1KMBH.TextChanged
         txt1KMID.Text = "0"
         txt1KMMC.Text = ""
-        OpeningBalanceTextBox.Text = ""
-        SubjectTypeTextBox.Text = 0
+        SubjectFullNameTextBox.Text = ""
+        SubjectLevelTextBox.Text = 0
         txt1JF.Text = 0
         txt1DF.Text = 0
         CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(CurrencyLabel.Tag.ToString.Trim)
@@ -242,7 +242,7 @@ Partial Public Class BudgetExpenseForm
         ExchangeRateLabel.Visible = False
         lbBBJE.Visible = False
         CurrencyComboBox.Visible = False
-        BookNameComboBox.Visible = False
+        CurrencyNameComboBox.Visible = False
         ExchangeRateComboBox.Visible = False
         txt1BBMC.Visible = False
         txt1HL.Visible = False
@@ -262,7 +262,7 @@ Partial Public Class BudgetExpenseForm
         txt1DJ.Visible = False
         txt1DW.Visible = False
 
-        CompanyCodeLabel.Visible = False
+        SupplierLabel.Visible = False
         txt1GSBH.Visible = False
         txt1GSMC.Visible = False
         txt1GSID.Visible = False
@@ -302,8 +302,8 @@ Partial Public Class BudgetExpenseForm
         dtrMain("KMID") = txt1KMID.Text.Trim
         dtrMain("KMBH") = txt1KMBH.Text.Trim
         dtrMain("KMMC") = txt1KMMC.Text.Trim
-        dtrMain("KMQC") = OpeningBalanceTextBox.Text.Trim
-        dtrMain("KMJB") = SubjectTypeTextBox.Text.Trim
+        dtrMain("KMQC") = SubjectFullNameTextBox.Text.Trim
+        dtrMain("KMJB") = SubjectLevelTextBox.Text.Trim
         ' Only when BH is "250021" does the debit field go to JFE. Otherwise the debit and credit
         ' fields are stored swapped.
         If myhashTab("BH") = "250021" Then

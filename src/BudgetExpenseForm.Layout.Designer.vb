@@ -93,7 +93,7 @@ Partial Class BudgetExpenseForm
         Me.btnCancellr = New System.Windows.Forms.Button()
         Me.btnIns = New System.Windows.Forms.Button()
         Me.txt1JBR = New System.Windows.Forms.TextBox()
-        Me.HandlerLabel = New System.Windows.Forms.Label()
+        Me.ExpenseCheckLabel = New System.Windows.Forms.Label()
         Me.txt1JSH = New System.Windows.Forms.TextBox()
         Me.SettlementMethodCombo = New System.Windows.Forms.ComboBox()
         Me.Label39 = New System.Windows.Forms.Label()
@@ -123,7 +123,7 @@ Partial Class BudgetExpenseForm
         Me.Label43 = New System.Windows.Forms.Label()
         Me.txt1JF = New System.Windows.Forms.TextBox()
         Me.ExchangeRateComboBox = New System.Windows.Forms.ComboBox()
-        Me.BookNameComboBox = New System.Windows.Forms.ComboBox()
+        Me.CurrencyNameComboBox = New System.Windows.Forms.ComboBox()
         Me.BudgetObjectName = New System.Windows.Forms.TextBox()
         Me.txt1KHID = New System.Windows.Forms.TextBox()
         Me.BudgetObjectCode = New System.Windows.Forms.TextBox()
@@ -149,16 +149,16 @@ Partial Class BudgetExpenseForm
         Me.txt1HL = New System.Windows.Forms.TextBox()
         Me.CurrencyComboBox = New System.Windows.Forms.ComboBox()
         Me.CurrencyLabel = New System.Windows.Forms.Label()
-        Me.SubjectTypeTextBox = New System.Windows.Forms.TextBox()
+        Me.SubjectLevelTextBox = New System.Windows.Forms.TextBox()
         Me.txt1KMID = New System.Windows.Forms.TextBox()
-        Me.OpeningBalanceTextBox = New System.Windows.Forms.TextBox()
+        Me.SubjectFullNameTextBox = New System.Windows.Forms.TextBox()
         Me.txt1KMMC = New System.Windows.Forms.TextBox()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.SummaryCombo = New System.Windows.Forms.ComboBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.txt1KMBH = New System.Windows.Forms.TextBox()
-        Me.CustomerCodeLabel = New System.Windows.Forms.Label()
-        Me.CompanyCodeLabel = New System.Windows.Forms.Label()
+        Me.BudgetObjectLabel = New System.Windows.Forms.Label()
+        Me.SupplierLabel = New System.Windows.Forms.Label()
         Me.txt1GSMC = New System.Windows.Forms.TextBox()
         Me.btnJS = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -1258,7 +1258,7 @@ Partial Class BudgetExpenseForm
         Me.InsertPanel.Controls.Add(Me.btnCancellr)
         Me.InsertPanel.Controls.Add(Me.btnIns)
         Me.InsertPanel.Controls.Add(Me.txt1JBR)
-        Me.InsertPanel.Controls.Add(Me.HandlerLabel)
+        Me.InsertPanel.Controls.Add(Me.ExpenseCheckLabel)
         Me.InsertPanel.Controls.Add(Me.txt1JSH)
         Me.InsertPanel.Controls.Add(Me.SettlementMethodCombo)
         Me.InsertPanel.Controls.Add(Me.Label39)
@@ -1288,7 +1288,7 @@ Partial Class BudgetExpenseForm
         Me.InsertPanel.Controls.Add(Me.Label43)
         Me.InsertPanel.Controls.Add(Me.txt1JF)
         Me.InsertPanel.Controls.Add(Me.ExchangeRateComboBox)
-        Me.InsertPanel.Controls.Add(Me.BookNameComboBox)
+        Me.InsertPanel.Controls.Add(Me.CurrencyNameComboBox)
         Me.InsertPanel.Controls.Add(Me.BudgetObjectName)
         Me.InsertPanel.Controls.Add(Me.txt1KHID)
         Me.InsertPanel.Controls.Add(Me.BudgetObjectCode)
@@ -1314,16 +1314,16 @@ Partial Class BudgetExpenseForm
         Me.InsertPanel.Controls.Add(Me.txt1HL)
         Me.InsertPanel.Controls.Add(Me.CurrencyComboBox)
         Me.InsertPanel.Controls.Add(Me.CurrencyLabel)
-        Me.InsertPanel.Controls.Add(Me.SubjectTypeTextBox)
+        Me.InsertPanel.Controls.Add(Me.SubjectLevelTextBox)
         Me.InsertPanel.Controls.Add(Me.txt1KMID)
-        Me.InsertPanel.Controls.Add(Me.OpeningBalanceTextBox)
+        Me.InsertPanel.Controls.Add(Me.SubjectFullNameTextBox)
         Me.InsertPanel.Controls.Add(Me.txt1KMMC)
         Me.InsertPanel.Controls.Add(Me.Label12)
         Me.InsertPanel.Controls.Add(Me.SummaryCombo)
         Me.InsertPanel.Controls.Add(Me.Label10)
         Me.InsertPanel.Controls.Add(Me.txt1KMBH)
-        Me.InsertPanel.Controls.Add(Me.CustomerCodeLabel)
-        Me.InsertPanel.Controls.Add(Me.CompanyCodeLabel)
+        Me.InsertPanel.Controls.Add(Me.BudgetObjectLabel)
+        Me.InsertPanel.Controls.Add(Me.SupplierLabel)
         Me.InsertPanel.Controls.Add(Me.txt1GSMC)
         Me.InsertPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.InsertPanel.Location = New System.Drawing.Point(0, 0)
@@ -1378,14 +1378,14 @@ Partial Class BudgetExpenseForm
         Me.txt1JBR.TabIndex = 244
         Me.txt1JBR.Tag = ""
         '
-        'HandlerLabel
+        'ExpenseCheckLabel
         '
-        Me.HandlerLabel.AutoSize = True
-        Me.HandlerLabel.Location = New System.Drawing.Point(4, 61)
-        Me.HandlerLabel.Name = "HandlerLabel"
-        Me.HandlerLabel.Size = New System.Drawing.Size(70, 14)
-        Me.HandlerLabel.TabIndex = 243
-        Me.HandlerLabel.Text = "报销验证:"
+        Me.ExpenseCheckLabel.AutoSize = True
+        Me.ExpenseCheckLabel.Location = New System.Drawing.Point(4, 61)
+        Me.ExpenseCheckLabel.Name = "ExpenseCheckLabel"
+        Me.ExpenseCheckLabel.Size = New System.Drawing.Size(70, 14)
+        Me.ExpenseCheckLabel.TabIndex = 243
+        Me.ExpenseCheckLabel.Text = "报销验证:"
         '
         'txt1JSH
         '
@@ -1672,15 +1672,15 @@ Partial Class BudgetExpenseForm
         Me.ExchangeRateComboBox.TabIndex = 252
         Me.ExchangeRateComboBox.Visible = False
         '
-        'BookNameComboBox
+        'CurrencyNameComboBox
         '
-        Me.BookNameComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BookNameComboBox.FormattingEnabled = True
-        Me.BookNameComboBox.Location = New System.Drawing.Point(121, 58)
-        Me.BookNameComboBox.Name = "BookNameComboBox"
-        Me.BookNameComboBox.Size = New System.Drawing.Size(23, 22)
-        Me.BookNameComboBox.TabIndex = 251
-        Me.BookNameComboBox.Visible = False
+        Me.CurrencyNameComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CurrencyNameComboBox.FormattingEnabled = True
+        Me.CurrencyNameComboBox.Location = New System.Drawing.Point(121, 58)
+        Me.CurrencyNameComboBox.Name = "CurrencyNameComboBox"
+        Me.CurrencyNameComboBox.Size = New System.Drawing.Size(23, 22)
+        Me.CurrencyNameComboBox.TabIndex = 251
+        Me.CurrencyNameComboBox.Visible = False
         '
         'BudgetObjectName
         '
@@ -1933,16 +1933,16 @@ Partial Class BudgetExpenseForm
         Me.CurrencyLabel.Text = "币别:"
         Me.CurrencyLabel.Visible = False
         '
-        'SubjectTypeTextBox
+        'SubjectLevelTextBox
         '
-        Me.SubjectTypeTextBox.Location = New System.Drawing.Point(716, 19)
-        Me.SubjectTypeTextBox.Name = "SubjectTypeTextBox"
-        Me.SubjectTypeTextBox.ReadOnly = True
-        Me.SubjectTypeTextBox.Size = New System.Drawing.Size(15, 23)
-        Me.SubjectTypeTextBox.TabIndex = 217
-        Me.SubjectTypeTextBox.Tag = ""
-        Me.SubjectTypeTextBox.Text = "0"
-        Me.SubjectTypeTextBox.Visible = False
+        Me.SubjectLevelTextBox.Location = New System.Drawing.Point(716, 19)
+        Me.SubjectLevelTextBox.Name = "SubjectLevelTextBox"
+        Me.SubjectLevelTextBox.ReadOnly = True
+        Me.SubjectLevelTextBox.Size = New System.Drawing.Size(15, 23)
+        Me.SubjectLevelTextBox.TabIndex = 217
+        Me.SubjectLevelTextBox.Tag = ""
+        Me.SubjectLevelTextBox.Text = "0"
+        Me.SubjectLevelTextBox.Visible = False
         '
         'txt1KMID
         '
@@ -1955,14 +1955,14 @@ Partial Class BudgetExpenseForm
         Me.txt1KMID.Text = "0"
         Me.txt1KMID.Visible = False
         '
-        'OpeningBalanceTextBox
+        'SubjectFullNameTextBox
         '
-        Me.OpeningBalanceTextBox.Location = New System.Drawing.Point(512, 5)
-        Me.OpeningBalanceTextBox.Name = "OpeningBalanceTextBox"
-        Me.OpeningBalanceTextBox.ReadOnly = True
-        Me.OpeningBalanceTextBox.Size = New System.Drawing.Size(206, 23)
-        Me.OpeningBalanceTextBox.TabIndex = 211
-        Me.OpeningBalanceTextBox.Tag = ""
+        Me.SubjectFullNameTextBox.Location = New System.Drawing.Point(512, 5)
+        Me.SubjectFullNameTextBox.Name = "SubjectFullNameTextBox"
+        Me.SubjectFullNameTextBox.ReadOnly = True
+        Me.SubjectFullNameTextBox.Size = New System.Drawing.Size(206, 23)
+        Me.SubjectFullNameTextBox.TabIndex = 211
+        Me.SubjectFullNameTextBox.Tag = ""
         '
         'txt1KMMC
         '
@@ -2009,24 +2009,24 @@ Partial Class BudgetExpenseForm
         Me.txt1KMBH.TabIndex = 207
         Me.txt1KMBH.Tag = ""
         '
-        'CustomerCodeLabel
+        'BudgetObjectLabel
         '
-        Me.CustomerCodeLabel.AutoSize = True
-        Me.CustomerCodeLabel.Location = New System.Drawing.Point(4, 9)
-        Me.CustomerCodeLabel.Name = "CustomerCodeLabel"
-        Me.CustomerCodeLabel.Size = New System.Drawing.Size(70, 14)
-        Me.CustomerCodeLabel.TabIndex = 247
-        Me.CustomerCodeLabel.Text = "报销对象*"
+        Me.BudgetObjectLabel.AutoSize = True
+        Me.BudgetObjectLabel.Location = New System.Drawing.Point(4, 9)
+        Me.BudgetObjectLabel.Name = "BudgetObjectLabel"
+        Me.BudgetObjectLabel.Size = New System.Drawing.Size(70, 14)
+        Me.BudgetObjectLabel.TabIndex = 247
+        Me.BudgetObjectLabel.Text = "报销对象*"
         '
-        'CompanyCodeLabel
+        'SupplierLabel
         '
-        Me.CompanyCodeLabel.AutoSize = True
-        Me.CompanyCodeLabel.Location = New System.Drawing.Point(728, 86)
-        Me.CompanyCodeLabel.Name = "CompanyCodeLabel"
-        Me.CompanyCodeLabel.Size = New System.Drawing.Size(42, 14)
-        Me.CompanyCodeLabel.TabIndex = 265
-        Me.CompanyCodeLabel.Text = "供商:"
-        Me.CompanyCodeLabel.Visible = False
+        Me.SupplierLabel.AutoSize = True
+        Me.SupplierLabel.Location = New System.Drawing.Point(728, 86)
+        Me.SupplierLabel.Name = "SupplierLabel"
+        Me.SupplierLabel.Size = New System.Drawing.Size(42, 14)
+        Me.SupplierLabel.TabIndex = 265
+        Me.SupplierLabel.Text = "供商:"
+        Me.SupplierLabel.Visible = False
         '
         'txt1GSMC
         '

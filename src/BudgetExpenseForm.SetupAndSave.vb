@@ -7,7 +7,7 @@ Imports Microsoft.Reporting
 Partial Public Class BudgetExpenseForm
     Inherits ufrmMore
 
-    Private Sub ufrmCwsyspz_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub BudgetExpenseForm_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Call MyBase.oInitData()
 
         ' Both grids' JSFS columns get the same entries as SettlementMethodCombo, so their

@@ -71,7 +71,7 @@ Partial Public Class BudgetExpenseForm
 
         ' A refresh runs the whole Load handler again. The three period lists and the voucher
         ' letters are cleared first, so they are not added twice.
-        ufrmYssyspz_Load(Nothing, Nothing)
+        BudgetExpenseForm_Load(Nothing, Nothing)
         Return True
     End Function
 #Region " 打印 "
@@ -108,7 +108,7 @@ Partial Public Class BudgetExpenseForm
 #End Region
 
 
-    Private Sub ufrmYssyspz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BudgetExpenseForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ''首先增加几个下拉列表
         cmbPZZ.Items.Clear()
         cmbPZZ.Items.Add("Z")
@@ -121,13 +121,13 @@ Partial Public Class BudgetExpenseForm
         '增加账期的几个下拉列表
         CurrencyComboBox.Items.Clear()
         ExchangeRateComboBox.Items.Clear()
-        BookNameComboBox.Items.Clear()
+        CurrencyNameComboBox.Items.Clear()
         ' The three lists are filled from the same rows in the same order, so one index points to
         ' one period row in each. The third column is SHOW when it is not empty, and "1"
         ' otherwise.
         ExecSQL("select VAL,MEMO,(case when isnull(SHOW,'')<>'' then isnull(SHOW,'') else '1' end) EXP from tbsystyp where kind=N'预算账期'", True, pubRead1, True, pubComm1)
         While pubRead1.Read
-            BookNameComboBox.Items.Add(readValue(pubRead1.GetValue(0), ShowTyp))
+            CurrencyNameComboBox.Items.Add(readValue(pubRead1.GetValue(0), ShowTyp))
             CurrencyComboBox.Items.Add(readValue(pubRead1.GetValue(1), ShowTyp))
             ExchangeRateComboBox.Items.Add(readValue(pubRead1.GetValue(2), ShowTyp))
         End While

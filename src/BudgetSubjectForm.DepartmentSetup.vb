@@ -18,22 +18,22 @@ Partial Public Class BudgetSubjectForm
         ' The period code comes from the year and month parameters. Under "J" the month picks a
         ' quarter digit, so month 5 appends "2". Under "Y" the month text is appended as stored.
         ' Any other category, or a month above 12, leaves only the year.
-        If (CategoryCombo.Text = "J" And Int(nowyear) <= 3) Then
+        If (BudgetPeriodCombo.Text = "J" And Int(nowyear) <= 3) Then
             setdwrate = (dqnowyear + "1").Replace(" ", "")
-        ElseIf (CategoryCombo.Text = "J" And Int(nowyear) <= 6) Then
+        ElseIf (BudgetPeriodCombo.Text = "J" And Int(nowyear) <= 6) Then
             setdwrate = (dqnowyear + "2").Replace(" ", "")
-        ElseIf (CategoryCombo.Text = "J" And Int(nowyear) <= 9) Then
+        ElseIf (BudgetPeriodCombo.Text = "J" And Int(nowyear) <= 9) Then
             setdwrate = (dqnowyear + "3").Replace(" ", "")
-        ElseIf (CategoryCombo.Text = "J" And Int(nowyear) <= 12) Then
+        ElseIf (BudgetPeriodCombo.Text = "J" And Int(nowyear) <= 12) Then
             setdwrate = (dqnowyear + "4").Replace(" ", "")
-        ElseIf (CategoryCombo.Text = "Y" And Int(nowyear) <= 12) Then
+        ElseIf (BudgetPeriodCombo.Text = "Y" And Int(nowyear) <= 12) Then
             setdwrate = (dqnowyear + nowyear).Replace(" ", "")
         Else
             setdwrate = dqnowyear
         End If
 
         pubStrTmp1 = SubjectNameBox.Text
-        pubStrTmp2 = OtherItemCombo.Text
+        pubStrTmp2 = ControlMethodCombo.Text
 
         ' "zzzzz" marks a subject that has not been saved yet. Any other non-empty result from the
         ' lookup means the subject already has child subjects.

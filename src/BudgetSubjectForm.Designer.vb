@@ -55,7 +55,7 @@ Partial Class BudgetSubjectForm
         Me.RywlCheckBox = New System.Windows.Forms.CheckBox
         Me.BmwlCheckBox = New System.Windows.Forms.CheckBox
         Me.KhwlCheckBox = New System.Windows.Forms.CheckBox
-        Me.OtherItemCombo = New System.Windows.Forms.ComboBox
+        Me.ControlMethodCombo = New System.Windows.Forms.ComboBox
         Me.Label8 = New System.Windows.Forms.Label
         Me.WlhsCheckBox = New System.Windows.Forms.CheckBox
         Me.DjxjCheckBox = New System.Windows.Forms.CheckBox
@@ -63,11 +63,11 @@ Partial Class BudgetSubjectForm
         Me.YhkmCheckBox = New System.Windows.Forms.CheckBox
         Me.XjkmCheckBox = New System.Windows.Forms.CheckBox
         Me.SjhsCheckBox = New System.Windows.Forms.CheckBox
-        Me.UnitTextBox = New System.Windows.Forms.TextBox
-        Me.CategoryCombo = New System.Windows.Forms.ComboBox
-        Me.UnitCombo = New System.Windows.Forms.ComboBox
-        Me.CategoryNameCombo = New System.Windows.Forms.ComboBox
-        Me.EffectCombo = New System.Windows.Forms.ComboBox
+        Me.AdditionalTextBox = New System.Windows.Forms.TextBox
+        Me.BudgetPeriodCombo = New System.Windows.Forms.ComboBox
+        Me.BudgetMethodCombo = New System.Windows.Forms.ComboBox
+        Me.BudgetPeriodNameCombo = New System.Windows.Forms.ComboBox
+        Me.BalanceDirectionCombo = New System.Windows.Forms.ComboBox
         Me.txtDWRATE = New System.Windows.Forms.TextBox
         Me.txtEASYCODE = New System.Windows.Forms.TextBox
         Me.SubjectNameBox = New System.Windows.Forms.TextBox
@@ -283,7 +283,7 @@ Partial Class BudgetSubjectForm
         Me.tabData.Controls.Add(Me.RywlCheckBox)
         Me.tabData.Controls.Add(Me.BmwlCheckBox)
         Me.tabData.Controls.Add(Me.KhwlCheckBox)
-        Me.tabData.Controls.Add(Me.OtherItemCombo)
+        Me.tabData.Controls.Add(Me.ControlMethodCombo)
         Me.tabData.Controls.Add(Me.Label8)
         Me.tabData.Controls.Add(Me.WlhsCheckBox)
         Me.tabData.Controls.Add(Me.DjxjCheckBox)
@@ -291,11 +291,11 @@ Partial Class BudgetSubjectForm
         Me.tabData.Controls.Add(Me.YhkmCheckBox)
         Me.tabData.Controls.Add(Me.XjkmCheckBox)
         Me.tabData.Controls.Add(Me.SjhsCheckBox)
-        Me.tabData.Controls.Add(Me.UnitTextBox)
-        Me.tabData.Controls.Add(Me.CategoryCombo)
-        Me.tabData.Controls.Add(Me.UnitCombo)
-        Me.tabData.Controls.Add(Me.CategoryNameCombo)
-        Me.tabData.Controls.Add(Me.EffectCombo)
+        Me.tabData.Controls.Add(Me.AdditionalTextBox)
+        Me.tabData.Controls.Add(Me.BudgetPeriodCombo)
+        Me.tabData.Controls.Add(Me.BudgetMethodCombo)
+        Me.tabData.Controls.Add(Me.BudgetPeriodNameCombo)
+        Me.tabData.Controls.Add(Me.BalanceDirectionCombo)
         Me.tabData.Controls.Add(Me.txtDWRATE)
         Me.tabData.Controls.Add(Me.txtEASYCODE)
         Me.tabData.Controls.Add(Me.SubjectNameBox)
@@ -747,17 +747,17 @@ Partial Class BudgetSubjectForm
         Me.KhwlCheckBox.UseVisualStyleBackColor = True
         Me.KhwlCheckBox.Visible = False
         '
-        'OtherItemCombo
+        'ControlMethodCombo
         '
-        Me.OtherItemCombo.AutoCompleteCustomSource.AddRange(New String() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
-        Me.OtherItemCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.OtherItemCombo.FormattingEnabled = True
-        Me.OtherItemCombo.Items.AddRange(New Object() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
-        Me.OtherItemCombo.Location = New System.Drawing.Point(587, 34)
-        Me.OtherItemCombo.Name = "cmbQTHSXM"
-        Me.OtherItemCombo.Size = New System.Drawing.Size(153, 22)
-        Me.OtherItemCombo.TabIndex = 8
-        Me.OtherItemCombo.Tag = "QTHSXM"
+        Me.ControlMethodCombo.AutoCompleteCustomSource.AddRange(New String() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
+        Me.ControlMethodCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ControlMethodCombo.FormattingEnabled = True
+        Me.ControlMethodCombo.Items.AddRange(New Object() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
+        Me.ControlMethodCombo.Location = New System.Drawing.Point(587, 34)
+        Me.ControlMethodCombo.Name = "cmbQTHSXM"
+        Me.ControlMethodCombo.Size = New System.Drawing.Size(153, 22)
+        Me.ControlMethodCombo.TabIndex = 8
+        Me.ControlMethodCombo.Tag = "QTHSXM"
         '
         'Label8
         '
@@ -840,68 +840,68 @@ Partial Class BudgetSubjectForm
         Me.SjhsCheckBox.UseVisualStyleBackColor = True
         Me.SjhsCheckBox.Visible = False
         '
-        'UnitTextBox
+        'AdditionalTextBox
         '
-        Me.UnitTextBox.Font = New System.Drawing.Font("宋体", 9.5!)
-        Me.UnitTextBox.Location = New System.Drawing.Point(443, 61)
-        Me.UnitTextBox.Name = "txtDWZDW"
-        Me.UnitTextBox.Size = New System.Drawing.Size(46, 22)
-        Me.UnitTextBox.TabIndex = 153
-        Me.UnitTextBox.TabStop = False
-        Me.UnitTextBox.Tag = "DWZDW"
-        Me.UnitTextBox.Visible = False
+        Me.AdditionalTextBox.Font = New System.Drawing.Font("宋体", 9.5!)
+        Me.AdditionalTextBox.Location = New System.Drawing.Point(443, 61)
+        Me.AdditionalTextBox.Name = "txtDWZDW"
+        Me.AdditionalTextBox.Size = New System.Drawing.Size(46, 22)
+        Me.AdditionalTextBox.TabIndex = 153
+        Me.AdditionalTextBox.TabStop = False
+        Me.AdditionalTextBox.Tag = "DWZDW"
+        Me.AdditionalTextBox.Visible = False
         '
-        'CategoryCombo
+        'BudgetPeriodCombo
         '
-        Me.CategoryCombo.AutoCompleteCustomSource.AddRange(New String() {"在职", "离职"})
-        Me.CategoryCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.CategoryCombo.Enabled = False
-        Me.CategoryCombo.FormattingEnabled = True
-        Me.CategoryCombo.Items.AddRange(New Object() {"在职", "离职"})
-        Me.CategoryCombo.Location = New System.Drawing.Point(665, 9)
-        Me.CategoryCombo.Name = "cmbHSWB"
-        Me.CategoryCombo.Size = New System.Drawing.Size(75, 22)
-        Me.CategoryCombo.TabIndex = 149
-        Me.CategoryCombo.TabStop = False
-        Me.CategoryCombo.Tag = "HSWB"
+        Me.BudgetPeriodCombo.AutoCompleteCustomSource.AddRange(New String() {"在职", "离职"})
+        Me.BudgetPeriodCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.BudgetPeriodCombo.Enabled = False
+        Me.BudgetPeriodCombo.FormattingEnabled = True
+        Me.BudgetPeriodCombo.Items.AddRange(New Object() {"在职", "离职"})
+        Me.BudgetPeriodCombo.Location = New System.Drawing.Point(665, 9)
+        Me.BudgetPeriodCombo.Name = "cmbHSWB"
+        Me.BudgetPeriodCombo.Size = New System.Drawing.Size(75, 22)
+        Me.BudgetPeriodCombo.TabIndex = 149
+        Me.BudgetPeriodCombo.TabStop = False
+        Me.BudgetPeriodCombo.Tag = "HSWB"
         '
-        'UnitCombo
+        'BudgetMethodCombo
         '
-        Me.UnitCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.UnitCombo.FormattingEnabled = True
-        Me.UnitCombo.Location = New System.Drawing.Point(334, 61)
-        Me.UnitCombo.Name = "cmbDWZ"
-        Me.UnitCombo.Size = New System.Drawing.Size(110, 22)
-        Me.UnitCombo.TabIndex = 7
-        Me.UnitCombo.TabStop = False
-        Me.UnitCombo.Tag = "DWZ"
-        Me.UnitCombo.Visible = False
+        Me.BudgetMethodCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.BudgetMethodCombo.FormattingEnabled = True
+        Me.BudgetMethodCombo.Location = New System.Drawing.Point(334, 61)
+        Me.BudgetMethodCombo.Name = "cmbDWZ"
+        Me.BudgetMethodCombo.Size = New System.Drawing.Size(110, 22)
+        Me.BudgetMethodCombo.TabIndex = 7
+        Me.BudgetMethodCombo.TabStop = False
+        Me.BudgetMethodCombo.Tag = "DWZ"
+        Me.BudgetMethodCombo.Visible = False
         '
-        'CategoryNameCombo
+        'BudgetPeriodNameCombo
         '
-        Me.CategoryNameCombo.AutoCompleteCustomSource.AddRange(New String() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
-        Me.CategoryNameCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.CategoryNameCombo.FormattingEnabled = True
-        Me.CategoryNameCombo.Items.AddRange(New Object() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
-        Me.CategoryNameCombo.Location = New System.Drawing.Point(587, 9)
-        Me.CategoryNameCombo.Name = "cmbHSWBMC"
-        Me.CategoryNameCombo.Size = New System.Drawing.Size(79, 22)
-        Me.CategoryNameCombo.TabIndex = 5
-        Me.CategoryNameCombo.Tag = "HSWBMC"
+        Me.BudgetPeriodNameCombo.AutoCompleteCustomSource.AddRange(New String() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
+        Me.BudgetPeriodNameCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.BudgetPeriodNameCombo.FormattingEnabled = True
+        Me.BudgetPeriodNameCombo.Items.AddRange(New Object() {"文盲", "小学", "初中", "高中", "中专", "大专", "本科", "硕士", "博士"})
+        Me.BudgetPeriodNameCombo.Location = New System.Drawing.Point(587, 9)
+        Me.BudgetPeriodNameCombo.Name = "cmbHSWBMC"
+        Me.BudgetPeriodNameCombo.Size = New System.Drawing.Size(79, 22)
+        Me.BudgetPeriodNameCombo.TabIndex = 5
+        Me.BudgetPeriodNameCombo.Tag = "HSWBMC"
         '
-        'EffectCombo
+        'BalanceDirectionCombo
         '
-        Me.EffectCombo.AutoCompleteCustomSource.AddRange(New String() {"安徽", "澳门", "北京", "重庆", "福建", "贵州", "广西", "广东", "甘肃", "海南", "湖南", "湖北", "河南", "河北", "黑龙江", "江西", "江苏", "吉林", "宁夏", "山东", "辽宁", "四川", "青海", "云南", "内蒙古", "陕西", "天津", "山西", "新疆", "西藏", "浙江", "上海", "香港", "台湾"})
-        Me.EffectCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.EffectCombo.Enabled = False
-        Me.EffectCombo.FormattingEnabled = True
-        Me.EffectCombo.Items.AddRange(New Object() {"借方", "贷方"})
-        Me.EffectCombo.Location = New System.Drawing.Point(337, 36)
-        Me.EffectCombo.Name = "cmbYEFX"
-        Me.EffectCombo.Size = New System.Drawing.Size(96, 22)
-        Me.EffectCombo.TabIndex = 4
-        Me.EffectCombo.Tag = "YEFX"
-        Me.EffectCombo.Visible = False
+        Me.BalanceDirectionCombo.AutoCompleteCustomSource.AddRange(New String() {"安徽", "澳门", "北京", "重庆", "福建", "贵州", "广西", "广东", "甘肃", "海南", "湖南", "湖北", "河南", "河北", "黑龙江", "江西", "江苏", "吉林", "宁夏", "山东", "辽宁", "四川", "青海", "云南", "内蒙古", "陕西", "天津", "山西", "新疆", "西藏", "浙江", "上海", "香港", "台湾"})
+        Me.BalanceDirectionCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.BalanceDirectionCombo.Enabled = False
+        Me.BalanceDirectionCombo.FormattingEnabled = True
+        Me.BalanceDirectionCombo.Items.AddRange(New Object() {"借方", "贷方"})
+        Me.BalanceDirectionCombo.Location = New System.Drawing.Point(337, 36)
+        Me.BalanceDirectionCombo.Name = "cmbYEFX"
+        Me.BalanceDirectionCombo.Size = New System.Drawing.Size(96, 22)
+        Me.BalanceDirectionCombo.TabIndex = 4
+        Me.BalanceDirectionCombo.Tag = "YEFX"
+        Me.BalanceDirectionCombo.Visible = False
         '
         'txtDWRATE
         '

@@ -8,11 +8,11 @@ Partial Class BudgetSubjectForm
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents DetailTabs As System.Windows.Forms.TabControl
     Friend WithEvents tabData As System.Windows.Forms.TabPage
-    Friend WithEvents UnitTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CategoryCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents UnitCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents CategoryNameCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents EffectCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents AdditionalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BudgetPeriodCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents BudgetMethodCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents BudgetPeriodNameCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents BalanceDirectionCombo As System.Windows.Forms.ComboBox
     Friend WithEvents txtDWRATE As System.Windows.Forms.TextBox
     Friend WithEvents txtEASYCODE As System.Windows.Forms.TextBox
     Friend WithEvents SubjectNameBox As System.Windows.Forms.TextBox
@@ -50,7 +50,7 @@ Partial Class BudgetSubjectForm
     Friend WithEvents RywlCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents BmwlCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents KhwlCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents OtherItemCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents ControlMethodCombo As System.Windows.Forms.ComboBox
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents WlhsCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents DjxjCheckBox As System.Windows.Forms.CheckBox

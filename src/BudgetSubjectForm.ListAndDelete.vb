@@ -20,23 +20,23 @@ Partial Public Class BudgetSubjectForm
 
         ' Picks the second entry when the list has more than one; otherwise the current
         ' selection is kept.
-        OtherItemCombo.SelectedIndex = IIf(OtherItemCombo.Items.Count > 1, 1, OtherItemCombo.SelectedIndex)
+        ControlMethodCombo.SelectedIndex = IIf(ControlMethodCombo.Items.Count > 1, 1, ControlMethodCombo.SelectedIndex)
         ProgressCodeCombo.SelectedIndex = 0
-        EffectCombo.SelectedIndex = 0
-        UnitCombo.SelectedIndex = 0
+        BalanceDirectionCombo.SelectedIndex = 0
+        BudgetMethodCombo.SelectedIndex = 0
         txtEXP3.Text = 0
         txtDAT01.Text = 0
         txtDAT02.Text = 0
         txtDAT05.Text = 0
         ' Falls back to the first entry only when nothing is selected and the list is not
         ' empty. An empty list keeps index -1.
-        CategoryNameCombo.SelectedIndex = IIf((CategoryNameCombo.SelectedIndex < 0 And CategoryNameCombo.Items.Count > 0), 0, CategoryNameCombo.SelectedIndex)
+        BudgetPeriodNameCombo.SelectedIndex = IIf((BudgetPeriodNameCombo.SelectedIndex < 0 And BudgetPeriodNameCombo.Items.Count > 0), 0, BudgetPeriodNameCombo.SelectedIndex)
         ' The change handlers are called directly so the dependent fields are filled for the
         ' new record just as if the user had changed the selection.
-        cmbHSWBMC_SelectedIndexChanged(CategoryNameCombo, Nothing)
+        cmbHSWBMC_SelectedIndexChanged(BudgetPeriodNameCombo, Nothing)
         cmbTYPNAM.SelectedIndex = IIf((cmbTYPNAM.SelectedIndex < 0 And cmbTYPNAM.Items.Count > 0), 0, cmbTYPNAM.SelectedIndex)
         cmbTYPNAM_SelectedIndexChanged(cmbTYPNAM, Nothing)
-        cmbYEFX_SelectedIndexChanged(EffectCombo, Nothing)
+        cmbYEFX_SelectedIndexChanged(BalanceDirectionCombo, Nothing)
         SubjectCodeText.Focus()
         Return True
 
@@ -44,7 +44,7 @@ Partial Public Class BudgetSubjectForm
 
 
     Friend Overrides Function oRefresh() As Boolean
-        ufrmyssyskm_Load(Nothing, Nothing)
+        BudgetSubjectForm_Load(Nothing, Nothing)
         Return True
     End Function
 

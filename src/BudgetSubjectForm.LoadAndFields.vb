@@ -6,31 +6,31 @@ Partial Public Class BudgetSubjectForm
 
     Private WithEvents adpMain As System.Data.OleDb.OleDbDataAdapter
 
-    Private Sub ufrmyssyskm_Load(ByVal sender As System.Object, _
+    Private Sub BudgetSubjectForm_Load(ByVal sender As System.Object, _
                                  ByVal e As System.EventArgs) Handles MyBase.Load
-        EffectCombo.Items.Clear()
+        BalanceDirectionCombo.Items.Clear()
         ProgressCodeCombo.Items.Clear()
-        EffectCombo.Items.Add(sysUtils.readValue("借方", sysUtils.ShowTyp))
-        EffectCombo.Items.Add(sysUtils.readValue("贷方", sysUtils.ShowTyp))
+        BalanceDirectionCombo.Items.Add(sysUtils.readValue("借方", sysUtils.ShowTyp))
+        BalanceDirectionCombo.Items.Add(sysUtils.readValue("贷方", sysUtils.ShowTyp))
         ProgressCodeCombo.Items.Add(sysUtils.readValue("0", sysUtils.ShowTyp))
         ProgressCodeCombo.Items.Add(sysUtils.readValue("1", sysUtils.ShowTyp))
 
-        UnitCombo.Items.Clear()
-        UnitCombo.Items.Add(sysUtils.readValue("零基预算法", sysUtils.ShowTyp))
-        UnitCombo.Items.Add(sysUtils.readValue("增量预算法", sysUtils.ShowTyp))
-        UnitCombo.Items.Add(sysUtils.readValue("固定预算法", sysUtils.ShowTyp))
-        UnitCombo.Items.Add(sysUtils.readValue("弹性预算法", sysUtils.ShowTyp))
-        UnitCombo.Items.Add(sysUtils.readValue("定期预算法", sysUtils.ShowTyp))
-        UnitCombo.Items.Add(sysUtils.readValue("滚动预算法", sysUtils.ShowTyp))
-        UnitCombo.Items.Add(sysUtils.readValue("概率预算法", sysUtils.ShowTyp))
-        sysUtils.getFieldValues("tbsystyp", "val", "where kind=N'预算控制方式'", True, sysUtils.pubTempHash2, OtherItemCombo)
+        BudgetMethodCombo.Items.Clear()
+        BudgetMethodCombo.Items.Add(sysUtils.readValue("零基预算法", sysUtils.ShowTyp))
+        BudgetMethodCombo.Items.Add(sysUtils.readValue("增量预算法", sysUtils.ShowTyp))
+        BudgetMethodCombo.Items.Add(sysUtils.readValue("固定预算法", sysUtils.ShowTyp))
+        BudgetMethodCombo.Items.Add(sysUtils.readValue("弹性预算法", sysUtils.ShowTyp))
+        BudgetMethodCombo.Items.Add(sysUtils.readValue("定期预算法", sysUtils.ShowTyp))
+        BudgetMethodCombo.Items.Add(sysUtils.readValue("滚动预算法", sysUtils.ShowTyp))
+        BudgetMethodCombo.Items.Add(sysUtils.readValue("概率预算法", sysUtils.ShowTyp))
+        sysUtils.getFieldValues("tbsystyp", "val", "where kind=N'预算控制方式'", True, sysUtils.pubTempHash2, ControlMethodCombo)
 
-        CategoryCombo.Items.Clear()
-        CategoryNameCombo.Items.Clear()
+        BudgetPeriodCombo.Items.Clear()
+        BudgetPeriodNameCombo.Items.Clear()
         sysUtils.ExecSQL("select VAL,MEMO from tbsystyp where kind=N'预算账期'", True, sysUtils.pubRead1, True, sysUtils.pubComm1)
         While sysUtils.pubRead1.Read
-            CategoryNameCombo.Items.Add(sysUtils.readValue(sysUtils.pubRead1.GetValue(0), sysUtils.ShowTyp))
-            CategoryCombo.Items.Add(sysUtils.readValue(sysUtils.pubRead1.GetValue(1), sysUtils.ShowTyp))
+            BudgetPeriodNameCombo.Items.Add(sysUtils.readValue(sysUtils.pubRead1.GetValue(0), sysUtils.ShowTyp))
+            BudgetPeriodCombo.Items.Add(sysUtils.readValue(sysUtils.pubRead1.GetValue(1), sysUtils.ShowTyp))
         End While
 
         cmbTYPID.Items.Clear()
@@ -65,7 +65,7 @@ Partial Public Class BudgetSubjectForm
     Private Sub addCount()
     End Sub
 
-    Private Sub ufrmYssyskm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub BudgetSubjectForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         MyBase.oInitData()
         sysUtils.ReadNode(tvData.Nodes, 0, "vtbyskind", "")
         If tvData.GetNodeCount(True) > 0 Then
@@ -92,8 +92,8 @@ Partial Public Class BudgetSubjectForm
         dgvMain.DataMember = myhashTab("DETTAB1")
         dgvMain.ContextMenuStrip = cmsMenu
 
-        For i As Integer = 0 To OtherItemCombo.Items.Count - 1
-            CType(dgvMain.Columns("EASYCODE"), DataGridViewComboBoxColumn).Items.Add(OtherItemCombo.Items(i))
+        For i As Integer = 0 To ControlMethodCombo.Items.Count - 1
+            CType(dgvMain.Columns("EASYCODE"), DataGridViewComboBoxColumn).Items.Add(ControlMethodCombo.Items(i))
         Next
 
         ExecSQL("select val from tbsystyp where kind=N'预算支出原则'", True, pubRead2, True, Nothing)
@@ -113,10 +113,10 @@ Partial Public Class BudgetSubjectForm
 
     Private Sub txtBH_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SubjectCodeText.KeyDown, _
                 SubjectNameBox.KeyDown, _
-                txtEASYCODE.KeyDown, EffectCombo.KeyDown, UnitCombo.KeyDown, _
-                CategoryNameCombo.KeyDown, cmbTYPNAM.KeyDown, XjllCheckBox.KeyDown, _
+                txtEASYCODE.KeyDown, BalanceDirectionCombo.KeyDown, BudgetMethodCombo.KeyDown, _
+                BudgetPeriodNameCombo.KeyDown, cmbTYPNAM.KeyDown, XjllCheckBox.KeyDown, _
                 chkISCKWL.KeyDown, WlwlCheckBox.KeyDown, GyswlCheckBox.KeyDown, RywlCheckBox.KeyDown, _
-                BmwlCheckBox.KeyDown, KhwlCheckBox.KeyDown, OtherItemCombo.KeyDown, _
+                BmwlCheckBox.KeyDown, KhwlCheckBox.KeyDown, ControlMethodCombo.KeyDown, _
                 WlhsCheckBox.KeyDown, DjxjCheckBox.KeyDown, _
                 RjzCheckBox.KeyDown, YhkmCheckBox.KeyDown, XjkmCheckBox.KeyDown, _
                 SjhsCheckBox.KeyDown, txtMEMO.KeyDown, QualityMethodCheck.KeyDown
@@ -166,12 +166,12 @@ ErrorExit:
         txtTYPID.Text = cmbTYPID.Text
     End Sub
 
-    Private Sub cmbYEFX_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EffectCombo.SelectedIndexChanged
-        ProgressCodeCombo.SelectedIndex = EffectCombo.SelectedIndex
+    Private Sub cmbYEFX_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BalanceDirectionCombo.SelectedIndexChanged
+        ProgressCodeCombo.SelectedIndex = BalanceDirectionCombo.SelectedIndex
     End Sub
 
-    Private Sub cmbHSWBMC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryNameCombo.SelectedIndexChanged
-        CategoryCombo.SelectedIndex = CategoryNameCombo.SelectedIndex
+    Private Sub cmbHSWBMC_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BudgetPeriodNameCombo.SelectedIndexChanged
+        BudgetPeriodCombo.SelectedIndex = BudgetPeriodNameCombo.SelectedIndex
     End Sub
 
     Private Sub txtEXP1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEXP1.DoubleClick
@@ -185,9 +185,9 @@ ErrorExit:
                          IIf(txtEXP2.Text = "", "and ((KMMC like N" & FormatLike(txtEXP1.Text.Trim(), 3) & ") or (KMBH like " & FormatLike(txtEXP1.Text.Trim(), 3) & "))", "") & _
                          " and (sysbh<>0" & IIf(lbSysbh.Text = "", "0", lbSysbh.Text) & ")", _
                          "order by KMBH") = "tbyssyskm"
-        CType(editForm, Control).Tag = Me.Tag
+        editForm.Tag = Me.Tag
         sysUtils.pubTempHash2.Clear()
-        CType(editForm, Form).ShowDialog()
+        editForm.ShowDialog()
         txtEXP1.Text = ""
         txtEXP2.Text = ""
         txtEXP3.Text = "0"
@@ -196,10 +196,10 @@ ErrorExit:
             txtEXP1.Text = datRow.Cells("科目代号").Value.ToString()
             txtEXP2.Text = datRow.Cells("科目名称").Value.ToString()
             txtMEMO.Text = datRow.Cells("科目全称").Value.ToString()
-            UnitTextBox.Text = datRow.Cells("附加").Value.ToString()
-            UnitCombo.SelectedIndex = UnitCombo.Items.IndexOf(datRow.Cells("预算方法").Value.ToString())
-            CategoryNameCombo.SelectedIndex = CategoryNameCombo.Items.IndexOf(datRow.Cells("预算期间").Value.ToString())
-            OtherItemCombo.SelectedIndex = OtherItemCombo.Items.IndexOf(datRow.Cells("报销验证").Value.ToString())
+            AdditionalTextBox.Text = datRow.Cells("附加").Value.ToString()
+            BudgetMethodCombo.SelectedIndex = BudgetMethodCombo.Items.IndexOf(datRow.Cells("预算方法").Value.ToString())
+            BudgetPeriodNameCombo.SelectedIndex = BudgetPeriodNameCombo.Items.IndexOf(datRow.Cells("预算期间").Value.ToString())
+            ControlMethodCombo.SelectedIndex = ControlMethodCombo.Items.IndexOf(datRow.Cells("报销验证").Value.ToString())
             txtEXP3.Text = datRow.Cells("SYSBH").Value.ToString()
         Next
         XjkmCheckBox.Checked = readValue(getFieldValue("tbyssyskm", "(case when isnull(isxjkm,0)=0 then 'F' else 'T' end)", " where KMBH=" & AddYh(txtEXP1.Text.Trim, 3)), "") = "T"
@@ -228,7 +228,7 @@ ErrorExit:
     End Sub
 
     Private Sub txtEXP2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEXP2.TextChanged
-        CategoryNameCombo.Enabled = txtEXP2.Text = ""
+        BudgetPeriodNameCombo.Enabled = txtEXP2.Text = ""
     End Sub
 
     Private Sub SysbhClick(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -7,14 +7,14 @@ Partial Public Class BudgetSubjectForm
         Dim curYERYue As String = sysUtils.readValue(sysUtils.getFieldValue("tbcwparam", "valstr", "where namstr='ysnowyue'"), "")
         ' For category J the period is the year plus a quarter digit; month 5 gives the year
         ' followed by "2".
-        Dim thisDWRATE As String = IIf(CategoryCombo.Text = "J" And Int(curYERYue) <= 3, curYER & "1", "")
-        thisDWRATE = IIf(CategoryCombo.Text = "J" And Int(curYERYue) <= 6 And Int(curYERYue) >= 4, curYER & "2", thisDWRATE)
-        thisDWRATE = IIf(CategoryCombo.Text = "J" And Int(curYERYue) <= 9 And Int(curYERYue) >= 7, curYER & "3", thisDWRATE)
-        thisDWRATE = IIf(CategoryCombo.Text = "J" And Int(curYERYue) <= 12 And Int(curYERYue) >= 10, curYER & "4", thisDWRATE)
+        Dim thisDWRATE As String = IIf(BudgetPeriodCombo.Text = "J" And Int(curYERYue) <= 3, curYER & "1", "")
+        thisDWRATE = IIf(BudgetPeriodCombo.Text = "J" And Int(curYERYue) <= 6 And Int(curYERYue) >= 4, curYER & "2", thisDWRATE)
+        thisDWRATE = IIf(BudgetPeriodCombo.Text = "J" And Int(curYERYue) <= 9 And Int(curYERYue) >= 7, curYER & "3", thisDWRATE)
+        thisDWRATE = IIf(BudgetPeriodCombo.Text = "J" And Int(curYERYue) <= 12 And Int(curYERYue) >= 10, curYER & "4", thisDWRATE)
 
         ' For category Y the period is the year plus a two-digit month; month 7 gives the year
         ' followed by "07".
-        thisDWRATE = IIf(CategoryCombo.Text = "Y" And Int(curYERYue) <= 12 And Int(curYERYue) >= 1, curYER & Microsoft.VisualBasic.IIf(Int(curYERYue) >= 10, curYERYue, "0" & curYERYue), thisDWRATE)
+        thisDWRATE = IIf(BudgetPeriodCombo.Text = "Y" And Int(curYERYue) <= 12 And Int(curYERYue) >= 1, curYER & Microsoft.VisualBasic.IIf(Int(curYERYue) >= 10, curYERYue, "0" & curYERYue), thisDWRATE)
 
 
         ' Spaces in the stored parameter values would otherwise end up inside the period code.
@@ -47,13 +47,13 @@ Partial Public Class BudgetSubjectForm
         ' The batch dialog and this form pass values through these shared fields: the name and
         ' other item go in, and DAT02, QTHSXM and EASYCODE come back in pubStrTmp1 to pubStrTmp3.
         sysUtils.pubStrTmp1 = SubjectNameBox.Text
-        sysUtils.pubStrTmp2 = OtherItemCombo.Text
-        Dim myfrmYsbybm As New BudgetBatchInitForm
-        myfrmYsbybm.Tag = "two" ' 导入预算部门
+        sysUtils.pubStrTmp2 = ControlMethodCombo.Text
+        Dim batchInitForm As New BudgetBatchInitForm
+        batchInitForm.Tag = "two" ' 导入预算部门
 
         Dim strBMID As String, thisDAT02 As String, thisQTHSXM As String, thisEasycode As String
-        If myfrmYsbybm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            strBMID = sysUtils.readValue(myfrmYsbybm.Tag, "")
+        If batchInitForm.ShowDialog = Windows.Forms.DialogResult.OK Then
+            strBMID = sysUtils.readValue(batchInitForm.Tag, "")
             thisDAT02 = sysUtils.pubStrTmp1
             thisQTHSXM = sysUtils.pubStrTmp2
             thisEasycode = sysUtils.pubStrTmp3
@@ -112,90 +112,90 @@ Partial Public Class BudgetSubjectForm
             If YN = True Then Continue For
 
 
-            Dim drr2ed = edtForm.Mainds.Tables(myhashTab("DETTAB1").ToString.Trim).NewRow
+            Dim newDetailRow = edtForm.Mainds.Tables(myhashTab("DETTAB1").ToString.Trim).NewRow
 
 
-            drr2ed("TYPID") = drr.Cells("内码").Value.ToString
-            drr2ed("TYPBH") = drr.Cells("隶属编号").Value.ToString
-            drr2ed("TYPNAM") = drr.Cells("隶属名称").Value.ToString
-            drr2ed("KMBH") = drr.Cells("对象编号").Value.ToString
-            drr2ed("KMMC") = drr.Cells("对象名称").Value.ToString
+            newDetailRow("TYPID") = drr.Cells("内码").Value.ToString
+            newDetailRow("TYPBH") = drr.Cells("隶属编号").Value.ToString
+            newDetailRow("TYPNAM") = drr.Cells("隶属名称").Value.ToString
+            newDetailRow("KMBH") = drr.Cells("对象编号").Value.ToString
+            newDetailRow("KMMC") = drr.Cells("对象名称").Value.ToString
 
 
-            drr2ed("SHJG") = 1 '审核结果     
-            drr2ed("SHZT") = sysUtils.readValue("启用", sysUtils.ShowTyp)                    '审核状态 
-            drr2ed("SHGH") = sysUtils.pubEmpNo                     '审核工号   
-            drr2ed("SHNAM") = sysUtils.pubEmpNam                    '审核姓名   
-            drr2ed("SHDAT") = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "HH:mm")      '审核时间 
+            newDetailRow("SHJG") = 1 '审核结果     
+            newDetailRow("SHZT") = sysUtils.readValue("启用", sysUtils.ShowTyp)                    '审核状态 
+            newDetailRow("SHGH") = sysUtils.pubEmpNo                     '审核工号   
+            newDetailRow("SHNAM") = sysUtils.pubEmpNam                    '审核姓名   
+            newDetailRow("SHDAT") = Format(Today.Date, "yyyy-MM-dd") & " " & Format(TimeOfDay, "HH:mm")      '审核时间 
 
             ' True only for the department-budget type.
-            drr2ed("ISQMTH") = drr.Cells("对象属性").Value.ToString = "部门预算"
+            newDetailRow("ISQMTH") = drr.Cells("对象属性").Value.ToString = "部门预算"
             ' Falls back to the current year when the category is neither J nor Y.
-            drr2ed("DWRATE") = IIf(thisDWRATE = "", Year(Today), thisDWRATE)
+            newDetailRow("DWRATE") = IIf(thisDWRATE = "", Year(Today), thisDWRATE)
 
-            drr2ed("QTHSXM") = thisQTHSXM
-            drr2ed("EASYCODE") = thisEasycode
-            drr2ed("YER") = curYER & curYERYue
+            newDetailRow("QTHSXM") = thisQTHSXM
+            newDetailRow("EASYCODE") = thisEasycode
+            newDetailRow("YER") = curYER & curYERYue
 
-            drr2ed("DAT01") = IIf(txtDAT01.Text = "", "0", txtDAT01.Text.Trim)
-            drr2ed("DAT02") = IIf(thisDAT02 = "", 0, thisDAT02)
+            newDetailRow("DAT01") = IIf(txtDAT01.Text = "", "0", txtDAT01.Text.Trim)
+            newDetailRow("DAT02") = IIf(thisDAT02 = "", 0, thisDAT02)
 
-            drr2ed("DAT03") = 0  '已报销的
-            drr2ed("DAT04") = 0
-
-
-            drr2ed("DAT05") = IIf(txtDAT05.Text = "", "0", txtDAT05.Text.Trim)
-            drr2ed("DAT06") = 0
+            newDetailRow("DAT03") = 0  '已报销的
+            newDetailRow("DAT04") = 0
 
 
-            drr2ed("DAT11") = 0
-            drr2ed("DAT12") = 0
-            drr2ed("DAT13") = 0
-            drr2ed("DAT14") = 0
-            drr2ed("DAT15") = 0
-            drr2ed("DAT16") = 0
-
-            drr2ed("DAT21") = 0
-            drr2ed("DAT22") = 0
-            drr2ed("DAT23") = 0
-            drr2ed("DAT24") = 0
-            drr2ed("DAT25") = 0
-            drr2ed("DAT26") = 0
-
-            drr2ed("DAT31") = 0
-            drr2ed("DAT32") = 0
-            drr2ed("DAT33") = 0
-            drr2ed("DAT34") = 0
-            drr2ed("DAT35") = 0
-            drr2ed("DAT36") = 0
+            newDetailRow("DAT05") = IIf(txtDAT05.Text = "", "0", txtDAT05.Text.Trim)
+            newDetailRow("DAT06") = 0
 
 
-            drr2ed("TMP1") = 0
-            drr2ed("TMP2") = 0
-            drr2ed("TMP3") = 0
-            drr2ed("TMP4") = 0
-            drr2ed("TMP5") = 0
+            newDetailRow("DAT11") = 0
+            newDetailRow("DAT12") = 0
+            newDetailRow("DAT13") = 0
+            newDetailRow("DAT14") = 0
+            newDetailRow("DAT15") = 0
+            newDetailRow("DAT16") = 0
+
+            newDetailRow("DAT21") = 0
+            newDetailRow("DAT22") = 0
+            newDetailRow("DAT23") = 0
+            newDetailRow("DAT24") = 0
+            newDetailRow("DAT25") = 0
+            newDetailRow("DAT26") = 0
+
+            newDetailRow("DAT31") = 0
+            newDetailRow("DAT32") = 0
+            newDetailRow("DAT33") = 0
+            newDetailRow("DAT34") = 0
+            newDetailRow("DAT35") = 0
+            newDetailRow("DAT36") = 0
 
 
-            drr2ed("DAT01N") = 0
-            drr2ed("DAT02N") = 0
-            drr2ed("DAT03N") = 0
-            drr2ed("DAT04N") = 0
-            drr2ed("DAT05N") = 0
-            drr2ed("DAT06N") = drr.Cells("对象编号").Value.ToString
-            drr2ed("DAT07N") = drr.Cells("SYSBH").Value.ToString
+            newDetailRow("TMP1") = 0
+            newDetailRow("TMP2") = 0
+            newDetailRow("TMP3") = 0
+            newDetailRow("TMP4") = 0
+            newDetailRow("TMP5") = 0
 
-            drr2ed("TXT01N") = ""
-            drr2ed("TXT02N") = ""
-            drr2ed("TXT03N") = ""
-            drr2ed("TXT04N") = ""
-            drr2ed("TXT05N") = ""
 
-            drr2ed("CRTGH") = TextBox38.Text.Trim
-            drr2ed("CRTNAM") = TextBox37.Text.Trim
-            drr2ed("CRTDAT") = TextBox36.Text.Trim
+            newDetailRow("DAT01N") = 0
+            newDetailRow("DAT02N") = 0
+            newDetailRow("DAT03N") = 0
+            newDetailRow("DAT04N") = 0
+            newDetailRow("DAT05N") = 0
+            newDetailRow("DAT06N") = drr.Cells("对象编号").Value.ToString
+            newDetailRow("DAT07N") = drr.Cells("SYSBH").Value.ToString
 
-            edtForm.Mainds.Tables(myhashTab("DETTAB1")).Rows.Add(drr2ed)
+            newDetailRow("TXT01N") = ""
+            newDetailRow("TXT02N") = ""
+            newDetailRow("TXT03N") = ""
+            newDetailRow("TXT04N") = ""
+            newDetailRow("TXT05N") = ""
+
+            newDetailRow("CRTGH") = TextBox38.Text.Trim
+            newDetailRow("CRTNAM") = TextBox37.Text.Trim
+            newDetailRow("CRTDAT") = TextBox36.Text.Trim
+
+            edtForm.Mainds.Tables(myhashTab("DETTAB1")).Rows.Add(newDetailRow)
 
         Next
         ' Refreshes the total of DAT02 after the new rows are added.

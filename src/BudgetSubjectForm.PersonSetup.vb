@@ -12,15 +12,15 @@ Partial Public Class BudgetSubjectForm
         ' For "J" the period is the year plus the quarter number, so a stored month of 5 gives the
         ' year followed by "2". For "Y" it is the year plus the month text as stored. Any other
         ' category uses the year alone.
-        If CategoryCombo.Text = "J" And Int(ssmth) <= 3 Then
+        If BudgetPeriodCombo.Text = "J" And Int(ssmth) <= 3 Then
             dat02 = (ssyear & "1").Replace(" ", "")
-        ElseIf CategoryCombo.Text = "J" And Int(ssmth) <= 6 Then
+        ElseIf BudgetPeriodCombo.Text = "J" And Int(ssmth) <= 6 Then
             dat02 = (ssyear & "2").Replace(" ", "")
-        ElseIf CategoryCombo.Text = "J" And Int(ssmth) <= 9 Then
+        ElseIf BudgetPeriodCombo.Text = "J" And Int(ssmth) <= 9 Then
             dat02 = (ssyear & "3").Replace(" ", "")
-        ElseIf CategoryCombo.Text = "J" And Int(ssmth) <= 12 Then
+        ElseIf BudgetPeriodCombo.Text = "J" And Int(ssmth) <= 12 Then
             dat02 = (ssyear & "4").Replace(" ", "")
-        ElseIf CategoryCombo.Text = "Y" And Int(ssmth) <= 12 Then
+        ElseIf BudgetPeriodCombo.Text = "Y" And Int(ssmth) <= 12 Then
             dat02 = (ssyear & ssmth).Replace(" ", "")
         Else
             dat02 = ssyear
@@ -49,18 +49,18 @@ Partial Public Class BudgetSubjectForm
         ' dialog hands back the amount, other item and code through pubStrTmp1 to pubStrTmp3, so
         ' they must be set before ShowDialog.
         pubStrTmp1 = SubjectNameBox.Text
-        pubStrTmp2 = OtherItemCombo.Text
+        pubStrTmp2 = ControlMethodCombo.Text
 
         Dim frm As New BudgetBatchInitForm
         frm.Tag = "emp"
         Dim tagValue As String
         Dim amount As String
-        Dim otherItem As String
+        Dim controlMethod As String
         Dim yssys As String
         If frm.ShowDialog = DialogResult.OK Then
             tagValue = readValue(frm.Tag, "")
             amount = pubStrTmp1
-            otherItem = pubStrTmp2
+            controlMethod = pubStrTmp2
             yssys = pubStrTmp3
         Else
             Exit Sub
@@ -96,7 +96,7 @@ Partial Public Class BudgetSubjectForm
             ' This falls back to the current year when the period is empty.
             dr("DWRATE") = IIf(dat02 = "", Year(Today), dat02)
 
-            dr("QTHSXM") = otherItem
+            dr("QTHSXM") = controlMethod
             dr("EASYCODE") = yssys
             dr("YER") = ssyear & ssmth
             dr("DAT01") = IIf(txtDAT01.Text = "", "0", txtDAT01.Text.Trim)

@@ -31,11 +31,11 @@ Partial Public Class BudgetSubjectForm
         ' digit: month 5 gives year + "2". For "Y" the month is appended as stored. Any other
         ' category, or a month above 12, gives the year alone. Spaces are removed because the
         ' result goes through CInt for DWRATE.
-        If CategoryCombo.Text = "J" And Int(mYeyue) <= 3 Then tmprat = (mYenian + "1").Replace(" ", "") _
-        Else If CategoryCombo.Text = "J" And Int(mYeyue) <= 6 Then tmprat = (mYenian + "2").Replace(" ", "") _
-        Else If CategoryCombo.Text = "J" And Int(mYeyue) <= 9 Then tmprat = (mYenian + "3").Replace(" ", "") _
-        Else If CategoryCombo.Text = "J" And Int(mYeyue) <= 12 Then tmprat = (mYenian + "4").Replace(" ", "") _
-        Else If CategoryCombo.Text = "Y" And Int(mYeyue) <= 12 Then tmprat = (mYenian + mYeyue).Replace(" ", "") _
+        If BudgetPeriodCombo.Text = "J" And Int(mYeyue) <= 3 Then tmprat = (mYenian + "1").Replace(" ", "") _
+        Else If BudgetPeriodCombo.Text = "J" And Int(mYeyue) <= 6 Then tmprat = (mYenian + "2").Replace(" ", "") _
+        Else If BudgetPeriodCombo.Text = "J" And Int(mYeyue) <= 9 Then tmprat = (mYenian + "3").Replace(" ", "") _
+        Else If BudgetPeriodCombo.Text = "J" And Int(mYeyue) <= 12 Then tmprat = (mYenian + "4").Replace(" ", "") _
+        Else If BudgetPeriodCombo.Text = "Y" And Int(mYeyue) <= 12 Then tmprat = (mYenian + mYeyue).Replace(" ", "") _
         Else tmprat = mYenian
         Dim tv As Integer
         ' An empty or "0" parent sysbh means a top-level subject with no memo prefix.
@@ -112,7 +112,7 @@ Partial Public Class BudgetSubjectForm
         If Not bIsEdit Then
             ' Required fields are checked only for a new subject; an edit saves blank values as
             ' they are.
-            If (EffectCombo.Text = "" Or cmbTYPNAM.Text = "" Or SubjectNameBox.Text = "" Or CategoryNameCombo.Text = "") Then
+            If (BalanceDirectionCombo.Text = "" Or cmbTYPNAM.Text = "" Or SubjectNameBox.Text = "" Or BudgetPeriodNameCombo.Text = "") Then
 
                 MsgBox(sysUtils.readValue("费用科目名称是必填项目!", sysUtils.ShowTyp))
                 oSavData = False : Exit Function
@@ -130,10 +130,10 @@ Partial Public Class BudgetSubjectForm
         drMast("KMBH") = SubjectCodeText.Text.Trim
         drMast("EASYCODE") = txtEASYCODE.Text.Trim
         drMast("KMMC") = SubjectNameBox.Text.Trim
-        drMast("YEFX") = EffectCombo.Text.Trim
+        drMast("YEFX") = BalanceDirectionCombo.Text.Trim
         drMast("JDBH") = ProgressCodeCombo.Text.Trim
-        drMast("HSWB") = CategoryCombo.Text.Trim
-        drMast("HSWBMC") = CategoryNameCombo.Text.Trim
+        drMast("HSWB") = BudgetPeriodCombo.Text.Trim
+        drMast("HSWBMC") = BudgetPeriodNameCombo.Text.Trim
         drMast("ISQMTH") = QualityMethodCheck.Checked
         drMast("ISWLHS") = True
         drMast("ISSJHS") = SjhsCheckBox.Checked
@@ -141,8 +141,8 @@ Partial Public Class BudgetSubjectForm
         drMast("ISYHKM") = YhkmCheckBox.Checked
         drMast("ISRJZ") = RjzCheckBox.Checked
         drMast("ISDJXJ") = DjxjCheckBox.Checked
-        drMast("DWZ") = UnitCombo.Text.Trim
-        drMast("DWZDW") = UnitTextBox.Text.Trim
+        drMast("DWZ") = BudgetMethodCombo.Text.Trim
+        drMast("DWZDW") = AdditionalTextBox.Text.Trim
         drMast("DWRATE") = CInt(tmprat)
         drMast("ISKHWL") = KhwlCheckBox.Checked
         drMast("ISGYSWL") = GyswlCheckBox.Checked
@@ -151,7 +151,7 @@ Partial Public Class BudgetSubjectForm
         drMast("ISWLWL") = WlwlCheckBox.Checked
         drMast("ISCKWL") = chkISCKWL.Checked
         drMast("ISXJLL") = XjllCheckBox.Checked
-        drMast("QTHSXM") = OtherItemCombo.Text.Trim
+        drMast("QTHSXM") = ControlMethodCombo.Text.Trim
 
         ' The memo chains the parent's memo: a parent memo "A_B" and the name "C" give "A_B_C". A
         ' top-level subject gets its name alone.
@@ -237,18 +237,18 @@ Partial Public Class BudgetSubjectForm
             ' Child rows inherit the settings and parent chain. They sit one level deeper, and
             ' EXP1/EXP2/EXP3 point back to this subject.
             If Not drow.RowState = DataRowState.Deleted Then
-                drow("YEFX") = EffectCombo.Text.Trim
+                drow("YEFX") = BalanceDirectionCombo.Text.Trim
                 drow("JDBH") = ProgressCodeCombo.Text.Trim
-                drow("HSWB") = CategoryCombo.Text.Trim
-                drow("HSWBMC") = CategoryNameCombo.Text.Trim
+                drow("HSWB") = BudgetPeriodCombo.Text.Trim
+                drow("HSWBMC") = BudgetPeriodNameCombo.Text.Trim
                 drow("ISWLHS") = True
                 drow("ISSJHS") = SjhsCheckBox.Checked
                 drow("ISXJKM") = XjkmCheckBox.Checked
                 drow("ISYHKM") = YhkmCheckBox.Checked
                 drow("ISRJZ") = RjzCheckBox.Checked
                 drow("ISDJXJ") = DjxjCheckBox.Checked
-                drow("DWZ") = UnitCombo.Text.Trim
-                drow("DWZDW") = UnitTextBox.Text.Trim
+                drow("DWZ") = BudgetMethodCombo.Text.Trim
+                drow("DWZDW") = AdditionalTextBox.Text.Trim
                 drow("DWRATE") = CInt(tmprat)
                 drow("ISKHWL") = KhwlCheckBox.Checked
                 drow("ISGYSWL") = GyswlCheckBox.Checked

@@ -63,7 +63,7 @@ Public Class BusinessTripForm
         Return True
     End Function
     Friend Overrides Function oRefresh() As Boolean
-        ufrmHrqjd_Load(Nothing, Nothing)
+        BusinessTripForm_Load(Nothing, Nothing)
         Return True
     End Function
 
@@ -158,14 +158,14 @@ Public Class BusinessTripForm
         End If
         Dim DR As DataRow
         Dim blNew As Boolean
-        Dim returnsTr As String
+        Dim existingKey As String
         DR = edtForm.Mainds.Tables(myhashTab.Item("MASTTAB").ToString.Trim).Rows.Find(lbSysbh.Text.Trim)
         ' For a new row, the number is checked against the table first. With auto-numbering a
         ' fresh number is generated; otherwise the save is refused.
         blNew = IIf(DR Is Nothing, True, False)
         If blNew = True Then
-            returnsTr = readValue(getFieldValue(myhashTab.Item("MASTTAB").ToString.Trim, myhashTab.Item("MASTKEYSTR").ToString.Trim, " where " & myhashTab.Item("MASTKEYSTR").ToString.Trim & "=N" & AddYh(edtForm.StrbhControl.Text.Trim, 3)), "")
-            If returnsTr.Trim <> "" Then
+            existingKey = readValue(getFieldValue(myhashTab.Item("MASTTAB").ToString.Trim, myhashTab.Item("MASTKEYSTR").ToString.Trim, " where " & myhashTab.Item("MASTKEYSTR").ToString.Trim & "=N" & AddYh(edtForm.StrbhControl.Text.Trim, 3)), "")
+            If existingKey.Trim <> "" Then
 
                 If myhashTab.Item("AUTOBH") = "1" Then
                     txtBH.Text = "NO" & Format(Today.Date, "yyyy-MM-dd").Replace("-", "").Substring(0, 6) & edtForm.GetNewNO(4)
@@ -250,7 +250,7 @@ Public Class BusinessTripForm
         End If
     End Sub
 
-    Private Sub ufrmHrqjd_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub BusinessTripForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Runs the base class's oInitData once the form is on screen.
         MyBase.oInitData()
     End Sub
@@ -258,7 +258,7 @@ Public Class BusinessTripForm
     Private Sub cfghDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCFGH.DoubleClick
     End Sub
 
-    Private Sub ufrmHrqjd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub BusinessTripForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     End Sub
 
     Private Sub txtGH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGH.TextChanged
@@ -272,15 +272,15 @@ Public Class BusinessTripForm
         MsgBox(readValue("请双击此栏位变更申请人", ShowTyp))
     End Sub
     Private Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDay.KeyPress, txtHour.KeyPress, txtNJTS.KeyPress, txtISJ.KeyPress, txtLEFTDAY.KeyPress
-        Dim intCbo As System.Windows.Forms.TextBox
-        intCbo = CType(sender, System.Windows.Forms.TextBox)
+        Dim senderBox As System.Windows.Forms.TextBox
+        senderBox = CType(sender, System.Windows.Forms.TextBox)
         ' Allows at most one decimal point and one minus sign per box. Digits and backspace are
         ' otherwise the only keys accepted.
-        If (e.KeyChar.ToString.Trim = ".") And (intCbo.Text.IndexOf(".") >= 0) Then
+        If (e.KeyChar.ToString.Trim = ".") And (senderBox.Text.IndexOf(".") >= 0) Then
             e.Handled = True
             Exit Sub
         End If
-        If (e.KeyChar.ToString.Trim = "-") And (intCbo.Text.IndexOf("-") >= 0) Then
+        If (e.KeyChar.ToString.Trim = "-") And (senderBox.Text.IndexOf("-") >= 0) Then
             e.Handled = True
             Exit Sub
         End If

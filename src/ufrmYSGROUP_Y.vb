@@ -1,6 +1,6 @@
 Imports MicoLibrary
 Public Class ufrmYsgroup_Y
-    Private Sub ufrmZcgroup_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub ufrmYsgroup_Y_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         With dgvView
             .isMergeModel = True
             ' Merge uses the column Name "col1", the category column, not its data field "KM".

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Imports MicoLibrary.sysUtils
 Public Class ufrmYsgroup
 
-    Private Sub ufrmZcgroup_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub ufrmYsgroup_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         dgvView.isMergeModel = True
         ' "col1" is the Name of the category column, not its data field KM, so renaming that
         ' column stops the merge.

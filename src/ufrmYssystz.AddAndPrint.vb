@@ -29,7 +29,7 @@ Partial Public Class ufrmYssystz
         txtYERS.Text = readValue(getFieldValue("tbcwparam", "valnum", " where namstr='ysnownian'"), "")
         txtYUES.Text = readValue(getFieldValue("tbcwparam", "valnum", " where namstr='ysnowyue'"), "")
         ' Year text and month text are joined with no separator, so "Y" and "M" give "YM".
-        MonthlyQuotaTextBox.Text = txtYER.Text + txtYUE.Text
+        PeriodTextBox.Text = txtYER.Text + txtYUE.Text
 
         ' The next voucher number is the highest number in this budget year and voucher group,
         ' plus one. If the highest is 41, the new voucher gets 42.
@@ -97,43 +97,43 @@ Partial Public Class ufrmYssystz
         cmbPZZ.Items.Clear()
         cmbPZZ.Items.Add("Z")
         cmbPZZ.Items.Add("S")
-        getFieldValues("tbsystyp", "val", "where kind=N'" + "财务结算" + "'", True, pubTempHash2, SettlementMethodComboBox)
+        getFieldValues("tbsystyp", "val", "where kind=N'" + "财务结算" + "'", True, pubTempHash2, SettlementMethodCombo)
         ' Reimbursement and adjustment modes each read their own summary list.
-        getFieldValues("tbsystyp", "val", "where kind=N" + AddYh(IIf(myhashTab("BH") = "250021", "报销摘要", "调整摘要"), 3), True, pubTempHash2, ZyComboBox)
+        getFieldValues("tbsystyp", "val", "where kind=N" + AddYh(IIf(myhashTab("BH") = "250021", "报销摘要", "调整摘要"), 3), True, pubTempHash2, SummaryCombo)
 
 
         ' All three lists are cleared together so that their indices stay aligned.
-        BudgetComboBox.Items.Clear()
+        CurrencyComboBox.Items.Clear()
         ExchangeRateComboBox.Items.Clear()
-        BudgetNameComboBox.Items.Clear()
+        CurrencyNameComboBox.Items.Clear()
         ' The three period lists are filled row by row, so one index means the same period in each
         ' list. A blank SHOW value counts as '1'.
         ExecSQL("select VAL,MEMO,(case when isnull(SHOW,'')<>'' then isnull(SHOW,'') else '1' end) EXP from tbsystyp where kind=N'" + "预算账期" + "'", True, pubRead1, True, pubComm1)
         While pubRead1.Read
-            BudgetNameComboBox.Items.Add(readValue(pubRead1.GetValue(0), ShowTyp))
-            BudgetComboBox.Items.Add(readValue(pubRead1.GetValue(1), ShowTyp))
+            CurrencyNameComboBox.Items.Add(readValue(pubRead1.GetValue(0), ShowTyp))
+            CurrencyComboBox.Items.Add(readValue(pubRead1.GetValue(1), ShowTyp))
             ExchangeRateComboBox.Items.Add(readValue(pubRead1.GetValue(2), ShowTyp))
         End While
-        BudgetLabel.Tag = "N"
+        CurrencyLabel.Tag = "N"
     End Sub
 
 
-    Private Sub ufrmCwsyspz_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ufrmYssystz_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         '1.加载数据
         MyBase.oInitData()
         ' The grid settlement columns copy the methods loaded in Load, so this must run after
         ' Load.
-        For i As Integer = 0 To SettlementMethodComboBox.Items.Count - 1
-            CType(dgvMain.Columns("JSFS"), DataGridViewComboBoxColumn).Items.Add(SettlementMethodComboBox.Items.Item(i).ToString)
-            CType(rmvDetail.Columns("JSFS"), DataGridViewComboBoxColumn).Items.Add(SettlementMethodComboBox.Items.Item(i).ToString)
+        For i As Integer = 0 To SettlementMethodCombo.Items.Count - 1
+            CType(dgvMain.Columns("JSFS"), DataGridViewComboBoxColumn).Items.Add(SettlementMethodCombo.Items.Item(i).ToString)
+            CType(rmvDetail.Columns("JSFS"), DataGridViewComboBoxColumn).Items.Add(SettlementMethodCombo.Items.Item(i).ToString)
         Next
 
         InsertPanel.Visible = False
         lbBXRQ.Text = IIf(myhashTab("BH") = "250021", "报销日期", "调整日期")
         lbTitle.Text = IIf(myhashTab("BH") = "250021", "费用报销单", "预算调整")
         lbBXR.Text = IIf(myhashTab("BH") = "250021", "报 销 人*", "经 办 人*")
-        InsuranceAmountLabel.Text = IIf(myhashTab("BH") = "250021", "报销金额", "调整差额")
+        VoucherAmountLabel.Text = IIf(myhashTab("BH") = "250021", "报销金额", "调整差额")
         AmountLabel.Text = IIf(myhashTab("BH") = "250021", "报销金额", "调整金额")
         ' The debit total is visible only in adjustment mode, and the credit label only in
         ' reimbursement mode.

@@ -83,7 +83,7 @@ Partial Class ufrmYssystz
         Me.txtEMPNAM = New System.Windows.Forms.TextBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.txtMEMO = New System.Windows.Forms.TextBox()
-        Me.MonthlyQuotaTextBox = New System.Windows.Forms.TextBox()
+        Me.PeriodTextBox = New System.Windows.Forms.TextBox()
         Me.txtYUES = New System.Windows.Forms.TextBox()
         Me.txtYERS = New System.Windows.Forms.TextBox()
         Me.btnZY = New System.Windows.Forms.Button()
@@ -93,11 +93,11 @@ Partial Class ufrmYssystz
         Me.btnCancellr = New System.Windows.Forms.Button()
         Me.btnIns = New System.Windows.Forms.Button()
         Me.txt1JBR = New System.Windows.Forms.TextBox()
-        Me.OperatorLabel = New System.Windows.Forms.Label()
+        Me.ExpenseCheckLabel = New System.Windows.Forms.Label()
         Me.txt1JSH = New System.Windows.Forms.TextBox()
-        Me.SettlementMethodComboBox = New System.Windows.Forms.ComboBox()
+        Me.SettlementMethodCombo = New System.Windows.Forms.ComboBox()
         Me.Label39 = New System.Windows.Forms.Label()
-        Me.BudgetPeriodBox = New System.Windows.Forms.TextBox()
+        Me.PeriodDisplay = New System.Windows.Forms.TextBox()
         Me.txt1MEMO = New System.Windows.Forms.TextBox()
         Me.Label32 = New System.Windows.Forms.Label()
         Me.txt1YSJE = New System.Windows.Forms.TextBox()
@@ -109,13 +109,13 @@ Partial Class ufrmYssystz
         Me.txt1SYYZ = New System.Windows.Forms.TextBox()
         Me.Label21 = New System.Windows.Forms.Label()
         Me.txt1DF = New System.Windows.Forms.TextBox()
-        Me.InsuranceAmountLabel = New System.Windows.Forms.Label()
+        Me.VoucherAmountLabel = New System.Windows.Forms.Label()
         Me.txt1GSID = New System.Windows.Forms.TextBox()
         Me.txt1GSBH = New System.Windows.Forms.TextBox()
         Me.txt1WLID = New System.Windows.Forms.TextBox()
         Me.txt1WLNAM = New System.Windows.Forms.TextBox()
         Me.txt1WLNO = New System.Windows.Forms.TextBox()
-        Me.LogisticsLabel = New System.Windows.Forms.Label()
+        Me.ItemLabel = New System.Windows.Forms.Label()
         Me.txt1CKMC = New System.Windows.Forms.TextBox()
         Me.txt1CKID = New System.Windows.Forms.TextBox()
         Me.txt1CKBH = New System.Windows.Forms.TextBox()
@@ -123,11 +123,11 @@ Partial Class ufrmYssystz
         Me.Label43 = New System.Windows.Forms.Label()
         Me.txt1JF = New System.Windows.Forms.TextBox()
         Me.ExchangeRateComboBox = New System.Windows.Forms.ComboBox()
-        Me.BudgetNameComboBox = New System.Windows.Forms.ComboBox()
-        Me.CustomerNameTextBox = New System.Windows.Forms.TextBox()
+        Me.CurrencyNameComboBox = New System.Windows.Forms.ComboBox()
+        Me.BudgetObjectName = New System.Windows.Forms.TextBox()
         Me.txt1KHID = New System.Windows.Forms.TextBox()
-        Me.CustomerCodeTextBox = New System.Windows.Forms.TextBox()
-        Me.ReceivableDueTextBox = New System.Windows.Forms.TextBox()
+        Me.BudgetObjectCode = New System.Windows.Forms.TextBox()
+        Me.BudgetPeriod = New System.Windows.Forms.TextBox()
         Me.lbMEMO = New System.Windows.Forms.Label()
         Me.txt1EMPID = New System.Windows.Forms.TextBox()
         Me.txt1EMPNAM = New System.Windows.Forms.TextBox()
@@ -147,32 +147,32 @@ Partial Class ufrmYssystz
         Me.txt1BBMC = New System.Windows.Forms.TextBox()
         Me.ExchangeRateLabel = New System.Windows.Forms.Label()
         Me.txt1HL = New System.Windows.Forms.TextBox()
-        Me.BudgetComboBox = New System.Windows.Forms.ComboBox()
-        Me.BudgetLabel = New System.Windows.Forms.Label()
-        Me.SubjectJbTextBox = New System.Windows.Forms.TextBox()
+        Me.CurrencyComboBox = New System.Windows.Forms.ComboBox()
+        Me.CurrencyLabel = New System.Windows.Forms.Label()
+        Me.SubjectLevelTextBox = New System.Windows.Forms.TextBox()
         Me.txt1KMID = New System.Windows.Forms.TextBox()
-        Me.SubjectQcTextBox = New System.Windows.Forms.TextBox()
+        Me.SubjectFullNameTextBox = New System.Windows.Forms.TextBox()
         Me.txt1KMMC = New System.Windows.Forms.TextBox()
         Me.Label12 = New System.Windows.Forms.Label()
-        Me.ZyComboBox = New System.Windows.Forms.ComboBox()
+        Me.SummaryCombo = New System.Windows.Forms.ComboBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.txt1KMBH = New System.Windows.Forms.TextBox()
-        Me.CustomerCodeLabel = New System.Windows.Forms.Label()
-        Me.CompanyCodeLabel = New System.Windows.Forms.Label()
+        Me.BudgetObjectLabel = New System.Windows.Forms.Label()
+        Me.SupplierLabel = New System.Windows.Forms.Label()
         Me.txt1GSMC = New System.Windows.Forms.TextBox()
         Me.btnJS = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.SelectSecondItemButton = New System.Windows.Forms.Button()
         Me.SelectSubjectButton = New System.Windows.Forms.Button()
         Me.txtFHE = New System.Windows.Forms.TextBox()
-        Me.ReviewComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbFH = New System.Windows.Forms.ComboBox()
         Me.AmountLabel = New System.Windows.Forms.Label()
         Me.txt1KMMC1 = New System.Windows.Forms.TextBox()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.txt1KMBH1 = New System.Windows.Forms.TextBox()
-        Me.CustomerNameBox = New System.Windows.Forms.TextBox()
+        Me.txt1KHMC1 = New System.Windows.Forms.TextBox()
         Me.txt1KHID1 = New System.Windows.Forms.TextBox()
-        Me.CustomerCodeBox = New System.Windows.Forms.TextBox()
+        Me.txt1KHBH1 = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.txt1KMID1 = New System.Windows.Forms.TextBox()
         Me.Label13 = New System.Windows.Forms.Label()
@@ -262,7 +262,7 @@ Partial Class ufrmYssystz
         Me.pnlDettop.Controls.Add(Me.btnZY)
         Me.pnlDettop.Controls.Add(Me.txtYUES)
         Me.pnlDettop.Controls.Add(Me.txtYERS)
-        Me.pnlDettop.Controls.Add(Me.MonthlyQuotaTextBox)
+        Me.pnlDettop.Controls.Add(Me.PeriodTextBox)
         Me.pnlDettop.Controls.Add(Me.Label5)
         Me.pnlDettop.Controls.Add(Me.txtEMPNAM)
         Me.pnlDettop.Controls.Add(Me.txtYUE)
@@ -312,7 +312,7 @@ Partial Class ufrmYssystz
         Me.pnlDettop.Controls.SetChildIndex(Me.txtYUE, 0)
         Me.pnlDettop.Controls.SetChildIndex(Me.txtEMPNAM, 0)
         Me.pnlDettop.Controls.SetChildIndex(Me.Label5, 0)
-        Me.pnlDettop.Controls.SetChildIndex(Me.MonthlyQuotaTextBox, 0)
+        Me.pnlDettop.Controls.SetChildIndex(Me.PeriodTextBox, 0)
         Me.pnlDettop.Controls.SetChildIndex(Me.txtYERS, 0)
         Me.pnlDettop.Controls.SetChildIndex(Me.txtYUES, 0)
         Me.pnlDettop.Controls.SetChildIndex(Me.btnZY, 0)
@@ -1187,18 +1187,18 @@ Partial Class ufrmYssystz
         Me.txtMEMO.TabIndex = 8
         Me.txtMEMO.Tag = "MEMO"
         '
-        'MonthlyQuotaTextBox
+        'PeriodTextBox
         '
-        Me.MonthlyQuotaTextBox.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.MonthlyQuotaTextBox.Location = New System.Drawing.Point(777, 54)
-        Me.MonthlyQuotaTextBox.Name = "MonthlyQuotaTextBox"
-        Me.MonthlyQuotaTextBox.ReadOnly = True
-        Me.MonthlyQuotaTextBox.Size = New System.Drawing.Size(50, 21)
-        Me.MonthlyQuotaTextBox.TabIndex = 205
-        Me.MonthlyQuotaTextBox.Tag = "MONQJ"
-        Me.MonthlyQuotaTextBox.Text = "201012"
-        Me.MonthlyQuotaTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.MonthlyQuotaTextBox.Visible = False
+        Me.PeriodTextBox.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.PeriodTextBox.Location = New System.Drawing.Point(777, 54)
+        Me.PeriodTextBox.Name = "PeriodTextBox"
+        Me.PeriodTextBox.ReadOnly = True
+        Me.PeriodTextBox.Size = New System.Drawing.Size(50, 21)
+        Me.PeriodTextBox.TabIndex = 205
+        Me.PeriodTextBox.Tag = "MONQJ"
+        Me.PeriodTextBox.Text = "201012"
+        Me.PeriodTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PeriodTextBox.Visible = False
         '
         'txtYUES
         '
@@ -1243,11 +1243,11 @@ Partial Class ufrmYssystz
         Me.InsertPanel.Controls.Add(Me.btnCancellr)
         Me.InsertPanel.Controls.Add(Me.btnIns)
         Me.InsertPanel.Controls.Add(Me.txt1JBR)
-        Me.InsertPanel.Controls.Add(Me.OperatorLabel)
+        Me.InsertPanel.Controls.Add(Me.ExpenseCheckLabel)
         Me.InsertPanel.Controls.Add(Me.txt1JSH)
-        Me.InsertPanel.Controls.Add(Me.SettlementMethodComboBox)
+        Me.InsertPanel.Controls.Add(Me.SettlementMethodCombo)
         Me.InsertPanel.Controls.Add(Me.Label39)
-        Me.InsertPanel.Controls.Add(Me.BudgetPeriodBox)
+        Me.InsertPanel.Controls.Add(Me.PeriodDisplay)
         Me.InsertPanel.Controls.Add(Me.txt1MEMO)
         Me.InsertPanel.Controls.Add(Me.Label32)
         Me.InsertPanel.Controls.Add(Me.txt1YSJE)
@@ -1259,13 +1259,13 @@ Partial Class ufrmYssystz
         Me.InsertPanel.Controls.Add(Me.txt1SYYZ)
         Me.InsertPanel.Controls.Add(Me.Label21)
         Me.InsertPanel.Controls.Add(Me.txt1DF)
-        Me.InsertPanel.Controls.Add(Me.InsuranceAmountLabel)
+        Me.InsertPanel.Controls.Add(Me.VoucherAmountLabel)
         Me.InsertPanel.Controls.Add(Me.txt1GSID)
         Me.InsertPanel.Controls.Add(Me.txt1GSBH)
         Me.InsertPanel.Controls.Add(Me.txt1WLID)
         Me.InsertPanel.Controls.Add(Me.txt1WLNAM)
         Me.InsertPanel.Controls.Add(Me.txt1WLNO)
-        Me.InsertPanel.Controls.Add(Me.LogisticsLabel)
+        Me.InsertPanel.Controls.Add(Me.ItemLabel)
         Me.InsertPanel.Controls.Add(Me.txt1CKMC)
         Me.InsertPanel.Controls.Add(Me.txt1CKID)
         Me.InsertPanel.Controls.Add(Me.txt1CKBH)
@@ -1273,11 +1273,11 @@ Partial Class ufrmYssystz
         Me.InsertPanel.Controls.Add(Me.Label43)
         Me.InsertPanel.Controls.Add(Me.txt1JF)
         Me.InsertPanel.Controls.Add(Me.ExchangeRateComboBox)
-        Me.InsertPanel.Controls.Add(Me.BudgetNameComboBox)
-        Me.InsertPanel.Controls.Add(Me.CustomerNameTextBox)
+        Me.InsertPanel.Controls.Add(Me.CurrencyNameComboBox)
+        Me.InsertPanel.Controls.Add(Me.BudgetObjectName)
         Me.InsertPanel.Controls.Add(Me.txt1KHID)
-        Me.InsertPanel.Controls.Add(Me.CustomerCodeTextBox)
-        Me.InsertPanel.Controls.Add(Me.ReceivableDueTextBox)
+        Me.InsertPanel.Controls.Add(Me.BudgetObjectCode)
+        Me.InsertPanel.Controls.Add(Me.BudgetPeriod)
         Me.InsertPanel.Controls.Add(Me.lbMEMO)
         Me.InsertPanel.Controls.Add(Me.txt1EMPID)
         Me.InsertPanel.Controls.Add(Me.txt1EMPNAM)
@@ -1297,18 +1297,18 @@ Partial Class ufrmYssystz
         Me.InsertPanel.Controls.Add(Me.txt1BBMC)
         Me.InsertPanel.Controls.Add(Me.ExchangeRateLabel)
         Me.InsertPanel.Controls.Add(Me.txt1HL)
-        Me.InsertPanel.Controls.Add(Me.BudgetComboBox)
-        Me.InsertPanel.Controls.Add(Me.BudgetLabel)
-        Me.InsertPanel.Controls.Add(Me.SubjectJbTextBox)
+        Me.InsertPanel.Controls.Add(Me.CurrencyComboBox)
+        Me.InsertPanel.Controls.Add(Me.CurrencyLabel)
+        Me.InsertPanel.Controls.Add(Me.SubjectLevelTextBox)
         Me.InsertPanel.Controls.Add(Me.txt1KMID)
-        Me.InsertPanel.Controls.Add(Me.SubjectQcTextBox)
+        Me.InsertPanel.Controls.Add(Me.SubjectFullNameTextBox)
         Me.InsertPanel.Controls.Add(Me.txt1KMMC)
         Me.InsertPanel.Controls.Add(Me.Label12)
-        Me.InsertPanel.Controls.Add(Me.ZyComboBox)
+        Me.InsertPanel.Controls.Add(Me.SummaryCombo)
         Me.InsertPanel.Controls.Add(Me.Label10)
         Me.InsertPanel.Controls.Add(Me.txt1KMBH)
-        Me.InsertPanel.Controls.Add(Me.CustomerCodeLabel)
-        Me.InsertPanel.Controls.Add(Me.CompanyCodeLabel)
+        Me.InsertPanel.Controls.Add(Me.BudgetObjectLabel)
+        Me.InsertPanel.Controls.Add(Me.SupplierLabel)
         Me.InsertPanel.Controls.Add(Me.txt1GSMC)
         Me.InsertPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.InsertPanel.Location = New System.Drawing.Point(0, 0)
@@ -1363,14 +1363,14 @@ Partial Class ufrmYssystz
         Me.txt1JBR.TabIndex = 244
         Me.txt1JBR.Tag = ""
         '
-        'OperatorLabel
+        'ExpenseCheckLabel
         '
-        Me.OperatorLabel.AutoSize = True
-        Me.OperatorLabel.Location = New System.Drawing.Point(4, 61)
-        Me.OperatorLabel.Name = "OperatorLabel"
-        Me.OperatorLabel.Size = New System.Drawing.Size(70, 14)
-        Me.OperatorLabel.TabIndex = 243
-        Me.OperatorLabel.Text = "报销验证:"
+        Me.ExpenseCheckLabel.AutoSize = True
+        Me.ExpenseCheckLabel.Location = New System.Drawing.Point(4, 61)
+        Me.ExpenseCheckLabel.Name = "ExpenseCheckLabel"
+        Me.ExpenseCheckLabel.Size = New System.Drawing.Size(70, 14)
+        Me.ExpenseCheckLabel.TabIndex = 243
+        Me.ExpenseCheckLabel.Text = "报销验证:"
         '
         'txt1JSH
         '
@@ -1380,14 +1380,14 @@ Partial Class ufrmYssystz
         Me.txt1JSH.TabIndex = 241
         Me.txt1JSH.Tag = ""
         '
-        'SettlementMethodComboBox
+        'SettlementMethodCombo
         '
-        Me.SettlementMethodComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.SettlementMethodComboBox.FormattingEnabled = True
-        Me.SettlementMethodComboBox.Location = New System.Drawing.Point(294, 57)
-        Me.SettlementMethodComboBox.Name = "SettlementMethodComboBox"
-        Me.SettlementMethodComboBox.Size = New System.Drawing.Size(72, 22)
-        Me.SettlementMethodComboBox.TabIndex = 239
+        Me.SettlementMethodCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SettlementMethodCombo.FormattingEnabled = True
+        Me.SettlementMethodCombo.Location = New System.Drawing.Point(294, 57)
+        Me.SettlementMethodCombo.Name = "SettlementMethodCombo"
+        Me.SettlementMethodCombo.Size = New System.Drawing.Size(72, 22)
+        Me.SettlementMethodCombo.TabIndex = 239
         '
         'Label39
         '
@@ -1398,14 +1398,14 @@ Partial Class ufrmYssystz
         Me.Label39.TabIndex = 238
         Me.Label39.Text = "结算方式:"
         '
-        'BudgetPeriodBox
+        'PeriodDisplay
         '
-        Me.BudgetPeriodBox.Location = New System.Drawing.Point(801, 58)
-        Me.BudgetPeriodBox.Name = "BudgetPeriodBox"
-        Me.BudgetPeriodBox.ReadOnly = True
-        Me.BudgetPeriodBox.Size = New System.Drawing.Size(200, 23)
-        Me.BudgetPeriodBox.TabIndex = 279
-        Me.BudgetPeriodBox.Tag = ""
+        Me.PeriodDisplay.Location = New System.Drawing.Point(801, 58)
+        Me.PeriodDisplay.Name = "PeriodDisplay"
+        Me.PeriodDisplay.ReadOnly = True
+        Me.PeriodDisplay.Size = New System.Drawing.Size(200, 23)
+        Me.PeriodDisplay.TabIndex = 279
+        Me.PeriodDisplay.Tag = ""
         '
         'txt1MEMO
         '
@@ -1515,15 +1515,15 @@ Partial Class ufrmYssystz
         Me.txt1DF.Text = "0"
         Me.txt1DF.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'InsuranceAmountLabel
+        'VoucherAmountLabel
         '
-        Me.InsuranceAmountLabel.AutoSize = True
-        Me.InsuranceAmountLabel.ForeColor = System.Drawing.Color.Crimson
-        Me.InsuranceAmountLabel.Location = New System.Drawing.Point(4, 34)
-        Me.InsuranceAmountLabel.Name = "InsuranceAmountLabel"
-        Me.InsuranceAmountLabel.Size = New System.Drawing.Size(70, 14)
-        Me.InsuranceAmountLabel.TabIndex = 214
-        Me.InsuranceAmountLabel.Text = "报销金额:"
+        Me.VoucherAmountLabel.AutoSize = True
+        Me.VoucherAmountLabel.ForeColor = System.Drawing.Color.Crimson
+        Me.VoucherAmountLabel.Location = New System.Drawing.Point(4, 34)
+        Me.VoucherAmountLabel.Name = "VoucherAmountLabel"
+        Me.VoucherAmountLabel.Size = New System.Drawing.Size(70, 14)
+        Me.VoucherAmountLabel.TabIndex = 214
+        Me.VoucherAmountLabel.Text = "报销金额:"
         '
         'txt1GSID
         '
@@ -1575,15 +1575,15 @@ Partial Class ufrmYssystz
         Me.txt1WLNO.Tag = ""
         Me.txt1WLNO.Visible = False
         '
-        'LogisticsLabel
+        'ItemLabel
         '
-        Me.LogisticsLabel.AutoSize = True
-        Me.LogisticsLabel.Location = New System.Drawing.Point(301, 88)
-        Me.LogisticsLabel.Name = "LogisticsLabel"
-        Me.LogisticsLabel.Size = New System.Drawing.Size(42, 14)
-        Me.LogisticsLabel.TabIndex = 259
-        Me.LogisticsLabel.Text = "物料:"
-        Me.LogisticsLabel.Visible = False
+        Me.ItemLabel.AutoSize = True
+        Me.ItemLabel.Location = New System.Drawing.Point(301, 88)
+        Me.ItemLabel.Name = "ItemLabel"
+        Me.ItemLabel.Size = New System.Drawing.Size(42, 14)
+        Me.ItemLabel.TabIndex = 259
+        Me.ItemLabel.Text = "物料:"
+        Me.ItemLabel.Visible = False
         '
         'txt1CKMC
         '
@@ -1657,24 +1657,24 @@ Partial Class ufrmYssystz
         Me.ExchangeRateComboBox.TabIndex = 252
         Me.ExchangeRateComboBox.Visible = False
         '
-        'BudgetNameComboBox
+        'CurrencyNameComboBox
         '
-        Me.BudgetNameComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BudgetNameComboBox.FormattingEnabled = True
-        Me.BudgetNameComboBox.Location = New System.Drawing.Point(121, 58)
-        Me.BudgetNameComboBox.Name = "BudgetNameComboBox"
-        Me.BudgetNameComboBox.Size = New System.Drawing.Size(23, 22)
-        Me.BudgetNameComboBox.TabIndex = 251
-        Me.BudgetNameComboBox.Visible = False
+        Me.CurrencyNameComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CurrencyNameComboBox.FormattingEnabled = True
+        Me.CurrencyNameComboBox.Location = New System.Drawing.Point(121, 58)
+        Me.CurrencyNameComboBox.Name = "CurrencyNameComboBox"
+        Me.CurrencyNameComboBox.Size = New System.Drawing.Size(23, 22)
+        Me.CurrencyNameComboBox.TabIndex = 251
+        Me.CurrencyNameComboBox.Visible = False
         '
-        'CustomerNameTextBox
+        'BudgetObjectName
         '
-        Me.CustomerNameTextBox.Location = New System.Drawing.Point(130, 4)
-        Me.CustomerNameTextBox.Name = "CustomerNameTextBox"
-        Me.CustomerNameTextBox.ReadOnly = True
-        Me.CustomerNameTextBox.Size = New System.Drawing.Size(58, 23)
-        Me.CustomerNameTextBox.TabIndex = 250
-        Me.CustomerNameTextBox.Tag = ""
+        Me.BudgetObjectName.Location = New System.Drawing.Point(130, 4)
+        Me.BudgetObjectName.Name = "BudgetObjectName"
+        Me.BudgetObjectName.ReadOnly = True
+        Me.BudgetObjectName.Size = New System.Drawing.Size(58, 23)
+        Me.BudgetObjectName.TabIndex = 250
+        Me.BudgetObjectName.Tag = ""
         '
         'txt1KHID
         '
@@ -1687,25 +1687,25 @@ Partial Class ufrmYssystz
         Me.txt1KHID.Text = "0"
         Me.txt1KHID.Visible = False
         '
-        'CustomerCodeTextBox
+        'BudgetObjectCode
         '
-        Me.CustomerCodeTextBox.BackColor = System.Drawing.SystemColors.ActiveCaptionText
-        Me.CustomerCodeTextBox.Location = New System.Drawing.Point(73, 4)
-        Me.CustomerCodeTextBox.Name = "CustomerCodeTextBox"
-        Me.CustomerCodeTextBox.ReadOnly = True
-        Me.CustomerCodeTextBox.Size = New System.Drawing.Size(58, 23)
-        Me.CustomerCodeTextBox.TabIndex = 248
-        Me.CustomerCodeTextBox.Tag = ""
+        Me.BudgetObjectCode.BackColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.BudgetObjectCode.Location = New System.Drawing.Point(73, 4)
+        Me.BudgetObjectCode.Name = "BudgetObjectCode"
+        Me.BudgetObjectCode.ReadOnly = True
+        Me.BudgetObjectCode.Size = New System.Drawing.Size(58, 23)
+        Me.BudgetObjectCode.TabIndex = 248
+        Me.BudgetObjectCode.Tag = ""
         '
-        'ReceivableDueTextBox
+        'BudgetPeriod
         '
-        Me.ReceivableDueTextBox.Location = New System.Drawing.Point(801, 58)
-        Me.ReceivableDueTextBox.Name = "ReceivableDueTextBox"
-        Me.ReceivableDueTextBox.ReadOnly = True
-        Me.ReceivableDueTextBox.Size = New System.Drawing.Size(60, 23)
-        Me.ReceivableDueTextBox.TabIndex = 246
-        Me.ReceivableDueTextBox.Tag = ""
-        Me.ReceivableDueTextBox.Visible = False
+        Me.BudgetPeriod.Location = New System.Drawing.Point(801, 58)
+        Me.BudgetPeriod.Name = "BudgetPeriod"
+        Me.BudgetPeriod.ReadOnly = True
+        Me.BudgetPeriod.Size = New System.Drawing.Size(60, 23)
+        Me.BudgetPeriod.TabIndex = 246
+        Me.BudgetPeriod.Tag = ""
+        Me.BudgetPeriod.Visible = False
         '
         'lbMEMO
         '
@@ -1898,36 +1898,36 @@ Partial Class ufrmYssystz
         Me.txt1HL.Text = "0"
         Me.txt1HL.Visible = False
         '
-        'BudgetComboBox
+        'CurrencyComboBox
         '
-        Me.BudgetComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.BudgetComboBox.FormattingEnabled = True
-        Me.BudgetComboBox.Location = New System.Drawing.Point(50, 57)
-        Me.BudgetComboBox.Name = "BudgetComboBox"
-        Me.BudgetComboBox.Size = New System.Drawing.Size(31, 22)
-        Me.BudgetComboBox.TabIndex = 219
-        Me.BudgetComboBox.Visible = False
+        Me.CurrencyComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CurrencyComboBox.FormattingEnabled = True
+        Me.CurrencyComboBox.Location = New System.Drawing.Point(50, 57)
+        Me.CurrencyComboBox.Name = "CurrencyComboBox"
+        Me.CurrencyComboBox.Size = New System.Drawing.Size(31, 22)
+        Me.CurrencyComboBox.TabIndex = 219
+        Me.CurrencyComboBox.Visible = False
         '
-        'BudgetLabel
+        'CurrencyLabel
         '
-        Me.BudgetLabel.AutoSize = True
-        Me.BudgetLabel.Location = New System.Drawing.Point(8, 64)
-        Me.BudgetLabel.Name = "BudgetLabel"
-        Me.BudgetLabel.Size = New System.Drawing.Size(42, 14)
-        Me.BudgetLabel.TabIndex = 218
-        Me.BudgetLabel.Text = "币别:"
-        Me.BudgetLabel.Visible = False
+        Me.CurrencyLabel.AutoSize = True
+        Me.CurrencyLabel.Location = New System.Drawing.Point(8, 64)
+        Me.CurrencyLabel.Name = "CurrencyLabel"
+        Me.CurrencyLabel.Size = New System.Drawing.Size(42, 14)
+        Me.CurrencyLabel.TabIndex = 218
+        Me.CurrencyLabel.Text = "币别:"
+        Me.CurrencyLabel.Visible = False
         '
-        'SubjectJbTextBox
+        'SubjectLevelTextBox
         '
-        Me.SubjectJbTextBox.Location = New System.Drawing.Point(716, 19)
-        Me.SubjectJbTextBox.Name = "SubjectJbTextBox"
-        Me.SubjectJbTextBox.ReadOnly = True
-        Me.SubjectJbTextBox.Size = New System.Drawing.Size(15, 23)
-        Me.SubjectJbTextBox.TabIndex = 217
-        Me.SubjectJbTextBox.Tag = ""
-        Me.SubjectJbTextBox.Text = "0"
-        Me.SubjectJbTextBox.Visible = False
+        Me.SubjectLevelTextBox.Location = New System.Drawing.Point(716, 19)
+        Me.SubjectLevelTextBox.Name = "SubjectLevelTextBox"
+        Me.SubjectLevelTextBox.ReadOnly = True
+        Me.SubjectLevelTextBox.Size = New System.Drawing.Size(15, 23)
+        Me.SubjectLevelTextBox.TabIndex = 217
+        Me.SubjectLevelTextBox.Tag = ""
+        Me.SubjectLevelTextBox.Text = "0"
+        Me.SubjectLevelTextBox.Visible = False
         '
         'txt1KMID
         '
@@ -1940,14 +1940,14 @@ Partial Class ufrmYssystz
         Me.txt1KMID.Text = "0"
         Me.txt1KMID.Visible = False
         '
-        'SubjectQcTextBox
+        'SubjectFullNameTextBox
         '
-        Me.SubjectQcTextBox.Location = New System.Drawing.Point(512, 5)
-        Me.SubjectQcTextBox.Name = "SubjectQcTextBox"
-        Me.SubjectQcTextBox.ReadOnly = True
-        Me.SubjectQcTextBox.Size = New System.Drawing.Size(206, 23)
-        Me.SubjectQcTextBox.TabIndex = 211
-        Me.SubjectQcTextBox.Tag = ""
+        Me.SubjectFullNameTextBox.Location = New System.Drawing.Point(512, 5)
+        Me.SubjectFullNameTextBox.Name = "SubjectFullNameTextBox"
+        Me.SubjectFullNameTextBox.ReadOnly = True
+        Me.SubjectFullNameTextBox.Size = New System.Drawing.Size(206, 23)
+        Me.SubjectFullNameTextBox.TabIndex = 211
+        Me.SubjectFullNameTextBox.Tag = ""
         '
         'txt1KMMC
         '
@@ -1967,15 +1967,15 @@ Partial Class ufrmYssystz
         Me.Label12.TabIndex = 209
         Me.Label12.Text = "预算科目*"
         '
-        'ZyComboBox
+        'SummaryCombo
         '
-        Me.ZyComboBox.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
-        Me.ZyComboBox.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
-        Me.ZyComboBox.FormattingEnabled = True
-        Me.ZyComboBox.Location = New System.Drawing.Point(801, 7)
-        Me.ZyComboBox.Name = "ZyComboBox"
-        Me.ZyComboBox.Size = New System.Drawing.Size(200, 22)
-        Me.ZyComboBox.TabIndex = 208
+        Me.SummaryCombo.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.SummaryCombo.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
+        Me.SummaryCombo.FormattingEnabled = True
+        Me.SummaryCombo.Location = New System.Drawing.Point(801, 7)
+        Me.SummaryCombo.Name = "SummaryCombo"
+        Me.SummaryCombo.Size = New System.Drawing.Size(200, 22)
+        Me.SummaryCombo.TabIndex = 208
         '
         'Label10
         '
@@ -1994,24 +1994,24 @@ Partial Class ufrmYssystz
         Me.txt1KMBH.TabIndex = 207
         Me.txt1KMBH.Tag = ""
         '
-        'CustomerCodeLabel
+        'BudgetObjectLabel
         '
-        Me.CustomerCodeLabel.AutoSize = True
-        Me.CustomerCodeLabel.Location = New System.Drawing.Point(4, 9)
-        Me.CustomerCodeLabel.Name = "CustomerCodeLabel"
-        Me.CustomerCodeLabel.Size = New System.Drawing.Size(70, 14)
-        Me.CustomerCodeLabel.TabIndex = 247
-        Me.CustomerCodeLabel.Text = "报销对象*"
+        Me.BudgetObjectLabel.AutoSize = True
+        Me.BudgetObjectLabel.Location = New System.Drawing.Point(4, 9)
+        Me.BudgetObjectLabel.Name = "BudgetObjectLabel"
+        Me.BudgetObjectLabel.Size = New System.Drawing.Size(70, 14)
+        Me.BudgetObjectLabel.TabIndex = 247
+        Me.BudgetObjectLabel.Text = "报销对象*"
         '
-        'CompanyCodeLabel
+        'SupplierLabel
         '
-        Me.CompanyCodeLabel.AutoSize = True
-        Me.CompanyCodeLabel.Location = New System.Drawing.Point(728, 86)
-        Me.CompanyCodeLabel.Name = "CompanyCodeLabel"
-        Me.CompanyCodeLabel.Size = New System.Drawing.Size(42, 14)
-        Me.CompanyCodeLabel.TabIndex = 265
-        Me.CompanyCodeLabel.Text = "供商:"
-        Me.CompanyCodeLabel.Visible = False
+        Me.SupplierLabel.AutoSize = True
+        Me.SupplierLabel.Location = New System.Drawing.Point(728, 86)
+        Me.SupplierLabel.Name = "SupplierLabel"
+        Me.SupplierLabel.Size = New System.Drawing.Size(42, 14)
+        Me.SupplierLabel.TabIndex = 265
+        Me.SupplierLabel.Text = "供商:"
+        Me.SupplierLabel.Visible = False
         '
         'txt1GSMC
         '
@@ -2038,14 +2038,14 @@ Partial Class ufrmYssystz
         Me.Panel1.Controls.Add(Me.SelectSecondItemButton)
         Me.Panel1.Controls.Add(Me.SelectSubjectButton)
         Me.Panel1.Controls.Add(Me.txtFHE)
-        Me.Panel1.Controls.Add(Me.ReviewComboBox)
+        Me.Panel1.Controls.Add(Me.cmbFH)
         Me.Panel1.Controls.Add(Me.AmountLabel)
         Me.Panel1.Controls.Add(Me.txt1KMMC1)
         Me.Panel1.Controls.Add(Me.Label11)
         Me.Panel1.Controls.Add(Me.txt1KMBH1)
-        Me.Panel1.Controls.Add(Me.CustomerNameBox)
+        Me.Panel1.Controls.Add(Me.txt1KHMC1)
         Me.Panel1.Controls.Add(Me.txt1KHID1)
-        Me.Panel1.Controls.Add(Me.CustomerCodeBox)
+        Me.Panel1.Controls.Add(Me.txt1KHBH1)
         Me.Panel1.Controls.Add(Me.Label6)
         Me.Panel1.Controls.Add(Me.txt1KMID1)
         Me.Panel1.Location = New System.Drawing.Point(4, 3)
@@ -2083,15 +2083,15 @@ Partial Class ufrmYssystz
         Me.txtFHE.Tag = ""
         Me.txtFHE.Text = "0"
         '
-        'ReviewComboBox
+        'cmbFH
         '
-        Me.ReviewComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ReviewComboBox.FormattingEnabled = True
-        Me.ReviewComboBox.Items.AddRange(New Object() {"", ">", ">=", "=", "<", "<="})
-        Me.ReviewComboBox.Location = New System.Drawing.Point(309, 30)
-        Me.ReviewComboBox.Name = "ReviewComboBox"
-        Me.ReviewComboBox.Size = New System.Drawing.Size(60, 22)
-        Me.ReviewComboBox.TabIndex = 272
+        Me.cmbFH.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbFH.FormattingEnabled = True
+        Me.cmbFH.Items.AddRange(New Object() {"", ">", ">=", "=", "<", "<="})
+        Me.cmbFH.Location = New System.Drawing.Point(309, 30)
+        Me.cmbFH.Name = "cmbFH"
+        Me.cmbFH.Size = New System.Drawing.Size(60, 22)
+        Me.cmbFH.TabIndex = 272
         '
         'AmountLabel
         '
@@ -2132,14 +2132,14 @@ Partial Class ufrmYssystz
         Me.txt1KMBH1.Tag = ""
         Me.txt1KMBH1.Visible = False
         '
-        'CustomerNameBox
+        'txt1KHMC1
         '
-        Me.CustomerNameBox.Location = New System.Drawing.Point(309, 4)
-        Me.CustomerNameBox.Name = "CustomerNameBox"
-        Me.CustomerNameBox.ReadOnly = True
-        Me.CustomerNameBox.Size = New System.Drawing.Size(102, 23)
-        Me.CustomerNameBox.TabIndex = 266
-        Me.CustomerNameBox.Tag = ""
+        Me.txt1KHMC1.Location = New System.Drawing.Point(309, 4)
+        Me.txt1KHMC1.Name = "txt1KHMC1"
+        Me.txt1KHMC1.ReadOnly = True
+        Me.txt1KHMC1.Size = New System.Drawing.Size(102, 23)
+        Me.txt1KHMC1.TabIndex = 266
+        Me.txt1KHMC1.Tag = ""
         '
         'txt1KHID1
         '
@@ -2152,15 +2152,15 @@ Partial Class ufrmYssystz
         Me.txt1KHID1.Text = "0"
         Me.txt1KHID1.Visible = False
         '
-        'CustomerCodeBox
+        'txt1KHBH1
         '
-        Me.CustomerCodeBox.Location = New System.Drawing.Point(309, 4)
-        Me.CustomerCodeBox.Name = "CustomerCodeBox"
-        Me.CustomerCodeBox.Size = New System.Drawing.Size(60, 23)
-        Me.CustomerCodeBox.TabIndex = 264
-        Me.CustomerCodeBox.TabStop = False
-        Me.CustomerCodeBox.Tag = ""
-        Me.CustomerCodeBox.Visible = False
+        Me.txt1KHBH1.Location = New System.Drawing.Point(309, 4)
+        Me.txt1KHBH1.Name = "txt1KHBH1"
+        Me.txt1KHBH1.Size = New System.Drawing.Size(60, 23)
+        Me.txt1KHBH1.TabIndex = 264
+        Me.txt1KHBH1.TabStop = False
+        Me.txt1KHBH1.Tag = ""
+        Me.txt1KHBH1.Visible = False
         '
         'Label6
         '

@@ -18,13 +18,13 @@ Partial Public Class ufrmYssystz
         If getValue(txt1KMBH.Text.Trim) = True Then
             ' Budget figures are looked up only once both the subject and the budget holder are
             ' filled in. The six lookups below use the same subject/holder filter.
-            If txt1KHID.Text <> "" And CustomerNameTextBox.Text <> "" Then
+            If txt1KHID.Text <> "" And BudgetObjectName.Text <> "" Then
                 ' The literal "0" is glued in front of Val(...), so an ID of 42 gives "EXP3=042",
                 ' which SQL reads as 42. Val turns empty or non-numeric text into 0, so the
                 ' condition never ends up without a value.
                 txt1JBR.Text = readValue(getFieldValue("tbyssysxm", "EASYCODE", " where (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and (isnull(DAT07N,0)=0" & Val(txt1KHID.Text) & ")"), "")
                 txt1SYYZ.Text = readValue(getFieldValue("tbyssysxm", "QTHSXM", " where (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and (isnull(DAT07N,0)=0" & Val(txt1KHID.Text) & ")"), "")
-                ReceivableDueTextBox.Text = readValue(getFieldValue("tbyssysxm", "cast(isnull(dwrate,0) as varchar)", " where (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and (isnull(DAT07N,0)=0" & Val(txt1KHID.Text) & ")"), "")
+                BudgetPeriod.Text = readValue(getFieldValue("tbyssysxm", "cast(isnull(dwrate,0) as varchar)", " where (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and (isnull(DAT07N,0)=0" & Val(txt1KHID.Text) & ")"), "")
                 ' The budget amount is DAT02+DAT11, and the posted amount on the next line is
                 ' DAT12.
                 txt1YSJE.Text = readValue(getFieldValue("tbyssysxm", "cast((isnull(DAT02,0)+isnull(DAT11,0)) as float)", " where (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") and (isnull(DAT07N,0)=0" & Val(txt1KHID.Text) & ")"), "")
@@ -35,12 +35,12 @@ Partial Public Class ufrmYssystz
                 ' The length of the period code decides the label. Four characters means a year.
                 ' Five means a year plus a one-digit quarter. Six means a year plus a two-digit
                 ' month.
-                If ReceivableDueTextBox.Text.Length = 4 Then
-                    BudgetPeriodBox.Text = ReceivableDueTextBox.Text & readValue("年度预算", ShowTyp)
-                ElseIf ReceivableDueTextBox.Text.Length = 5 Then
-                    BudgetPeriodBox.Text = ReceivableDueTextBox.Text.Substring(0, 4) & readValue("年", ShowTyp) & ReceivableDueTextBox.Text.Substring(4, 1) & "季度预算"
-                ElseIf ReceivableDueTextBox.Text.Length = 6 Then
-                    BudgetPeriodBox.Text = ReceivableDueTextBox.Text.Substring(0, 4) & readValue("年", ShowTyp) & ReceivableDueTextBox.Text.Substring(4, 2) & "月份预算"
+                If BudgetPeriod.Text.Length = 4 Then
+                    PeriodDisplay.Text = BudgetPeriod.Text & readValue("年度预算", ShowTyp)
+                ElseIf BudgetPeriod.Text.Length = 5 Then
+                    PeriodDisplay.Text = BudgetPeriod.Text.Substring(0, 4) & readValue("年", ShowTyp) & BudgetPeriod.Text.Substring(4, 1) & "季度预算"
+                ElseIf BudgetPeriod.Text.Length = 6 Then
+                    PeriodDisplay.Text = BudgetPeriod.Text.Substring(0, 4) & readValue("年", ShowTyp) & BudgetPeriod.Text.Substring(4, 2) & "月份预算"
                 Else
                     MsgBox(readValue("不能确定当前科目的预算期间，请在预算科目档中重新保存更新！", ShowTyp))
                     ' Clearing the subject code fires txt1KMBH_TextChanged, which wipes every
@@ -59,13 +59,13 @@ Partial Public Class ufrmYssystz
     Private Sub txt1KMBH_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt1KMBH.TextChanged
         txt1KMID.Text = "0"
         txt1KMMC.Text = ""
-        SubjectQcTextBox.Text = ""
-        SubjectJbTextBox.Text = 0
+        SubjectFullNameTextBox.Text = ""
+        SubjectLevelTextBox.Text = 0
         txt1JF.Text = 0
         txt1DF.Text = 0
-        ' This restores the currency to the default kept in BudgetLabel.Tag. If that text is not
+        ' This restores the currency to the default kept in CurrencyLabel.Tag. If that text is not
         ' in the list, IndexOf returns -1 and the selection is cleared.
-        BudgetComboBox.SelectedIndex = BudgetComboBox.Items.IndexOf(BudgetLabel.Tag.ToString.Trim)
+        CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(CurrencyLabel.Tag.ToString.Trim)
         txtBBJE.Text = 0
         txt1JSH.Text = ""
         txt1JBR.Text = ""
@@ -89,47 +89,47 @@ Partial Public Class ufrmYssystz
         txt1WLNAM.Text = ""
         txt1WLID.Text = 0
         txt1SYYZ.Text = ""
-        ReceivableDueTextBox.Text = ""
-        BudgetPeriodBox.Text = ""
+        BudgetPeriod.Text = ""
+        PeriodDisplay.Text = ""
         txt1YSJE.Text = 0
         txt1YGZE.Text = 0
         txt1SYYS.Text = 0
-        BudgetLabel.Visible = False : ExchangeRateLabel.Visible = False : lbBBJE.Visible = False
-        BudgetComboBox.Visible = False : BudgetNameComboBox.Visible = False : ExchangeRateComboBox.Visible = False
+        CurrencyLabel.Visible = False : ExchangeRateLabel.Visible = False : lbBBJE.Visible = False
+        CurrencyComboBox.Visible = False : CurrencyNameComboBox.Visible = False : ExchangeRateComboBox.Visible = False
         txt1BBMC.Visible = False : txt1HL.Visible = False : txtBBJE.Visible = False
         DepartmentLabel.Visible = False : txt1BMBH.Visible = False : txt1BMID.Visible = False : txt1BMMC.Visible = False
         PersonLabel.Visible = False : txt1EMPNO.Visible = False : txt1EMPNAM.Visible = False : txt1EMPID.Visible = False
         QuantityLabel.Visible = False : UnitPriceLabel.Visible = False : txt1SL.Visible = False : txt1DJ.Visible = False : txt1DW.Visible = False
-        CompanyCodeLabel.Visible = False : txt1GSBH.Visible = False : txt1GSMC.Visible = False : txt1GSID.Visible = False
+        SupplierLabel.Visible = False : txt1GSBH.Visible = False : txt1GSMC.Visible = False : txt1GSID.Visible = False
         WarehouseLabel.Visible = False : txt1CKBH.Visible = False : txt1CKMC.Visible = False : txt1CKID.Visible = False
-        LogisticsLabel.Visible = False : txt1WLNO.Visible = False : txt1WLNAM.Visible = False : txt1WLID.Visible = False
+        ItemLabel.Visible = False : txt1WLNO.Visible = False : txt1WLNAM.Visible = False : txt1WLID.Visible = False
     End Sub
     Friend Function insData(ByVal strTab As String) As Boolean
         Dim newrow As DataRow
 
         ' When the holder's tag is "F", the department comes from the budget item row that matches
         ' holder and subject. Otherwise the holder itself is stored as the department.
-        If readValue(CustomerCodeTextBox.Tag, "") = "F" Then
+        If readValue(BudgetObjectCode.Tag, "") = "F" Then
             txt1BMBH.Text = readValue(getFieldValue("tbyssysxm", "typbh", "where (isnull(isqmth,0)=0) and isnull(dat07n,0)=0" & Val(txt1KHID.Text) & " and exp3=0" & Val(txt1KMID.Text)), "")
             txt1BMMC.Text = readValue(getFieldValue("tbyssysxm", "typnam", "where (isnull(isqmth,0)=0) and isnull(dat07n,0)=0" & Val(txt1KHID.Text) & " and exp3=0" & Val(txt1KMID.Text)), "")
             txt1BMID.Text = readValue(getFieldValue("tbyssysxm", "typid", "where (isnull(isqmth,0)=0) and isnull(dat07n,0)=0" & Val(txt1KHID.Text) & " and exp3=0" & Val(txt1KMID.Text)), "")
             ' A missing department ID is stored as "0", never as empty text.
             txt1BMID.Text = IIf(txt1BMID.Text = "", "0", txt1BMID.Text)
         Else
-            txt1BMBH.Text = readValue(CustomerCodeTextBox.Text, "")
-            txt1BMMC.Text = readValue(CustomerNameTextBox.Text, "")
+            txt1BMBH.Text = readValue(BudgetObjectCode.Text, "")
+            txt1BMMC.Text = readValue(BudgetObjectName.Text, "")
             txt1BMID.Text = readValue(txt1KHID.Text, "")
             txt1BMID.Text = IIf(txt1BMID.Text = "", "0", txt1BMID.Text)
         End If
         newrow = edtForm.Mainds.Tables(strTab).NewRow
         ' Line numbers are 1-based. A new line takes the current row count plus one.
         newrow.Item("XC") = edtForm.Mainds.Tables(strTab).Rows.Count + 1
-        newrow.Item("ZY") = ZyComboBox.Text.Trim
+        newrow.Item("ZY") = SummaryCombo.Text.Trim
         newrow.Item("KMID") = txt1KMID.Text.Trim
         newrow.Item("KMBH") = txt1KMBH.Text.Trim()
         newrow.Item("KMMC") = txt1KMMC.Text.Trim
-        newrow.Item("KMQC") = SubjectQcTextBox.Text.Trim
-        newrow.Item("KMJB") = SubjectJbTextBox.Text.Trim
+        newrow.Item("KMQC") = SubjectFullNameTextBox.Text.Trim
+        newrow.Item("KMJB") = SubjectLevelTextBox.Text.Trim
         ' Only module "250021" stores the debit and credit boxes as entered. Every other module
         ' swaps them into JFE/DFE.
         If myhashTab("BH") = "250021" Then
@@ -139,17 +139,17 @@ Partial Public Class ufrmYssystz
             newrow.Item("JFE") = IIf(txt1DF.Text.Trim = "", "0", txt1DF.Text.Trim)
             newrow.Item("DFE") = IIf(txt1JF.Text.Trim = "", "0", txt1JF.Text.Trim)
         End If
-        newrow.Item("BB") = BudgetComboBox.Text.Trim
+        newrow.Item("BB") = CurrencyComboBox.Text.Trim
         newrow.Item("BBMC") = txt1BBMC.Text.Trim
         newrow.Item("HL") = IIf(txt1HL.Text.Trim = "", "0", txt1HL.Text.Trim)
         newrow.Item("BBJE") = IIf(txtBBJE.Text.Trim = "", "0", txtBBJE.Text.Trim)
         ' DW receives the raw budget period code, not a unit.
-        newrow.Item("DW") = ReceivableDueTextBox.Text
+        newrow.Item("DW") = BudgetPeriod.Text
         newrow.Item("DJ") = IIf(txt1DJ.Text.Trim = "", "0", txt1DJ.Text.Trim)
         newrow.Item("SL") = IIf(txt1SL.Text.Trim = "", "0", txt1SL.Text.Trim)
         newrow.Item("KHID") = txt1KHID.Text.Trim
-        newrow.Item("KHBH") = CustomerCodeTextBox.Text.Trim
-        newrow.Item("KHJC") = CustomerNameTextBox.Text.Trim
+        newrow.Item("KHBH") = BudgetObjectCode.Text.Trim
+        newrow.Item("KHJC") = BudgetObjectName.Text.Trim
         newrow.Item("GSID") = txt1GSID.Text.Trim
         newrow.Item("GSBH") = txt1GSBH.Text.Trim
         newrow.Item("GSJC") = txt1GSMC.Text.Trim
@@ -165,7 +165,7 @@ Partial Public Class ufrmYssystz
         newrow.Item("EMPID") = txt1EMPID.Text.Trim
         newrow.Item("EMPNO") = txt1EMPNO.Text.Trim
         newrow.Item("EMPNAM") = txt1EMPNAM.Text.Trim
-        newrow.Item("JSFS") = SettlementMethodComboBox.Text.Trim
+        newrow.Item("JSFS") = SettlementMethodCombo.Text.Trim
         newrow.Item("JSH") = txt1JSH.Text.Trim
         newrow.Item("SM") = txt1MEMO.Text.Trim
         ' E1 to E3 keep a snapshot of the budget amount, posted amount and remaining budget as
@@ -173,10 +173,10 @@ Partial Public Class ufrmYssystz
         newrow.Item("E1") = txt1YSJE.Text
         newrow.Item("E2") = txt1YGZE.Text
         newrow.Item("E3") = txt1SYYS.Text
-        newrow.Item("E4") = readValue(CustomerCodeTextBox.Tag, "").Trim
+        newrow.Item("E4") = readValue(BudgetObjectCode.Tag, "").Trim
         newrow.Item("JBRNAM") = txt1JBR.Text.Trim
         newrow.Item("FPBILL") = txt1SYYZ.Text
-        newrow.Item("WLYW") = BudgetPeriodBox.Text
+        newrow.Item("WLYW") = PeriodDisplay.Text
         edtForm.Mainds.Tables(strTab).Rows.Add(newrow)
         Return True
 
@@ -186,7 +186,7 @@ Partial Public Class ufrmYssystz
         InsertPanel.Visible = Not InsertPanel.Visible
     End Sub
 
-    Private Sub txt1KHBH_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CustomerCodeTextBox.KeyDown
+    Private Sub txt1KHBH_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BudgetObjectCode.KeyDown
         If e.KeyCode = Keys.Enter Then
             txt1KHBH_DoubleClick(sender, e)
         End If
@@ -212,12 +212,12 @@ Partial Public Class ufrmYssystz
             str1 = readValue(getFieldValue("tbcwparam", "valstr", " where namstr='ysnownian'"), "")
             str1 = str1 & readValue(getFieldValue("tbcwparam", "valstr", " where namstr='ysnowyue'"), "")
             str1 = str1.Replace(" ", "")
-            Return " and (" & AddYh(MonthlyQuotaTextBox.Text.Trim, 3) & "=" & AddYh(str1.Trim, 3) & ") and 1=1"
+            Return " and (" & AddYh(PeriodTextBox.Text.Trim, 3) & "=" & AddYh(str1.Trim, 3) & ") and 1=1"
         ElseIf intflag = 992 Then
             str1 = readValue(getFieldValue("tbcwparam", "valstr", " where namstr='ysnownian'"), "")
             str1 = str1 & readValue(getFieldValue("tbcwparam", "valstr", " where namstr='ysnowyue'"), "")
             str1 = str1.Replace(" ", "")
-            Return " and (" & AddYh(MonthlyQuotaTextBox.Text.Trim, 3) & "=" & AddYh(str1.Trim, 3) & ") and 1=1"
+            Return " and (" & AddYh(PeriodTextBox.Text.Trim, 3) & "=" & AddYh(str1.Trim, 3) & ") and 1=1"
         Else
             Return ""
         End If
@@ -268,13 +268,13 @@ Partial Public Class ufrmYssystz
     ''' <summary>
     ''' Changing the holder code drops the ID, the name and the department flag kept in Tag.
     ''' </summary>
-    Private Sub txt1KHBH1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CustomerCodeBox.TextChanged
+    Private Sub txt1KHBH1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt1KHBH1.TextChanged
         txt1KHID1.Text = "0"
-        CustomerNameBox.Text = ""
-        CustomerCodeBox.Tag = ""
+        txt1KHMC1.Text = ""
+        txt1KHBH1.Tag = ""
     End Sub
 
-    Private Sub txt1KHBH1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CustomerCodeBox.DoubleClick
+    Private Sub txt1KHBH1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt1KHBH1.DoubleClick
         Dim dlgTemp As New ufrmShowtip()
         Dim rowt As DataGridViewRow
         Dim i As Integer
@@ -286,17 +286,17 @@ Partial Public Class ufrmYssystz
         dlgTemp.Tag = Me.Tag
         pubTempHash2.Clear()
         dlgTemp.ShowDialog()
-        CustomerCodeBox.Text = ""
-        CustomerNameBox.Text = ""
+        txt1KHBH1.Text = ""
+        txt1KHMC1.Text = ""
         txt1KHID1.Text = "0"
         For i = 1 To pubTempHash2.Count
             rowt = pubTempHash2.Item(i)
             ' The code is set first, because its TextChanged handler clears the Tag, name and ID
             ' that are filled in after it.
-            CustomerCodeBox.Text = rowt.Cells("编号").Value.ToString()
+            txt1KHBH1.Text = rowt.Cells("编号").Value.ToString()
             ' Tag receives "T" when the holder's xz is 部门预算 and "F" otherwise.
-            CustomerCodeBox.Tag = rowt.Cells("部门对象").Value.ToString()
-            CustomerNameBox.Text = rowt.Cells("预算对象").Value.ToString()
+            txt1KHBH1.Tag = rowt.Cells("部门对象").Value.ToString()
+            txt1KHMC1.Text = rowt.Cells("预算对象").Value.ToString()
             txt1KHID1.Text = rowt.Cells("SYSBH").Value.ToString()
         Next
     End Sub
@@ -368,7 +368,7 @@ Partial Public Class ufrmYssystz
         MsgBox(readValue("请双击选择报销人！", ShowTyp))
     End Sub
 
-    Private Sub txt1KHBH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CustomerCodeTextBox.KeyPress
+    Private Sub txt1KHBH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BudgetObjectCode.KeyPress
         MsgBox(readValue("请双击本栏位选择输入！", ShowTyp))
     End Sub
 
@@ -422,7 +422,7 @@ Partial Public Class ufrmYssystz
     End Sub
 
     Private Sub btnXdx_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectItemButton.Click
-        txt1KHBH_DoubleClick(CustomerCodeTextBox, e)
+        txt1KHBH_DoubleClick(BudgetObjectCode, e)
     End Sub
 
     Private Sub btnXyskm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectBudgetSubjectButton.Click
@@ -430,8 +430,8 @@ Partial Public Class ufrmYssystz
     End Sub
 
     Private Sub btn1Xdx_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectSecondItemButton.Click
-        CustomerCodeBox.Text = ""
-        txt1KHBH1_DoubleClick(CustomerCodeBox, e)
+        txt1KHBH1.Text = ""
+        txt1KHBH1_DoubleClick(txt1KHBH1, e)
     End Sub
 
 End Class

@@ -2,18 +2,18 @@ Partial Class ufrmYssystz
     Inherits RALBETRA.ufrmMore
 
     Friend WithEvents txtYERS As System.Windows.Forms.TextBox
-    Friend WithEvents MonthlyQuotaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PeriodTextBox As System.Windows.Forms.TextBox
     Friend WithEvents btnZY As System.Windows.Forms.Button
     Friend WithEvents InsertPanel As System.Windows.Forms.Panel
-    Friend WithEvents SubjectJbTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SubjectLevelTextBox As System.Windows.Forms.TextBox
     Friend WithEvents btnIns As System.Windows.Forms.Button
-    Friend WithEvents InsuranceAmountLabel As System.Windows.Forms.Label
+    Friend WithEvents VoucherAmountLabel As System.Windows.Forms.Label
     Friend WithEvents txt1DF As System.Windows.Forms.TextBox
     Friend WithEvents txt1KMID As System.Windows.Forms.TextBox
-    Friend WithEvents SubjectQcTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SubjectFullNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents txt1KMMC As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents ZyComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SummaryCombo As System.Windows.Forms.ComboBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents txt1KMBH As System.Windows.Forms.TextBox
     Friend WithEvents lbBBJE As System.Windows.Forms.Label
@@ -21,19 +21,19 @@ Partial Class ufrmYssystz
     Friend WithEvents txt1BBMC As System.Windows.Forms.TextBox
     Friend WithEvents ExchangeRateLabel As System.Windows.Forms.Label
     Friend WithEvents txt1HL As System.Windows.Forms.TextBox
-    Friend WithEvents BudgetComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents BudgetLabel As System.Windows.Forms.Label
-    Friend WithEvents CustomerNameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CurrencyComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CurrencyLabel As System.Windows.Forms.Label
+    Friend WithEvents BudgetObjectName As System.Windows.Forms.TextBox
     Friend WithEvents txt1KHID As System.Windows.Forms.TextBox
-    Friend WithEvents CustomerCodeTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CustomerCodeLabel As System.Windows.Forms.Label
-    Friend WithEvents ReceivableDueTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BudgetObjectCode As System.Windows.Forms.TextBox
+    Friend WithEvents BudgetObjectLabel As System.Windows.Forms.Label
+    Friend WithEvents BudgetPeriod As System.Windows.Forms.TextBox
     Friend WithEvents lbMEMO As System.Windows.Forms.Label
     Friend WithEvents txt1JBR As System.Windows.Forms.TextBox
-    Friend WithEvents OperatorLabel As System.Windows.Forms.Label
+    Friend WithEvents ExpenseCheckLabel As System.Windows.Forms.Label
     Friend WithEvents txt1EMPID As System.Windows.Forms.TextBox
     Friend WithEvents txt1JSH As System.Windows.Forms.TextBox
-    Friend WithEvents SettlementMethodComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SettlementMethodCombo As System.Windows.Forms.ComboBox
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents txt1EMPNAM As System.Windows.Forms.TextBox
     Friend WithEvents txt1EMPNO As System.Windows.Forms.TextBox
@@ -47,7 +47,7 @@ Partial Class ufrmYssystz
     Friend WithEvents QuantityLabel As System.Windows.Forms.Label
     Friend WithEvents txt1SL As System.Windows.Forms.TextBox
     Friend WithEvents txt1DW As System.Windows.Forms.TextBox
-    Friend WithEvents BudgetNameComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CurrencyNameComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ExchangeRateComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents btnJS As System.Windows.Forms.Button
     Friend WithEvents Label43 As System.Windows.Forms.Label
@@ -55,7 +55,7 @@ Partial Class ufrmYssystz
     Friend WithEvents txt1WLID As System.Windows.Forms.TextBox
     Friend WithEvents txt1WLNAM As System.Windows.Forms.TextBox
     Friend WithEvents txt1WLNO As System.Windows.Forms.TextBox
-    Friend WithEvents LogisticsLabel As System.Windows.Forms.Label
+    Friend WithEvents ItemLabel As System.Windows.Forms.Label
     Friend WithEvents txt1CKMC As System.Windows.Forms.TextBox
     Friend WithEvents txt1CKID As System.Windows.Forms.TextBox
     Friend WithEvents txt1CKBH As System.Windows.Forms.TextBox
@@ -63,6 +63,6 @@ Partial Class ufrmYssystz
     Friend WithEvents txt1GSMC As System.Windows.Forms.TextBox
     Friend WithEvents txt1GSID As System.Windows.Forms.TextBox
     Friend WithEvents txt1GSBH As System.Windows.Forms.TextBox
-    Friend WithEvents CompanyCodeLabel As System.Windows.Forms.Label
+    Friend WithEvents SupplierLabel As System.Windows.Forms.Label
     Friend WithEvents txt1YSJE As System.Windows.Forms.TextBox
 End Class

@@ -16,14 +16,14 @@ Partial Public Class ufrmYssystz
         End With
 
         ' The combo is reloaded after the dialog closes so that entries added there show up.
-        getFieldValues("tbsystyp", "val", "where kind=N'" & "财务结算" & "'", True, pubTempHash2, SettlementMethodComboBox)
+        getFieldValues("tbsystyp", "val", "where kind=N'" & "财务结算" & "'", True, pubTempHash2, SettlementMethodCombo)
 
     End Sub
 
     Private Sub btnIns_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIns.Click
         ' A subject ID or amount of "0" counts as missing.
-        If CustomerNameTextBox.Text = "" Or txt1KHID.Text = "" Or txt1KMID.Text = "" Or txt1KMID.Text = "0" Or ZyComboBox.Text.Trim = "" Or
-            txt1DF.Text = "" Or txt1DF.Text.Trim = "0" Or ReceivableDueTextBox.Text = "" Then
+        If BudgetObjectName.Text = "" Or txt1KHID.Text = "" Or txt1KMID.Text = "" Or txt1KMID.Text = "0" Or SummaryCombo.Text.Trim = "" Or
+            txt1DF.Text = "" Or txt1DF.Text.Trim = "0" Or BudgetPeriod.Text = "" Then
             MsgBox(readValue("报销对象、费用科目、摘要用途、报销金额等项目必填！", ShowTyp), , readValue("提示", ShowTyp))
             Exit Sub
         End If
@@ -33,7 +33,7 @@ Partial Public Class ufrmYssystz
             ' Sums the unposted claims for the same holder and subject; a holder tagged "F"
             ' matches isqmth 0 and any other tag matches 1, mirroring how the lookup sets the tag.
             Dim tmp1 = getFieldValue("vtbyssysxmye", "sum(isnull(DGZ,0))", "where dat07n=" & IIf(txt1KHID.Text = "", "0", Val(txt1KHID.Text)) & " and (isnull(exp3,0)=" _
-                & IIf(txt1KMID.Text = "", "0", Val(txt1KMID.Text)) & ") and isqmth=" & IIf(readValue(CustomerCodeTextBox.Tag, "") = "F", 0, 1))
+                & IIf(txt1KMID.Text = "", "0", Val(txt1KMID.Text)) & ") and isqmth=" & IIf(readValue(BudgetObjectCode.Tag, "") = "F", 0, 1))
 
             ' A claim is over budget when the remaining budget is less than this amount plus the
             ' unposted claims, e.g. remaining 1000, claim 300 and unposted 800 gives 1000 < 1100.
@@ -56,7 +56,7 @@ Partial Public Class ufrmYssystz
         For Each rowload In edtForm.Mainds.Tables("D1").Rows
             ' Deleted rows are skipped because reading a field of a deleted DataRow throws.
             If rowload.RowState = DataRowState.Deleted Then
-            ElseIf rowload.Item("KMID") = readValue(txt1KMID.Text, "") And rowload.Item("KHID") = readValue(txt1KHID.Text, "") And rowload.Item("E4") = readValue(CustomerCodeTextBox.Tag, "") Then
+            ElseIf rowload.Item("KMID") = readValue(txt1KMID.Text, "") And rowload.Item("KHID") = readValue(txt1KHID.Text, "") And rowload.Item("E4") = readValue(BudgetObjectCode.Tag, "") Then
                 MsgBox(readValue("同一个预算对象的预算科目在同一张单据中不允许重复！", ShowTyp), , readValue("提示", ShowTyp))
                 Exit Sub
             End If
@@ -72,7 +72,7 @@ Partial Public Class ufrmYssystz
         txt1KMBH.Focus()
     End Sub
 
-    Private Sub txt1KHBH_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CustomerCodeTextBox.DoubleClick
+    Private Sub txt1KHBH_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BudgetObjectCode.DoubleClick
 
         Dim bfrm As New MicoLibrary.ufrmShowtip
         bfrm.thisCheck = False
@@ -87,7 +87,7 @@ Partial Public Class ufrmYssystz
             ' Budget is DAT02 + DAT11 and remaining is that minus DAT12, e.g. 5000 + 1000 - 2500
             ' leaves 3500.
             bfrm.thisSql("KMBH 编号,KMMC 预算对象,(case when isnull(ISQMTH,0)=1 then 'T' else 'F' end) 部门对象,cast(isnull(dwrate,0) as varchar) 预算期间,TYPNAM 所属部门,EASYCODE 报销验证,QTHSXM 使用原则,cast((isnull(DAT02,0)+isnull(DAT11,0)) as float) 预算金额,cast(isnull(DAT12,0) as float) 已过账金额,cast((isnull(DAT02,0)+isnull(DAT11,0)-isnull(DAT12,0)) as float) 剩余预算,isnull(DAT07N,0) SYSBH" _
-                , IIf(CustomerNameTextBox.Text = "", "((KMBH like " & FormatLike(CustomerCodeTextBox.Text.Trim, 3) & ") or (KMMC like " & FormatLike(CustomerCodeTextBox.Text.Trim, 3) & "))", "(1=1)") _
+                , IIf(BudgetObjectName.Text = "", "((KMBH like " & FormatLike(BudgetObjectCode.Text.Trim, 3) & ") or (KMMC like " & FormatLike(BudgetObjectCode.Text.Trim, 3) & "))", "(1=1)") _
                 & " and (SYSBH IN (select isnull(SYSBH,0) from tbyssysxm where (isnull(EXP3,0)=0" & Val(txt1KMID.Text.Trim) & ") ))", "order by KMBH") = "tbyssysxm"
         End If
         bfrm.Tag = Me.Tag
@@ -97,37 +97,37 @@ Partial Public Class ufrmYssystz
         pubTempHash2.Clear()
         bfrm.ShowDialog()
 
-        CustomerCodeTextBox.Text = ""
-        CustomerNameTextBox.Text = ""
+        BudgetObjectCode.Text = ""
+        BudgetObjectName.Text = ""
         txt1KHID.Text = 0
-        Dim kbl7 As System.Windows.Forms.DataGridViewRow
+        Dim pickedRow As System.Windows.Forms.DataGridViewRow
 
         ' If several rows are picked, the last one wins.
-        For kbl = 1 To pubTempHash2.Count
-            kbl7 = pubTempHash2.Item(kbl)
+        For rowno = 1 To pubTempHash2.Count
+            pickedRow = pubTempHash2.Item(rowno)
             ' The code is assigned before the name and ID because its TextChanged handler clears
             ' both; reversing the order would wipe the picked values.
-            CustomerCodeTextBox.Text = kbl7.Cells.Item("编号").Value.ToString
-            CustomerCodeTextBox.Tag = kbl7.Cells.Item("部门对象").Value.ToString
-            CustomerNameTextBox.Text = kbl7.Cells.Item("预算对象").Value.ToString
-            txt1JBR.Text = kbl7.Cells.Item("报销验证").Value.ToString
-            txt1SYYZ.Text = kbl7.Cells.Item("使用原则").Value.ToString
+            BudgetObjectCode.Text = pickedRow.Cells.Item("编号").Value.ToString
+            BudgetObjectCode.Tag = pickedRow.Cells.Item("部门对象").Value.ToString
+            BudgetObjectName.Text = pickedRow.Cells.Item("预算对象").Value.ToString
+            txt1JBR.Text = pickedRow.Cells.Item("报销验证").Value.ToString
+            txt1SYYZ.Text = pickedRow.Cells.Item("使用原则").Value.ToString
 
-            ReceivableDueTextBox.Text = kbl7.Cells.Item("预算期间").Value.ToString
-            txt1YSJE.Text = kbl7.Cells.Item("预算金额").Value.ToString
-            txt1YGZE.Text = kbl7.Cells.Item("已过账金额").Value.ToString
-            txt1SYYS.Text = kbl7.Cells.Item("剩余预算").Value.ToString
+            BudgetPeriod.Text = pickedRow.Cells.Item("预算期间").Value.ToString
+            txt1YSJE.Text = pickedRow.Cells.Item("预算金额").Value.ToString
+            txt1YGZE.Text = pickedRow.Cells.Item("已过账金额").Value.ToString
+            txt1SYYS.Text = pickedRow.Cells.Item("剩余预算").Value.ToString
 
-            txt1KHID.Text = kbl7.Cells.Item("SYSBH").Value.ToString
+            txt1KHID.Text = pickedRow.Cells.Item("SYSBH").Value.ToString
 
             ' The period code is read by length: 4 digits means a year, 5 means a year plus a
             ' quarter digit, and 6 means a year plus a two-digit month.
-            If ReceivableDueTextBox.Text.Length = 4 Then
-                BudgetPeriodBox.Text = ReceivableDueTextBox.Text & readValue("年度预算", ShowTyp)
-            ElseIf ReceivableDueTextBox.Text.Length = 5 Then
-                BudgetPeriodBox.Text = ReceivableDueTextBox.Text.Substring(0, 4) & readValue("年", ShowTyp) & ReceivableDueTextBox.Text.Substring(4, 1) & "季度预算"
-            ElseIf ReceivableDueTextBox.Text.Length = 6 Then
-                BudgetPeriodBox.Text = ReceivableDueTextBox.Text.Substring(0, 4) & readValue("年", ShowTyp) & ReceivableDueTextBox.Text.Substring(4, 2) & "月份预算"
+            If BudgetPeriod.Text.Length = 4 Then
+                PeriodDisplay.Text = BudgetPeriod.Text & readValue("年度预算", ShowTyp)
+            ElseIf BudgetPeriod.Text.Length = 5 Then
+                PeriodDisplay.Text = BudgetPeriod.Text.Substring(0, 4) & readValue("年", ShowTyp) & BudgetPeriod.Text.Substring(4, 1) & "季度预算"
+            ElseIf BudgetPeriod.Text.Length = 6 Then
+                PeriodDisplay.Text = BudgetPeriod.Text.Substring(0, 4) & readValue("年", ShowTyp) & BudgetPeriod.Text.Substring(4, 2) & "月份预算"
             ElseIf txt1KMMC.Text <> "" Then
                 MsgBox(readValue("不能确定当前科目的预算期间，请在预算科目档中重新保存更新！", ShowTyp))
                 txt1KMBH.Text = ""
@@ -157,14 +157,14 @@ Partial Public Class ufrmYssystz
         txt1GSMC.Text = ""
         txt1GSID.Text = 0
 
-        Dim kbl7 As System.Windows.Forms.DataGridViewRow
+        Dim pickedRow As System.Windows.Forms.DataGridViewRow
 
-        For kbl = 1 To pubTempHash2.Count
-            kbl7 = pubTempHash2.Item(kbl)
-            txt1GSBH.Text = kbl7.Cells.Item("供商编号").Value.ToString
-            txt1GSMC.Text = kbl7.Cells.Item("供商简称").Value.ToString
+        For rowno = 1 To pubTempHash2.Count
+            pickedRow = pubTempHash2.Item(rowno)
+            txt1GSBH.Text = pickedRow.Cells.Item("供商编号").Value.ToString
+            txt1GSMC.Text = pickedRow.Cells.Item("供商简称").Value.ToString
 
-            txt1GSID.Text = kbl7.Cells.Item("SYSBH").Value.ToString
+            txt1GSID.Text = pickedRow.Cells.Item("SYSBH").Value.ToString
 
         Next
     End Sub
@@ -173,8 +173,8 @@ Partial Public Class ufrmYssystz
     ''' Typing a code drops the ID taken from the lookup so that a stale ID is never saved with a
     ''' different code.
     ''' </summary>
-    Private Sub txt1KHBH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerCodeTextBox.TextChanged
-        CustomerNameTextBox.Text = ""
+    Private Sub txt1KHBH_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BudgetObjectCode.TextChanged
+        BudgetObjectName.Text = ""
         txt1KHID.Text = 0
     End Sub
 
@@ -189,18 +189,18 @@ Partial Public Class ufrmYssystz
     End Sub
 
     Private Function getValue(ByVal strBH As String) As Boolean
-        Dim tmpCx As String = "0"
+        Dim subjectCount As String = "0"
 
         ' All line fields are reset before the search, so a failed lookup leaves an empty line.
         txt1KMID.Text = "0"
         txt1KMBH.Text = ""
         txt1KMMC.Text = ""
-        SubjectQcTextBox.Text = ""
-        SubjectJbTextBox.Text = 0
+        SubjectFullNameTextBox.Text = ""
+        SubjectLevelTextBox.Text = 0
         txt1JF.Text = 0
         txt1DF.Text = 0
 
-        BudgetComboBox.SelectedIndex = BudgetComboBox.Items.IndexOf(BudgetLabel.Tag.ToString.Trim)
+        CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(CurrencyLabel.Tag.ToString.Trim)
         txtBBJE.Text = 0
         txt1JSH.Text = ""
         txt1JBR.Text = ""
@@ -217,11 +217,11 @@ Partial Public Class ufrmYssystz
 
         ' Subjects referenced by another subject's exp3 and subjects without shjg 1 are never
         ' offered.
-        tmpCx = getFieldValue("tbyssyskm", "count(kmbh)", "where " & IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and isnull(shjg,0)=1")
+        subjectCount = getFieldValue("tbyssyskm", "count(kmbh)", "where " & IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and isnull(shjg,0)=1")
 
         ' More than one match opens a picker, exactly one is read directly, and none returns
         ' False.
-        If CInt(tmpCx) > 1 Then
+        If CInt(subjectCount) > 1 Then
 
             Dim frmN As New MicoLibrary.ufrmShowtip
 
@@ -231,7 +231,7 @@ Partial Public Class ufrmYssystz
             frmN.thisFilter = ""
             ' When a holder is chosen, the picker also narrows to the subjects budgeted for that
             ' holder and holder type.
-            frmN.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期,easycode 助记码,convert(int,isnull(TMP5,0)) 级别,SYSBH", IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) " & IIf(CustomerNameTextBox.Text <> "", " and (sysbh in (select exp3 from tbyssysxm where dat07n=0" & Val(txt1KHID.Text) & " and isqmth=" & IIf(readValue(CustomerCodeTextBox.Tag, "") = "T", 1, 0) & ")) ", ""), " order by KMBH") = "tbyssyskm"
+            frmN.thisSql("kmbh 科目代号,kmmc 科目,memo 全称,hswb 账期符号,hswbmc 预算账期,easycode 助记码,convert(int,isnull(TMP5,0)) 级别,SYSBH", IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) " & IIf(BudgetObjectName.Text <> "", " and (sysbh in (select exp3 from tbyssysxm where dat07n=0" & Val(txt1KHID.Text) & " and isqmth=" & IIf(readValue(BudgetObjectCode.Tag, "") = "T", 1, 0) & ")) ", ""), " order by KMBH") = "tbyssyskm"
 
 
             frmN.Tag = Me.Tag
@@ -239,28 +239,28 @@ Partial Public Class ufrmYssystz
             pubTempHash2.Clear()
             frmN.ShowDialog()
 
-            Dim kbl7 As System.Windows.Forms.DataGridViewRow
+            Dim pickedRow As System.Windows.Forms.DataGridViewRow
 
-            For kbl = 1 To pubTempHash2.Count
-                kbl7 = pubTempHash2.Item(kbl)
-                txt1KMBH.Text = kbl7.Cells.Item("科目代号").Value.ToString.Trim
-                txt1KMID.Text = kbl7.Cells.Item("SYSBH").Value.ToString.Trim
-                txt1KMMC.Text = kbl7.Cells.Item("科目").Value.ToString.Trim
-                SubjectQcTextBox.Text = kbl7.Cells.Item("全称").Value.ToString.Trim
-                SubjectJbTextBox.Text = kbl7.Cells.Item("级别").Value.ToString.Trim
+            For rowno = 1 To pubTempHash2.Count
+                pickedRow = pubTempHash2.Item(rowno)
+                txt1KMBH.Text = pickedRow.Cells.Item("科目代号").Value.ToString.Trim
+                txt1KMID.Text = pickedRow.Cells.Item("SYSBH").Value.ToString.Trim
+                txt1KMMC.Text = pickedRow.Cells.Item("科目").Value.ToString.Trim
+                SubjectFullNameTextBox.Text = pickedRow.Cells.Item("全称").Value.ToString.Trim
+                SubjectLevelTextBox.Text = pickedRow.Cells.Item("级别").Value.ToString.Trim
                 txt1DW.Text = ""
-                ' A blank period symbol falls back to the default held in BudgetLabel.Tag; a value
+                ' A blank period symbol falls back to the default held in CurrencyLabel.Tag; a value
                 ' not in the list gives index -1, which clears the selection.
-                If kbl7.Cells.Item("账期符号").Value.ToString = "" Then
-                    BudgetComboBox.SelectedIndex = BudgetComboBox.Items.IndexOf(BudgetLabel.Tag.ToString.Trim)
+                If pickedRow.Cells.Item("账期符号").Value.ToString = "" Then
+                    CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(CurrencyLabel.Tag.ToString.Trim)
                 Else
-                    BudgetComboBox.SelectedIndex = BudgetComboBox.Items.IndexOf(kbl7.Cells.Item("账期符号").Value.ToString.Trim)
+                    CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(pickedRow.Cells.Item("账期符号").Value.ToString.Trim)
                 End If
             Next
 
             Return pubTempHash2.Count >= 1
 
-        ElseIf CInt(tmpCx) = 1 Then
+        ElseIf CInt(subjectCount) = 1 Then
 
             ExecSQL("select kmbh,kmmc,memo,hswb,hswbmc,dwzdw,(case when isnull(ISKHWL,0)=1 then 'Y' else 'N' end) 客户往来,(case when isnull(ISGYSWL,0)=1 then 'Y' else 'N' end) 供商往来,(case when isnull(ISBMWL,0)=1 then 'Y' else 'N' end) 部门往来,(case when isnull(ISRYWL,0)=1 then 'Y' else 'N' end) 人员往来,(case when isnull(ISSJHS,0)=1 then 'Y' else 'N' end) 数量金额,convert(int,isnull(TMP5,0)) 级别,(case when isnull(ISCKWL,0)=1 then 'Y' else 'N' end) 仓库核算,(case when isnull(ISWLWL,0)=1 then 'Y' else 'N' end) 物料核算,SYSBH from tbyssyskm where " & IIf((txt1KMMC.Text = "" And strBH <> ""), "(kmbh like N" & FormatLike(strBH.Trim, 3) & " or kmmc like N" & FormatLike(strBH.Trim, 3) & " or memo like N" & FormatLike(strBH.Trim, 3) & " or easycode like N" & FormatLike(strBH.Trim, 3) & ")", "(1=1)") & " and (sysbh not in (select isnull(exp3,0) from tbyssyskm)) and (isnull(shjg,0)=1)", True, pubRead1, True, Nothing)
             While pubRead1.Read
@@ -269,13 +269,13 @@ Partial Public Class ufrmYssystz
                 ' the period symbol); reordering that list breaks these reads.
                 txt1KMID.Text = readValue(pubRead1.GetValue(14), "").Trim
                 txt1KMMC.Text = readValue(pubRead1.GetValue(1), "").Trim
-                SubjectQcTextBox.Text = readValue(pubRead1.GetValue(2), "").Trim
-                SubjectJbTextBox.Text = readValue(pubRead1.GetValue(11), "").Trim
+                SubjectFullNameTextBox.Text = readValue(pubRead1.GetValue(2), "").Trim
+                SubjectLevelTextBox.Text = readValue(pubRead1.GetValue(11), "").Trim
                 txt1DW.Text = readValue(pubRead1.GetValue(5), "").Trim
                 If readValue(pubRead1.GetValue(3), "").ToString = "" Then
-                    BudgetComboBox.SelectedIndex = BudgetComboBox.Items.IndexOf(BudgetLabel.Tag.ToString.Trim)
+                    CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(CurrencyLabel.Tag.ToString.Trim)
                 Else
-                    BudgetComboBox.SelectedIndex = BudgetComboBox.Items.IndexOf(readValue(pubRead1.GetValue(3), "").ToString.Trim)
+                    CurrencyComboBox.SelectedIndex = CurrencyComboBox.Items.IndexOf(readValue(pubRead1.GetValue(3), "").ToString.Trim)
                 End If
             End While
 
@@ -287,14 +287,14 @@ Partial Public Class ufrmYssystz
 
     End Function
 
-    Private Sub cmbBB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BudgetComboBox.SelectedIndexChanged
+    Private Sub cmbBB_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrencyComboBox.SelectedIndexChanged
         ' The three combos are matched by index, so they must list their items in the same order.
-        BudgetNameComboBox.SelectedIndex = BudgetComboBox.SelectedIndex
-        ExchangeRateComboBox.SelectedIndex = BudgetComboBox.SelectedIndex
+        CurrencyNameComboBox.SelectedIndex = CurrencyComboBox.SelectedIndex
+        ExchangeRateComboBox.SelectedIndex = CurrencyComboBox.SelectedIndex
     End Sub
 
-    Private Sub cmb1BBMC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BudgetNameComboBox.SelectedIndexChanged
-        txt1BBMC.Text = BudgetNameComboBox.Text
+    Private Sub cmb1BBMC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CurrencyNameComboBox.SelectedIndexChanged
+        txt1BBMC.Text = CurrencyNameComboBox.Text
     End Sub
 
     Private Sub cmb1HL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExchangeRateComboBox.SelectedIndexChanged

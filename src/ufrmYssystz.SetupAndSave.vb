@@ -66,18 +66,18 @@ Partial Public Class ufrmYssystz
 
         mystr = ""
 
-        If CustomerNameBox.Text <> "" Then
-            ' The customer also has to match E4 against the code kept in CustomerCodeBox.Tag, and
+        If txt1KHMC1.Text <> "" Then
+            ' The customer also has to match E4 against the code kept in txt1KHBH1.Tag, and
             ' a null E4 compares as ''.
-            mystr = "(KHID=" & Val(txt1KHID1.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ") and isnull(E4,'')=" & AddYh(readValue(CustomerCodeBox.Tag, ""), 3)
+            mystr = "(KHID=" & Val(txt1KHID1.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ") and isnull(E4,'')=" & AddYh(readValue(txt1KHBH1.Tag, ""), 3)
         End If
         edtForm.BuildwheDet &= returnStr(mystr = "", "", " and (" & mystr & ")")
         mystr = ""
         ' Only these comparison operators ever reach the condition text. Any other entry in the
         ' combo box drops the amount filter.
-        If ReviewComboBox.Text <> "" And Me.txtFHE.Text <> "" And Array.IndexOf(New String() {"=", ">", "<", ">=", "<=", "<>", "!=", "!<", "!>"}, ReviewComboBox.Text.Trim) >= 0 Then
+        If cmbFH.Text <> "" And Me.txtFHE.Text <> "" And Array.IndexOf(New String() {"=", ">", "<", ">=", "<=", "<>", "!=", "!<", "!>"}, cmbFH.Text.Trim) >= 0 Then
             ' Voucher kind 250021 compares the DFE column, and other kinds compare JFE.
-            mystr = "(" & IIf(myhashTab("BH") = "250021", "DFE", "JFE") & ReviewComboBox.Text.Trim & Val(txtFHE.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
+            mystr = "(" & IIf(myhashTab("BH") = "250021", "DFE", "JFE") & cmbFH.Text.Trim & Val(txtFHE.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
         End If
         edtForm.BuildwheDet &= returnStr(mystr = "", "", " and (" & mystr & ")")
 
@@ -137,7 +137,7 @@ Partial Public Class ufrmYssystz
             mdtr("YWRQ") = Me.txtYWRQ.Text.Trim
             mdtr("YER") = Me.txtYER.Text
             mdtr("YUE") = Me.txtYUE.Text
-            mdtr("MONQJ") = Me.MonthlyQuotaTextBox.Text
+            mdtr("MONQJ") = Me.PeriodTextBox.Text
             mdtr("YERS") = Me.txtYERS.Text
             mdtr("YUES") = Me.txtYUES.Text
             mdtr("CKXX") = Me.txtCKXX.Text.Trim

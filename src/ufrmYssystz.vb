@@ -124,12 +124,12 @@ Partial Public Class ufrmYssystz
     Friend WithEvents Label28 As System.Windows.Forms.Label
     Friend WithEvents txt1SYYZ As System.Windows.Forms.TextBox
     Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents BudgetPeriodBox As System.Windows.Forms.TextBox
+    Friend WithEvents PeriodDisplay As System.Windows.Forms.TextBox
     Friend WithEvents txt1MEMO As System.Windows.Forms.TextBox
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents txtFHE As System.Windows.Forms.TextBox
-    Friend WithEvents ReviewComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbFH As System.Windows.Forms.ComboBox
     Friend WithEvents AmountLabel As System.Windows.Forms.Label
     ''' <summary>
     ''' txt1KMMC1, txt1KMBH1 and txt1KMID1 are distinct from txt1KMMC, txt1KMBH and txt1KMID. The
@@ -139,13 +139,13 @@ Partial Public Class ufrmYssystz
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents txt1KMBH1 As System.Windows.Forms.TextBox
     ''' <summary>
-    ''' CustomerNameBox and CustomerCodeBox are separate controls from CustomerNameTextBox and
-    ''' CustomerCodeTextBox declared above. A value written to one pair is not seen by code that
+    ''' txt1KHMC1 and txt1KHBH1 are separate controls from BudgetObjectName and
+    ''' BudgetObjectCode declared above. A value written to one pair is not seen by code that
     ''' reads the other.
     ''' </summary>
-    Friend WithEvents CustomerNameBox As System.Windows.Forms.TextBox
+    Friend WithEvents txt1KHMC1 As System.Windows.Forms.TextBox
     Friend WithEvents txt1KHID1 As System.Windows.Forms.TextBox
-    Friend WithEvents CustomerCodeBox As System.Windows.Forms.TextBox
+    Friend WithEvents txt1KHBH1 As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents txt1KMID1 As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label

@@ -11,8 +11,8 @@ Public Class AdjustmentTests
     Private Function AddLine(ByVal frm As ufrmYssystz, ByVal subject As String, ByVal obj As String, ByVal amount As String) As List(Of String)
         frm.txt1KMBH.Text = subject
         Answering(Sub() Raise(frm.txt1KMBH, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("科目代号", subject))
-        Answering(Sub() Raise(frm.CustomerCodeTextBox, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("编号", obj))
-        frm.ZyComboBox.SelectedIndex = 0
+        Answering(Sub() Raise(frm.BudgetObjectCode, "OnDoubleClick", EventArgs.Empty), ExpenseTests.PickRow("编号", obj))
+        frm.SummaryCombo.SelectedIndex = 0
         frm.txt1DF.Text = amount
         Return Messages(Sub() frm.btnIns.PerformClick())
     End Function
@@ -22,7 +22,7 @@ Public Class AdjustmentTests
         Ui.Run(Sub()
                    ExpenseTests.MakeBudget(701, "A701")
                    Dim frm = NewAdjustment()
-                   Assert.Equal("S|调整摘要", frm.cmbPZZ.Text & "|" & getFieldValue("tbsystyp", "KIND", "where VAL=" & AddYh(frm.ZyComboBox.Items(0).ToString(), 3)))
+                   Assert.Equal("S|调整摘要", frm.cmbPZZ.Text & "|" & getFieldValue("tbsystyp", "KIND", "where VAL=" & AddYh(frm.SummaryCombo.Items(0).ToString(), 3)))
                    frm.btnClsone.PerformClick()
                    Assert.True(frm.InsertPanel.Visible)
                    Assert.False(frm.btnClsone.Visible)

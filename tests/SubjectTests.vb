@@ -249,7 +249,7 @@ Public Class SubjectTests
                    Dim period = Function(kind As String)
                                     frm.btnAdd.PerformClick()
                                     frm.SubjectNameBox.Text = kind
-                                    frm.CategoryNameCombo.SelectedIndex = frm.CategoryNameCombo.Items.IndexOf(kind)
+                                    frm.BudgetPeriodNameCombo.SelectedIndex = frm.BudgetPeriodNameCombo.Items.IndexOf(kind)
                                     frm.btnSave.PerformClick()
                                     Return getFieldValue("tbyssyskm", "convert(int,DWRATE)", "where SYSBH=" & frm.lbSysbh.Text)
                                 End Function
