@@ -67,7 +67,7 @@ Partial Public Class ufrmYssystz
         mystr = ""
 
         If txt1KHMC1.Text <> "" Then
-            ' The customer also has to match E4 against the code kept in txt1KHBH1.Tag, and
+            ' The budget object also has to match E4 against the code kept in txt1KHBH1.Tag, and
             ' a null E4 compares as ''.
             mystr = "(KHID=" & Val(txt1KHID1.Text.Trim).ToString(System.Globalization.CultureInfo.InvariantCulture) & ") and isnull(E4,'')=" & AddYh(readValue(txt1KHBH1.Tag, ""), 3)
         End If

@@ -140,7 +140,7 @@ Partial Public Class ufrmYssystz
     Friend WithEvents txt1KMBH1 As System.Windows.Forms.TextBox
     ''' <summary>
     ''' txt1KHMC1 and txt1KHBH1 are separate controls from BudgetObjectName and
-    ''' BudgetObjectCode declared above. A value written to one pair is not seen by code that
+    ''' BudgetObjectCode of the line panel. A value written to one pair is not seen by code that
     ''' reads the other.
     ''' </summary>
     Friend WithEvents txt1KHMC1 As System.Windows.Forms.TextBox
